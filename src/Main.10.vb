@@ -1,0 +1,598 @@
+Imports System.IO
+
+Partial Public Class Main
+    Inherits Form
+
+    'ABAIXO EVENTOS TELAS EXIBIDAS AO SELECIONAR ITEM MENU-----------------------------------------------<
+
+#Region "Tela Clientes"
+
+#Region "Ao clicar botões salvar"
+
+    Private Sub SaveRecord2(ByVal e As Object, ByVal [as] As EventArgs)
+
+        Dim mode As String = GetMode()
+
+        ' Both required boxes must be filled. Leaving here keeps the current mode and panels as
+        ' they are.
+        If GetSeventhTextBox().Text = String.Empty Or GetSixthTextBox().Text = String.Empty Then
+            LicenseManager.ShowXmlMessage(328, MsgBoxStyle.Information)
+            Exit Sub
+        End If
+
+        ' Only the two known modes save anything. Any other mode, including empty, skips straight
+        ' to the requery and reset below.
+        Select Case mode
+
+            Case StringResources.GetString(1040303391)
+                Try
+                    Dim newRow As DataRow
+                    newRow = DataTable.NewRow
+                    newRow.Item(StringResources.GetString(1040318219)) = System.Guid.NewGuid
+                    newRow.Item(StringResources.GetString(1040316930)) = GetSeventhTextBox().Text
+                    newRow.Item(StringResources.GetString(1040315198)) = GetSixthTextBox().Text
+                    newRow.Item(StringResources.GetString(1040316991)) = GetFifthTextBox().Text
+
+                    ' The row is added to the table before Update, so it stays in memory even when
+                    ' Update reports errors, until the Requery below reloads the table.
+                    DataTable.Rows.Add(newRow)
+
+                    ' Errors are checked before Update too, so errors already recorded on the
+                    ' shared data object stop the save.
+                    If GetDataCompact().Errors.HasErrors Then
+                        LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
+                        Exit Select
+                    End If
+
+                    GetDataCompact().Update(DataTable)
+
+                    If GetDataCompact().Errors.HasErrors Then
+                        LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
+                        Exit Select
+                    End If
+
+                Catch ex As Exception
+                    LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
+                End Try
+
+            Case StringResources.GetString(1040303396)
+                Try
+
+                    Dim rowNumbers As List(Of Integer)
+
+                    ' Only the first matching row is edited. With no selected row, SelectedRows(0)
+                    ' throws and the catch below shows message 106.
+                    rowNumbers = GetDataCompact().FindSingle(DataTable, StringResources.GetString(1040316930), StringResources.GetString(1040316930), CType(GetRecordGrid().SelectedRows(0).Cells(StringResources.GetString(1040316930)).Value, String)).RowNumbers
+
+                    Dim editedRow As DataRow
+                    editedRow = DataTable.Rows.Item(rowNumbers(0))
+
+                    ' Editing writes a new Guid into the same column that an insert fills, so that
+                    ' value changes on every save of the row.
+                    editedRow.Item(StringResources.GetString(1040318219)) = System.Guid.NewGuid
+                    editedRow.Item(StringResources.GetString(1040316930)) = GetSeventhTextBox().Text
+                    editedRow.Item(StringResources.GetString(1040315198)) = GetSixthTextBox().Text
+                    editedRow.Item(StringResources.GetString(1040316991)) = GetFifthTextBox().Text
+
+                    If GetDataCompact().Errors.HasErrors Then
+                        LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
+                        Exit Select
+                    End If
+
+                    GetDataCompact().Update(DataTable)
+
+                    If GetDataCompact().Errors.HasErrors Then
+                        LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
+                        Exit Select
+                    End If
+
+                Catch ex As Exception
+                    LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
+                End Try
+
+        End Select
+
+        ' This runs after both cases and also after an error, because Exit Select only leaves the
+        ' Select. The view is rebound because Requery returns the table that the grid should show.
+        DataTable = GetDataCompact().Requery(DataTable)
+        RecordView.Table = DataTable
+        GetSeventhTextBox().Enabled = True
+        GetSixthTextBox().Enabled = True
+        ' Buttons and the grid are re-enabled and the edit panel locked, whatever the save
+        ' outcome.
+        GetSsPanel82().Enabled = True
+        GetFirstPanel().Enabled = False
+        GetRecordGrid().Enabled = True
+
+        LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040305809))
+
+        ' Clearing the mode ends the edit, so a later save with no mode set writes nothing.
+        SetMode(String.Empty)
+
+    End Sub
+
+#End Region
+
+#Region "Ao selecionar celula/coluna Área Representada"
+
+    Private Sub ShowRecordPreview(ByVal e As Object, ByVal [as] As System.Windows.Forms.DataGridViewCellEventArgs)
+
+        ' This needs a selected row. There is no try here, so SelectedRows(0) throws when none is
+        ' selected.
+        Dim selectedRow As DataGridViewRow = GetDataGridView38().SelectedRows(0)
+
+        Dim dataCompact As New TordeVio.SSDataCompact(CType(CachedState(), String), GetHeaderText())
+        Dim limitValues As TordeVio.SSResultLimitValues
+        Dim parameter As SqlServerCe.SqlCeParameter
+        Dim resultTable As New DataTable()
+
+        limitValues = New TordeVio.SSResultLimitValues()
+        ' At most 50 rows are fetched, starting at the first.
+        limitValues.RecordSize = 50
+        limitValues.SourceTable = StringResources.GetString(1040305621)
+        limitValues.StartRow = 0
+
+        parameter = New SqlServerCe.SqlCeParameter()
+        parameter.ParameterName = StringResources.GetString(1040317006)
+        parameter.Value = selectedRow.Cells(StringResources.GetString(1040318208)).Value
+        dataCompact.Parameters.Add(parameter)
+        dataCompact.SelectCommand = StringResources.GetString(1040317022)
+        resultTable = dataCompact.GetData(resultTable, False)
+
+        If resultTable.Rows.Count > 0 Then
+
+            Dim previewForm As New Form()
+            Dim previewGrid As New DataGridView()
+
+            With previewForm
+                .Text = StringResources.GetString(1040317319)
+            End With
+
+            With previewGrid
+                .AllowUserToAddRows = False
+                .AllowUserToDeleteRows = False
+                .EditMode = DataGridViewEditMode.EditProgrammatically
+                .SelectionMode = DataGridViewSelectionMode.FullRowSelect
+                .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
+                .MultiSelect = False
+                .DataSource = resultTable
+                .Dock = DockStyle.Fill
+            End With
+
+            ' The columns are removed after binding. The grid follows the table's column list, so
+            ' it drops them as well. The second column is the one LoadRecordImage reads as a
+            ' picture.
+            With resultTable.Columns
+                .Remove(StringResources.GetString(1040318219))
+                .Remove(StringResources.GetString(1040318303))
+            End With
+
+            With previewForm
+                .Controls.Add(previewGrid)
+                .Height = 100
+                .Width = 640
+            End With
+
+            With previewForm
+                .Icon = Me.Icon
+                .ShowInTaskbar = False
+                .ShowDialog()
+            End With
+
+        Else
+            ' No related rows means no popup, only message 203.
+            LicenseManager.ShowXmlMessage(203, MsgBoxStyle.Information)
+        End If
+
+    End Sub
+
+#End Region
+
+
+#Region "Remover coluna conteúdo byte[] da DataGridView"
+
+    Private Sub RemoveIdColumn(ByVal e As Object, ByVal [as] As EventArgs)
+        Try
+            ' Columns.Remove throws when the column is absent. The catch turns later calls, made
+            ' after the column is gone, into no-ops.
+            GetDataGridView38().Columns.Remove(StringResources.GetString(1040318219))
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+#End Region
+
+
+#Region "Cancela operação edição linha"
+    Private Sub EnableRecordEditing(ByVal e As Object, ByVal [as] As EventArgs)
+
+        GetSSPanel28().Enabled = False
+        GetDataGridView38().Enabled = True
+        GetSsPanel82().Enabled = True
+
+    End Sub
+
+#End Region
+
+#Region "Botão salvar edição"
+    Private Sub UpdateRecord(ByVal e As Object, ByVal [as] As EventArgs)
+
+        Dim dataCompact As New TordeVio.SSDataCompact(CType(CachedState(), String), GetHeaderText())
+        Dim settingsTable As New DataTable()
+
+        dataCompact.SelectCommand = StringResources.GetString(1040315362)
+        settingsTable = dataCompact.GetData(settingsTable, False)
+        ' The settings query must return at least one row, or Rows(0) throws. Nothing here catches
+        ' that.
+        settingsTable.Rows(0).Item(StringResources.GetString(1040317329)) = GetComboBox30().Text
+
+        Dim settings As New AppSettings()
+        settings = GetCurrentSelection()
+
+        ' The in-memory selection takes the new owner before Update runs. If Update reports
+        ' errors, it keeps the new value anyway.
+        settings.Owner = GetComboBox30().Text
+        SetCurrentSelection(settings)
+
+        dataCompact.Update(settingsTable)
+
+        If dataCompact.Errors.HasErrors = True Then
+            LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
+        GetSSPanel28().Enabled = False
+        GetDataGridView38().Enabled = True
+        GetSsPanel82().Enabled = True
+
+    End Sub
+
+#End Region
+
+#Region "Botão cancelar novo registro"
+    Private Sub CancelAdd(ByVal e As Object, ByVal [as] As EventArgs)
+
+        GetLeftPanel().Enabled = False
+        GetLinkLabel96().Enabled = True
+
+        SetMode(String.Empty)
+
+    End Sub
+
+#End Region
+
+#Region "Botão salvar novo registro"
+    Private Sub SaveFirstRow(ByVal e As Object, ByVal [as] As EventArgs)
+
+        Dim targetTable As DataTable
+
+        ' targetTable refers to the same table as DataTable, so the row added through DataTable is
+        ' the Rows(0) filled below.
+        targetTable = DataTable
+        Dim newRow As DataRow
+        ' The table is treated as a single record in row 0. When it is empty, a blank row is added
+        ' first and then filled.
+        If targetTable.Rows.Count <> 0 Then
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040315198)) = GetAmountTextBox().Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317349)) = GetCodeTextBox().Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317367)) = GetDescriptionTextBox().Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317389)) = GetNameTextBox().Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317379)) = GetEighthTextBox().Text
+
+        Else
+            newRow = DataTable.NewRow
+            DataTable.Rows.Add(newRow)
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040315198)) = GetAmountTextBox().Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317349)) = GetCodeTextBox().Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317367)) = GetDescriptionTextBox().Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317389)) = GetNameTextBox().Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317379)) = GetEighthTextBox().Text
+        End If
+
+        GetDataCompact().Update(DataTable)
+
+        If GetDataCompact().Errors.HasErrors = True Then
+            LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
+        ' The requery and reset run only when Update succeeds. On errors, the mode and panels stay
+        ' as they were.
+        DataTable = GetDataCompact().Requery(DataTable)
+
+        GetLeftPanel().Enabled = False
+        GetLinkLabel96().Enabled = True
+
+        SetMode(String.Empty)
+
+    End Sub
+
+#End Region
+
+#End Region
+
+    'ABAIXO EVENTOS CONTROLES LOCALIZADOS NO MENU AÇÕES DO SISTEMA-----------------------------------------------<
+
+#Region "Menu Ações Sistema"
+#Region "Seleção menus"
+    Private Sub LoadSelectedRecord(ByVal e As Object, ByVal [as] As System.Windows.Forms.DataGridViewCellEventArgs)
+
+        Try
+
+            Dim dataCompact As TordeVio.SSDataCompact
+            Dim lookupTable As DataTable
+            Dim firstFilter, secondFilter As String
+            Dim secondRows As DataRow()
+            Dim selectedRow As DataGridViewRow
+            Dim firstRows As DataRow()
+
+            Dim settings As AppSettings = GetCurrentSelection()
+            Dim permissions As LicenseManager.UserPermissions
+
+            ' Permission flags are checked only when the current filter matches this value.
+            ' CanReverse is required for every tab, then one tab-specific flag on top of it.
+            If settings.Filter = StringResources.GetString(1040318345) Then
+                permissions = SelectedItem()
+
+                If permissions.CanReverse = False Then
+                    LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
+                    Exit Sub
+                End If
+
+            End If
+
+            ' ActiveTab is set by LoadRecordImage. If it is still Nothing, this throws and the
+            ' outer catch shows message 109.
+            Select Case ActiveTab.Name
+
+                Case StringResources.GetString(1040309944)
+
+                    settings = GetCurrentSelection()
+
+                    If settings.Filter = StringResources.GetString(1040318345) Then
+                        permissions = SelectedItem()
+
+                        If permissions.CanAdd = False Then
+                            LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
+                            Exit Sub
+                        End If
+                    End If
+
+                Case StringResources.GetString(1040303072)
+
+                    settings = GetCurrentSelection()
+
+                    If settings.Filter = StringResources.GetString(1040318345) Then
+                        permissions = SelectedItem()
+
+                        If permissions.CanEdit = False Then
+                            LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
+                            Exit Sub
+                        End If
+                    End If
+
+                Case StringResources.GetString(1040308532)
+
+                    settings = GetCurrentSelection()
+
+                    If settings.Filter = StringResources.GetString(1040318345) Then
+                        permissions = SelectedItem()
+
+                        If permissions.CanDelete = False Then
+                            LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
+                            Exit Sub
+                        End If
+                    End If
+
+            End Select
+
+            ' Controls are locked and edit mode is set before the selection is read. That is why
+            ' the catch below has to undo each of these steps.
+            GetMainGrid().Enabled = False
+            GetFirstTabControl().Enabled = True
+            SetMode(StringResources.GetString(1040303396))
+
+            GetLinkLabel92().Enabled = False
+            GetLinkLabel86().Enabled = False
+            GetLinkLabel88().Enabled = False
+            GetLinkLabel90().Enabled = False
+            GetSsPanel82().Enabled = False
+
+            ' SelectedRows(0) throws when no row is selected. Message 308 is shown and the grid,
+            ' tabs, links and mode are put back.
+            Try
+                selectedRow = GetMainGrid().SelectedRows(0)
+            Catch
+                LicenseManager.ShowXmlMessage(308, MsgBoxStyle.Exclamation)
+                GetMainGrid().Enabled = True
+                GetFirstTabControl().Enabled = False
+                LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040317399))
+                SetMode(String.Empty)
+                GetSsPanel82().Enabled = True
+                Exit Sub
+            End Try
+
+
+            dataCompact = New TordeVio.SSDataCompact(CType(CachedState(), String), GetHeaderText())
+            lookupTable = New DataTable()
+            dataCompact.SelectCommand = StringResources.GetString(1040317409)
+            lookupTable = dataCompact.GetData(lookupTable, False)
+
+            ' The lookup table is loaded once and both filters are applied in memory. Each filter
+            ' puts a cell value between the same two strings.
+            firstFilter = StringResources.GetString(1040317204) & selectedRow.Cells.Item(StringResources.GetString(1040317170)).Value & StringResources.GetString(1040316661)
+            secondFilter = StringResources.GetString(1040317204) & selectedRow.Cells.Item(StringResources.GetString(1040316946)).Value & StringResources.GetString(1040316661)
+
+            firstRows = lookupTable.Select(firstFilter)
+            secondRows = lookupTable.Select(secondFilter)
+
+            ' If the type cell matches no case, no tab is filled but the screen stays in edit
+            ' mode.
+            Select Case selectedRow.Cells.Item(StringResources.GetString(1040317218)).Value
+
+                Case StringResources.GetString(1040317261)
+
+                    GetFirstTabControl().SelectedTab = GetFirstTabPage()
+                    ' secondRows(0) throws when the lookup finds no match, and the outer catch
+                    ' restores the screen.
+                    GetFirstComboBox().Text = secondRows(0).Item(StringResources.GetString(1040315198))
+                    GetTenthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
+                    GetNinthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
+                    GetFirstDateTimePicker().Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
+                    GetEleventhTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
+                    GetSecondComboBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
+
+                Case StringResources.GetString(1040311448)
+
+                    GetFirstTabControl().SelectedTab = GetSecondTabPage()
+                    GetThirdComboBox().Text = secondRows(0).Item(StringResources.GetString(1040315198))
+                    GetSecondTabCodeTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
+                    GetTwelfthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
+                    ' The price cells get their own try so that a bad value shows message 342 and
+                    ' restores the screen. Fields filled above keep their values.
+                    Try
+                        SalePriceBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040318283)).Value
+                        SaleValueLabel.Text = selectedRow.Cells.Item(StringResources.GetString(1040311467)).Value
+                    Catch
+                        LicenseManager.ShowXmlMessage(342, MsgBoxStyle.Exclamation)
+                        GetSsPanel82().Enabled = True
+                        GetFirstTabControl().Enabled = False
+                        GetMainGrid().Enabled = True
+                        LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040303063))
+                        SetMode(String.Empty)
+                        GetSsPanel82().Enabled = True
+                        Exit Sub
+                    End Try
+                    GetSecondDateTimePicker().Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
+                    GetThirteenthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
+                    GetFourthComboBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
+
+                Case StringResources.GetString(1040308546)
+
+                    GetFirstTabControl().SelectedTab = GetFifthTabPage()
+                    GetFifthComboBox().Text = firstRows(0).Item(StringResources.GetString(1040315198))
+                    GetComboBox24().Text = secondRows(0).Item(StringResources.GetString(1040315198))
+                    GetTextBox22().Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
+                    GetTextBox18().Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
+                    GetDateTimePicker52().Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
+                    GetTextBox20().Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
+                    GetComboBox1().Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
+
+            End Select
+
+        Catch
+            LicenseManager.ShowXmlMessage(109, MsgBoxStyle.Exclamation)
+            GetMainGrid().Enabled = True
+            GetFirstTabControl().Enabled = False
+            LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040317399))
+            SetMode(String.Empty)
+            GetSsPanel82().Enabled = True
+        End Try
+
+    End Sub
+#End Region
+
+#Region "Ao clicar botao Visualizar"
+    ''' <summary>
+    ''' This fills the same tabs as LoadSelectedRecord. It does no permission checks and no mode
+    ''' change, then loads the record's picture.
+    ''' </summary>
+    Private Sub LoadRecordImage(ByVal e As Object, ByVal [as] As EventArgs)
+
+        Try
+
+            Dim dataCompact As TordeVio.SSDataCompact
+            Dim lookupTable As DataTable
+            Dim firstFilter, secondFilter As String
+            Dim secondRows As DataRow()
+            Dim selectedRow As DataGridViewRow = GetMainGrid().SelectedRows(0)
+
+            dataCompact = New TordeVio.SSDataCompact(CType(CachedState(), String), GetHeaderText())
+            lookupTable = New DataTable()
+            dataCompact.SelectCommand = StringResources.GetString(1040317409)
+            lookupTable = dataCompact.GetData(lookupTable, False)
+
+            firstFilter = StringResources.GetString(1040317204) & selectedRow.Cells.Item(StringResources.GetString(1040317170)).Value & StringResources.GetString(1040316661)
+            secondFilter = StringResources.GetString(1040317204) & selectedRow.Cells.Item(StringResources.GetString(1040316946)).Value & StringResources.GetString(1040316661)
+
+            Dim firstRows As DataRow() = lookupTable.Select(firstFilter)
+            secondRows = lookupTable.Select(secondFilter)
+
+            Dim imageTable As DataTable
+            Dim imageStream As MemoryStream
+
+            Select Case selectedRow.Cells.Item(StringResources.GetString(1040317218)).Value
+
+                Case StringResources.GetString(1040317261)
+
+                    GetFirstTabControl().SelectedTab = GetFirstTabPage()
+                    GetFirstComboBox().Text = secondRows(0).Item(StringResources.GetString(1040315198))
+                    GetTenthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
+                    GetNinthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
+                    GetFirstDateTimePicker().Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
+                    GetEleventhTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
+                    GetSecondComboBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
+
+                Case StringResources.GetString(1040311448)
+
+                    GetFirstTabControl().SelectedTab = GetSecondTabPage()
+                    GetThirdComboBox().Text = secondRows(0).Item(StringResources.GetString(1040315198))
+                    GetSecondTabCodeTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
+                    GetTwelfthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
+                    GetSecondDateTimePicker().Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
+                    GetThirteenthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
+                    GetFourthComboBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
+
+                Case StringResources.GetString(1040308546)
+
+                    GetFirstTabControl().SelectedTab = GetFifthTabPage()
+                    GetFifthComboBox().Text = firstRows(0).Item(StringResources.GetString(1040315198))
+                    GetComboBox24().Text = secondRows(0).Item(StringResources.GetString(1040315198))
+                    GetTextBox22().Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
+                    GetTextBox18().Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
+                    GetDateTimePicker52().Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
+                    GetTextBox20().Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
+                    GetComboBox1().Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
+
+            End Select
+
+            ' The shown tab is stored so LoadSelectedRecord can choose which permission to check.
+            ActiveTab = GetFirstTabControl().SelectedTab
+
+            imageTable = New DataTable()
+            ' Concatenating String.Empty gives a String from the cell's Object value.
+            Dim recordKey As String = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value & String.Empty
+            ' Single quotes are doubled so a key containing one stays inside the SQL string
+            ' literal: ab'c becomes ab''c.
+            dataCompact.SelectCommand = StringResources.GetString(1040311480) & recordKey.Replace("'", "''") & StringResources.GetString(1040316661)
+            imageTable = dataCompact.GetData(imageTable, False)
+
+            Try
+                ' If the query returned no row, Rows(0) throws and the inner catch leaves the
+                ' picture box unchanged.
+                imageStream = New MemoryStream()
+
+                GetDataCompact().ReadBLOB(imageTable.Rows(0), StringResources.GetString(1040318303), imageStream)
+
+                ' A read error or an empty stream falls back to an image file whose path starts
+                ' with the footer text.
+                If (GetDataCompact().Errors.HasErrors = False And imageStream.Length <> 0) Then
+                    GetRecordPictureBox().Image = Image.FromStream(imageStream)
+                Else
+                    GetRecordPictureBox().ImageLocation = GetFooterText() & StringResources.GetString(1040315323)
+                End If
+
+            Catch
+            End Try
+
+        Catch
+        End Try
+
+    End Sub
+#End Region
+
+#End Region
+
+
+End Class

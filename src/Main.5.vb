@@ -1,0 +1,236 @@
+Partial Public Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SearchLink As System.Windows.Forms.LinkLabel
+    Friend WithEvents PriceBox As System.Windows.Forms.TextBox
+    Friend WithEvents PriceHintLabel As System.Windows.Forms.Label
+    Friend WithEvents SalePriceBox As System.Windows.Forms.TextBox
+    Friend WithEvents SaleValueLabel As System.Windows.Forms.Label
+    Friend WithEvents SalesLink As System.Windows.Forms.LinkLabel
+    Friend WithEvents EnterMultipleSaleItemsMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProductSearchMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReturnsMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReportsMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TransactionReportMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StockListReportMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalesReportMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReportsSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExtraMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LicenseMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogoInfoButton As System.Windows.Forms.Button
+
+    ''' <summary>
+    ''' Returns the status text as Object. Nothing shown here assigns it, so it stays Nothing unless
+    ''' set elsewhere in the class.
+    ''' </summary>
+    Friend Function CachedState() As Object
+        Return CurrentStatusText
+    End Function
+
+    Friend Function IsBusy() As Boolean
+        Return IsBusy2
+    End Function
+
+    ''' <summary>
+    ''' Only stores the flag. Nothing shown here reads it except IsBusy.
+    ''' </summary>
+    Friend Sub SetBusy(ByVal value As Boolean)
+        IsBusy2 = value
+    End Sub
+
+    ''' <summary>
+    ''' Returns what SetSelectedItem last stored. Before the first call it converts Nothing.
+    ''' </summary>
+    Friend Function SelectedItem() As LicenseManager.UserPermissions
+        Return CType(CurrentTag, LicenseManager.UserPermissions)
+    End Function
+
+    Friend Sub SetSelectedItem(ByVal value As LicenseManager.UserPermissions)
+        CurrentTag = value
+    End Sub
+
+    Private Sub CloseForm(sender As System.Object, e As System.EventArgs)
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' This is the same field CopySelectedText reads, so setting it chooses the panel used by the
+    ''' next cut.
+    ''' </summary>
+    Friend Property CurrentTab As TabPage
+        Get
+            Return PreviousTab
+        End Get
+        Set(ByVal value As TabPage)
+            PreviousTab = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Cuts the selection from the focused TextBox or ComboBox on the panel that belongs to the
+    ''' page in PreviousTab, then sets GetExitMenuItem from the clipboard contents. Any failure is
+    ''' swallowed.
+    ''' </summary>
+    Private Sub CopySelectedText(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The outer Try also covers a PreviousTab of Nothing, in which case the handler does
+        ' nothing at all.
+        Try
+            ' Cases are tried in order. A page name that matches none of them copies nothing but
+            ' still reaches the menu update.
+            Select Case PreviousTab.Name
+                Case StringResources.GetString(1040305607)
+                    Try
+                        ' CType throws when the focused control is not a TextBox, which hands over
+                        ' to the ComboBox attempt. A panel with no focused control fails both and
+                        ' exits.
+                        Dim box As TextBox = CType(GetBottomPanel.ActiveControl, TextBox)
+                        ' Copying before clearing keeps the text if the clipboard call throws. An
+                        ' empty selection makes SetText throw, so nothing is cleared.
+                        My.Computer.Clipboard.SetText(box.SelectedText)
+                        box.SelectedText = String.Empty
+                    Catch
+                        Try
+                            Dim combo As ComboBox = CType(GetBottomPanel.ActiveControl, ComboBox)
+                            My.Computer.Clipboard.SetText(combo.SelectedText)
+                            combo.SelectedText = String.Empty
+                        Catch
+                            ' Leaving here skips the menu update at the end of the handler.
+                            Exit Sub
+                        End Try
+                    End Try
+                Case StringResources.GetString(1040306075)
+                    Try
+                        Dim box As TextBox = CType(GetRightPanel.ActiveControl, TextBox)
+                        My.Computer.Clipboard.SetText(box.SelectedText)
+                        box.SelectedText = String.Empty
+                    Catch
+                        Try
+                            Dim combo As ComboBox = CType(GetRightPanel.ActiveControl, ComboBox)
+                            My.Computer.Clipboard.SetText(combo.SelectedText)
+                            combo.SelectedText = String.Empty
+                        Catch
+                            Exit Sub
+                        End Try
+                    End Try
+                Case StringResources.GetString(1040305809)
+                    Try
+                        Dim box As TextBox = CType(GetFirstPanel.ActiveControl, TextBox)
+                        My.Computer.Clipboard.SetText(box.SelectedText)
+                        box.SelectedText = String.Empty
+                    Catch
+                        Try
+                            Dim combo As ComboBox = CType(GetFirstPanel.ActiveControl, ComboBox)
+                            My.Computer.Clipboard.SetText(combo.SelectedText)
+                            combo.SelectedText = String.Empty
+                        Catch
+                            Exit Sub
+                        End Try
+                    End Try
+                Case StringResources.GetString(1040306021)
+                    Try
+                        Dim box As TextBox = CType(GetLeftPanel.ActiveControl, TextBox)
+                        My.Computer.Clipboard.SetText(box.SelectedText)
+                        box.SelectedText = String.Empty
+                    Catch
+                        Try
+                            Dim combo As ComboBox = CType(GetLeftPanel.ActiveControl, ComboBox)
+                            My.Computer.Clipboard.SetText(combo.SelectedText)
+                            combo.SelectedText = String.Empty
+                        Catch
+                            Exit Sub
+                        End Try
+                    End Try
+                Case StringResources.GetString(1040305697)
+                    ' This page holds inner pages, so the panel is chosen by ActiveTab rather than
+                    ' PreviousTab. An inner page matching no case copies nothing.
+                    Select Case ActiveTab.Name
+                        Case StringResources.GetString(1040309944)
+                            Try
+                                Dim box As TextBox = CType(GetThirdPanel.ActiveControl, TextBox)
+                                My.Computer.Clipboard.SetText(box.SelectedText)
+                                box.SelectedText = String.Empty
+                            Catch
+                                Try
+                                    Dim combo As ComboBox = CType(GetThirdPanel.ActiveControl, ComboBox)
+                                    My.Computer.Clipboard.SetText(combo.SelectedText)
+                                    combo.SelectedText = String.Empty
+                                Catch
+                                    Exit Sub
+                                End Try
+                            End Try
+                        Case StringResources.GetString(1040303072)
+                            Try
+                                Dim box As TextBox = CType(GetFourthPanel.ActiveControl, TextBox)
+                                My.Computer.Clipboard.SetText(box.SelectedText)
+                                box.SelectedText = String.Empty
+                            Catch
+                                Try
+                                    Dim combo As ComboBox = CType(GetFourthPanel.ActiveControl, ComboBox)
+                                    My.Computer.Clipboard.SetText(combo.SelectedText)
+                                    combo.SelectedText = String.Empty
+                                Catch
+                                    Exit Sub
+                                End Try
+                            End Try
+                        Case StringResources.GetString(1040308532)
+                            Try
+                                Dim box As TextBox = CType(GetFifthPanel.ActiveControl, TextBox)
+                                My.Computer.Clipboard.SetText(box.SelectedText)
+                                box.SelectedText = String.Empty
+                            Catch
+                                Try
+                                    Dim combo As ComboBox = CType(GetFifthPanel.ActiveControl, ComboBox)
+                                    My.Computer.Clipboard.SetText(combo.SelectedText)
+                                    combo.SelectedText = String.Empty
+                                Catch
+                                    Exit Sub
+                                End Try
+                            End Try
+                    End Select
+                Case StringResources.GetString(1040304575)
+                    Dim activeName As String = String.Empty
+                    Try
+                        ' Reading Name throws when this panel has no focused control, which sends
+                        ' the cut to GetSSPanel66 instead.
+                        activeName = GetSSPanel42.ActiveControl.Name
+                        Try
+                            Dim box As TextBox = CType(GetSSPanel42.ActiveControl, TextBox)
+                            My.Computer.Clipboard.SetText(box.SelectedText)
+                            box.SelectedText = String.Empty
+                        Catch
+                            Try
+                                Dim combo As ComboBox = CType(GetSSPanel42.ActiveControl, ComboBox)
+                                My.Computer.Clipboard.SetText(combo.SelectedText)
+                                combo.SelectedText = String.Empty
+                            Catch
+                                Exit Sub
+                            End Try
+                        End Try
+                    Catch ex As Exception
+                        Try
+                            Dim box As TextBox = CType(GetSSPanel66.ActiveControl, TextBox)
+                            My.Computer.Clipboard.SetText(box.SelectedText)
+                            box.SelectedText = String.Empty
+                        Catch
+                            Try
+                                Dim combo As ComboBox = CType(GetSSPanel66.ActiveControl, ComboBox)
+                                My.Computer.Clipboard.SetText(combo.SelectedText)
+                                combo.SelectedText = String.Empty
+                            Catch
+                                Exit Sub
+                            End Try
+                        End Try
+                    End Try
+            End Select
+
+            ' Reached only when no branch left early, including when no case matched.
+            If My.Computer.Clipboard.ContainsText() Then
+                GetExitMenuItem.Enabled = True
+            Else
+                GetExitMenuItem.Enabled = False
+            End If
+        Catch
+
+        End Try
+    End Sub
+End Class

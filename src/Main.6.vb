@@ -1,0 +1,396 @@
+Imports Microsoft.Win32
+
+Imports TordeVio
+Partial Public Class Main
+    Inherits Form
+
+
+#Region "Form Handlers"
+
+    ''' <summary>
+    ''' Copies the selected text of the focused text or combo box on the current screen to the
+    ''' clipboard. Each branch tries TextBox first, then ComboBox, and returns quietly when neither
+    ''' works.
+    ''' </summary>
+    Private Sub CopySelection(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            ' When PreviousTab is Nothing this throws, and the outer handler returns without
+            ' copying.
+            Select Case PreviousTab.Name
+                Case StringResources.GetString(1040305607)
+                    Dim tb As TextBox
+                    Dim cb As ComboBox
+                    Try
+                        ' CType throws InvalidCastException when the focused control is not a
+                        ' TextBox, which moves on to the ComboBox attempt. A Nothing ActiveControl
+                        ' fails at SelectedText instead and takes the same path.
+                        tb = CType(GetBottomPanel().ActiveControl, TextBox)
+                        ' SetText rejects an empty string, so copying with nothing selected ends
+                        ' in the Return below and leaves the clipboard unchanged.
+                        My.Computer.Clipboard.SetText(tb.SelectedText)
+                    Catch
+                        Try
+                            cb = CType(GetBottomPanel().ActiveControl, ComboBox)
+                            My.Computer.Clipboard.SetText(cb.SelectedText)
+                        Catch
+                            ' Returning here also skips the menu refresh at the end of the method.
+                            Return
+                        End Try
+                    End Try
+                Case StringResources.GetString(1040306075)
+                    Dim tb As TextBox
+                    Dim cb As ComboBox
+                    Try
+                        tb = CType(GetRightPanel().ActiveControl, TextBox)
+                        My.Computer.Clipboard.SetText(tb.SelectedText)
+                    Catch
+                        Try
+                            cb = CType(GetRightPanel().ActiveControl, ComboBox)
+                            My.Computer.Clipboard.SetText(cb.SelectedText)
+                        Catch
+                            Return
+                        End Try
+                    End Try
+                Case StringResources.GetString(1040305809)
+                    Dim tb As TextBox
+                    Dim cb As ComboBox
+                    Try
+                        tb = CType(GetFirstPanel().ActiveControl, TextBox)
+                        My.Computer.Clipboard.SetText(tb.SelectedText)
+                    Catch
+                        Try
+                            cb = CType(GetFirstPanel().ActiveControl, ComboBox)
+                            My.Computer.Clipboard.SetText(cb.SelectedText)
+                        Catch
+                            Return
+                        End Try
+                    End Try
+                Case StringResources.GetString(1040306021)
+                    Dim tb As TextBox
+                    Dim cb As ComboBox
+                    Try
+                        tb = CType(GetLeftPanel().ActiveControl, TextBox)
+                        My.Computer.Clipboard.SetText(tb.SelectedText)
+                    Catch
+                        Try
+                            cb = CType(GetLeftPanel().ActiveControl, ComboBox)
+                            My.Computer.Clipboard.SetText(cb.SelectedText)
+                        Catch
+                            Return
+                        End Try
+                    End Try
+                Case StringResources.GetString(1040305697)
+                    ' This screen holds nested tabs, so the panel comes from ActiveTab rather than
+                    ' PreviousTab. An unmatched name copies nothing but still refreshes the menu.
+                    Select Case ActiveTab.Name
+                        Case StringResources.GetString(1040309944)
+                            Dim tb As TextBox
+                            Dim cb As ComboBox
+                            Try
+                                tb = CType(GetThirdPanel().ActiveControl, TextBox)
+                                My.Computer.Clipboard.SetText(tb.SelectedText)
+                            Catch
+                                Try
+                                    cb = CType(GetThirdPanel().ActiveControl, ComboBox)
+                                    My.Computer.Clipboard.SetText(cb.SelectedText)
+                                Catch
+                                    Return
+                                End Try
+                            End Try
+                        Case StringResources.GetString(1040303072)
+                            Dim tb As TextBox
+                            Dim cb As ComboBox
+                            Try
+                                tb = CType(GetFourthPanel().ActiveControl, TextBox)
+                                My.Computer.Clipboard.SetText(tb.SelectedText)
+                            Catch
+                                Try
+                                    cb = CType(GetFourthPanel().ActiveControl, ComboBox)
+                                    My.Computer.Clipboard.SetText(cb.SelectedText)
+                                Catch
+                                    Return
+                                End Try
+                            End Try
+                        Case StringResources.GetString(1040308532)
+                            Dim tb As TextBox
+                            Dim cb As ComboBox
+                            Try
+                                tb = CType(GetFifthPanel().ActiveControl, TextBox)
+                                My.Computer.Clipboard.SetText(tb.SelectedText)
+                            Catch
+                                Try
+                                    cb = CType(GetFifthPanel().ActiveControl, ComboBox)
+                                    My.Computer.Clipboard.SetText(cb.SelectedText)
+                                Catch
+                                    Return
+                                End Try
+                            End Try
+                    End Select
+                Case StringResources.GetString(1040304575)
+                    Dim tbName As String = String.Empty
+                    Try
+                        ' Reading Name throws when GetSSPanel42 has no active control, which sends
+                        ' the copy to GetSSPanel66 instead.
+                        tbName = GetSSPanel42().ActiveControl.Name
+                        Dim tb As TextBox
+                        Dim cb As ComboBox
+                        Try
+                            tb = CType(GetSSPanel42().ActiveControl, TextBox)
+                            My.Computer.Clipboard.SetText(tb.SelectedText)
+                        Catch
+                            Try
+                                cb = CType(GetSSPanel42().ActiveControl, ComboBox)
+                                My.Computer.Clipboard.SetText(cb.SelectedText)
+                            Catch
+                                ' The inner handlers return, so a failure inside the GetSSPanel42
+                                ' attempt never reaches the GetSSPanel66 fallback.
+                                Return
+                            End Try
+                        End Try
+                    Catch ex As Exception
+                        Dim tb As TextBox
+                        Dim cb As ComboBox
+                        Try
+                            tb = CType(GetSSPanel66().ActiveControl, TextBox)
+                            My.Computer.Clipboard.SetText(tb.SelectedText)
+                        Catch
+                            Try
+                                cb = CType(GetSSPanel66().ActiveControl, ComboBox)
+                                My.Computer.Clipboard.SetText(cb.SelectedText)
+                            Catch
+                                Return
+                            End Try
+                        End Try
+                    End Try
+            End Select
+
+            ' GetExitMenuItem's Enabled follows whether the clipboard holds text, the same rule
+            ' UpdatePasteState applies on focus.
+            If My.Computer.Clipboard.ContainsText Then
+                GetExitMenuItem().Enabled = True
+            Else
+                GetExitMenuItem().Enabled = False
+            End If
+        Catch
+            Return
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes clipboard text into the focused text or combo box on the current screen. It uses the
+    ''' same screen and panel dispatch as CopySelection, so any change there must be repeated here.
+    ''' </summary>
+    Private Sub PasteIntoSelection(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            Select Case PreviousTab.Name
+                Case StringResources.GetString(1040305607)
+                    Dim tb As TextBox
+                    Dim cb As ComboBox
+                    Try
+                        tb = CType(GetBottomPanel().ActiveControl, TextBox)
+                        ' Assigning SelectedText replaces the current selection, or inserts at the
+                        ' caret when nothing is selected.
+                        tb.SelectedText = My.Computer.Clipboard.GetText
+                    Catch
+                        Try
+                            cb = CType(GetBottomPanel().ActiveControl, ComboBox)
+                            cb.SelectedText = My.Computer.Clipboard.GetText
+                        Catch
+                            Return
+                        End Try
+                    End Try
+                Case StringResources.GetString(1040306075)
+                    Dim tb As TextBox
+                    Dim cb As ComboBox
+                    Try
+                        tb = CType(GetRightPanel().ActiveControl, TextBox)
+                        tb.SelectedText = My.Computer.Clipboard.GetText
+                    Catch
+                        Try
+                            cb = CType(GetRightPanel().ActiveControl, ComboBox)
+                            cb.SelectedText = My.Computer.Clipboard.GetText
+                        Catch
+                            Return
+                        End Try
+                    End Try
+                Case StringResources.GetString(1040305809)
+                    Dim tb As TextBox
+                    Dim cb As ComboBox
+                    Try
+                        tb = CType(GetFirstPanel().ActiveControl, TextBox)
+                        tb.SelectedText = My.Computer.Clipboard.GetText
+                    Catch
+                        Try
+                            cb = CType(GetFirstPanel().ActiveControl, ComboBox)
+                            cb.SelectedText = My.Computer.Clipboard.GetText
+                        Catch
+                            Return
+                        End Try
+                    End Try
+                Case StringResources.GetString(1040306021)
+                    Dim tb As TextBox
+                    Dim cb As ComboBox
+                    Try
+                        tb = CType(GetLeftPanel().ActiveControl, TextBox)
+                        tb.SelectedText = My.Computer.Clipboard.GetText
+                    Catch
+                        Try
+                            cb = CType(GetLeftPanel().ActiveControl, ComboBox)
+                            cb.SelectedText = My.Computer.Clipboard.GetText
+                        Catch
+                            Return
+                        End Try
+                    End Try
+                ' As in CopySelection, the nested tab decides the panel for this screen.
+                Case StringResources.GetString(1040305697)
+                    Select Case ActiveTab.Name
+                        Case StringResources.GetString(1040309944)
+                            Dim tb As TextBox
+                            Dim cb As ComboBox
+                            Try
+                                tb = CType(GetThirdPanel().ActiveControl, TextBox)
+                                tb.SelectedText = My.Computer.Clipboard.GetText
+                            Catch
+                                Try
+                                    cb = CType(GetThirdPanel().ActiveControl, ComboBox)
+                                    cb.SelectedText = My.Computer.Clipboard.GetText
+                                Catch
+                                    Return
+                                End Try
+                            End Try
+                        Case StringResources.GetString(1040303072)
+                            Dim tb As TextBox
+                            Dim cb As ComboBox
+                            Try
+                                tb = CType(GetFourthPanel().ActiveControl, TextBox)
+                                tb.SelectedText = My.Computer.Clipboard.GetText
+                            Catch
+                                Try
+                                    cb = CType(GetFourthPanel().ActiveControl, ComboBox)
+                                    cb.SelectedText = My.Computer.Clipboard.GetText
+                                Catch
+                                    Return
+                                End Try
+                            End Try
+                        Case StringResources.GetString(1040308532)
+                            Dim tb As TextBox
+                            Dim cb As ComboBox
+                            Try
+                                tb = CType(GetFifthPanel().ActiveControl, TextBox)
+                                tb.SelectedText = My.Computer.Clipboard.GetText
+                            Catch
+                                Try
+                                    cb = CType(GetFifthPanel().ActiveControl, ComboBox)
+                                    cb.SelectedText = My.Computer.Clipboard.GetText
+                                Catch
+                                    Return
+                                End Try
+                            End Try
+                    End Select
+                Case StringResources.GetString(1040304575)
+                    Dim tbName As String = String.Empty
+                    Try
+                        ' Only serves to throw when GetSSPanel42 has no active control, so the
+                        ' paste goes to GetSSPanel66.
+                        tbName = GetSSPanel42().ActiveControl.Name
+                        Dim tb As TextBox
+                        Dim cb As ComboBox
+                        Try
+                            tb = CType(GetSSPanel42().ActiveControl, TextBox)
+                            tb.SelectedText = My.Computer.Clipboard.GetText
+                        Catch
+                            Try
+                                cb = CType(GetSSPanel42().ActiveControl, ComboBox)
+                                cb.SelectedText = My.Computer.Clipboard.GetText
+                            Catch
+                                Return
+                            End Try
+                        End Try
+                    Catch ex As Exception
+                        Dim tb As TextBox
+                        Dim cb As ComboBox
+                        Try
+                            tb = CType(GetSSPanel66().ActiveControl, TextBox)
+                            tb.SelectedText = My.Computer.Clipboard.GetText
+                        Catch
+                            Try
+                                cb = CType(GetSSPanel66().ActiveControl, ComboBox)
+                                cb.SelectedText = My.Computer.Clipboard.GetText
+                            Catch
+                                Return
+                            End Try
+                        End Try
+                    End Try
+            End Select
+        Catch
+            ' There is no menu refresh here because pasting leaves the clipboard unchanged.
+            Return
+        End Try
+    End Sub
+
+    Private Sub EnableOnLinkClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        CType(GetBottomPanel(), Control).Enabled = True
+    End Sub
+
+    Private Sub DisableOnLinkExit(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        CType(GetBottomPanel(), Control).Enabled = False
+    End Sub
+#End Region
+
+
+#Region "Methods"
+    Friend Function GetCurrentSelection() As AppSettings
+        Return Criteria
+    End Function
+
+    Friend Function GetHeaderText() As String
+        Return SearchText
+    End Function
+
+    Friend Function GetFooterText() As String
+        Return SortText
+    End Function
+
+    Friend Function GetViewState() As LoginInfo
+        Return Results
+    End Function
+    Friend Sub SetCurrentSelection(ByVal value As AppSettings)
+        Criteria = value
+    End Sub
+#End Region
+
+
+    ''' <summary>
+    ''' Asks before closing whenever GetMode returns a non-empty string.
+    ''' </summary>
+    Private Sub ConfirmClose(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Any exception from the mode check or the prompt is swallowed, so the window then closes
+        ' without asking.
+        Try
+            If GetMode() <> String.Empty Then
+                Dim vClose As DialogResult = DialogResult.Cancel
+                vClose = LicenseManager.ShowXmlMessage(309, MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
+                ' Only an explicit No keeps the window open. Yes or any other result lets the
+                ' close go ahead.
+                If vClose = DialogResult.No Then
+                    e.Cancel = True : Exit Sub
+                End If
+            End If
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Keeps GetExitMenuItem in step with the clipboard, which other programs may have changed
+    ''' while this window lacked focus.
+    ''' </summary>
+    Private Sub UpdatePasteState(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+        If My.Computer.Clipboard.ContainsText Then
+            GetExitMenuItem().Enabled = True
+        Else
+            GetExitMenuItem().Enabled = False
+        End If
+    End Sub
+
+
+End Class

@@ -1,0 +1,649 @@
+#Region "Imports"
+
+Imports System.IO
+Imports System.Collections.Generic
+Imports System.Threading
+Imports System.Net
+Imports System.Data.SqlServerCe
+Imports Microsoft.Win32
+Imports TordeVio
+
+#End Region
+
+Partial Public Class Main
+    Inherits System.Windows.Forms.Form
+
+#Region "Variables"
+
+#End Region
+
+#Region "Properties"
+
+    ''' <summary>
+    ''' Register reads and writes IsSearching. Startup and OpenRegistration test it after the
+    ''' registration dialog.
+    ''' </summary>
+    Public Property Register() As Boolean
+        Get
+            Return IsSearching
+        End Get
+        Set(ByVal value As Boolean)
+            IsSearching = value
+        End Set
+    End Property
+
+    Public Sub GetUpdate()
+        Try
+            ' Application.Exit only asks the open forms to close and then returns, so the updater
+            ' process on the next line still starts.
+            Application.Exit()
+            Process.Start(Application.StartupPath & "\AutoUpdate.exe", "CALDAVIO")
+        Catch ex As Exception
+            MsgBox("Failed to initialize Auto Update." & vbNewLine & "Please contact Fabrikam support.", MsgBoxStyle.Information)
+            Application.Exit()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' TermAccept reads and writes IsExporting.
+    ''' </summary>
+    Public Property TermAccept() As Boolean
+        Get
+            Return IsExporting
+        End Get
+        Set(ByVal value As Boolean)
+            IsExporting = value
+        End Set
+    End Property
+
+#End Region
+
+#Region "Form Events"
+
+    Private Sub MainLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        ' Set up form variables & environment
+        CurrentStatusText = "AccessDatabase.sdf"
+        SearchText = "BlankDB.sdf"
+        SortText = Application.StartupPath & "\Templates"
+        GetJobSheetImage().ImageLocation = GetFooterText() & "\SSBackground.jpg"
+
+        ' Check access database
+        If File.Exists(CurrentStatusText) = False Then
+            ' A relative path resolves against the working directory, not StartupPath.
+            LicenseManager.ShowXmlMessage(115, MsgBoxStyle.Critical)
+            Application.Exit()
+            Exit Sub
+        End If
+
+        ' Check screen resolution
+        If My.Computer.Screen.Bounds.Height < 600 Or My.Computer.Screen.Bounds.Width < 800 Then
+            LicenseManager.ShowXmlMessage(329, MsgBoxStyle.Critical)
+            Application.Exit()
+            Exit Sub
+        End If
+
+        ' Set connection string
+        Connection.ConnectionString = "Data Source = " & CachedState & StringResources.GetString(1040315349) & GetHeaderText()
+
+        Dim compactData As New SSDataCompact(CStr(CachedState), SearchText)
+        StoreValue(compactData)
+
+        ' Load company details into class
+        Dim companyData As New SSDataCompact(CurrentStatusText, GetHeaderText())
+        Dim companyTable As New DataTable
+        companyData.SelectCommand = "SELECT * FROM Company"
+        companyTable = companyData.GetData(companyTable, False)
+
+        ' Each company field is read in its own Try. If the table has fewer than seven rows, only
+        ' the fields for the missing rows stay unset. Row order decides the field, and column 1
+        ' holds the value.
+        Try
+            Criteria.Owner = companyTable.Rows(0).Item(1)
+        Catch
+        End Try
+        Try
+            Criteria.Author = companyTable.Rows(1).Item(1)
+        Catch
+        End Try
+        Try
+            Criteria.Title = companyTable.Rows(2).Item(1)
+        Catch
+        End Try
+        Try
+            Criteria.SourcePath = companyTable.Rows(3).Item(1)
+        Catch
+        End Try
+        Try
+            Criteria.TargetPath = companyTable.Rows(4).Item(1)
+        Catch
+        End Try
+        Try
+            Criteria.Filter = companyTable.Rows(5).Item(1)
+        Catch
+        End Try
+        Try
+            Criteria.Notes = companyTable.Rows(6).Item(1)
+        Catch
+        End Try
+
+        Dim daysCount As Integer = 0
+        GetToolStripMenuItem78().Enabled = True
+        LicenseMenu.Enabled = True
+        Dim status As String = LicenseManager.CheckLicenseStatus()
+
+        ' If the restored company name cannot be read, the loading window keeps its default text
+        ' and image.
+        Try
+            If status = StringResources.GetString(1040315143) Then
+
+                Dim restoredData As New SSDataCompact(CStr(CachedState), GetHeaderText())
+                Dim restoredTable As New DataTable
+                restoredData.SelectCommand = "SELECT * FROM Company"
+                restoredTable = restoredData.GetData(restoredTable, False)
+                Dim companyName As String = restoredTable.Rows(0).Item("CompanyName")
+                Try
+                    ' File.Move fails if the destination already exists, so any old CALDAVIO.bak is
+                    ' deleted first. File.Delete does not throw when that file is missing.
+                    If File.Exists("CALDAVIO.sdf") = True Then
+                        File.Delete("CALDAVIO.bak")
+                        File.Move("CALDAVIO.sdf", "CALDAVIO.bak")
+                    End If
+                Catch
+                End Try
+                Dim imagePath As String = "CALDAVIO.bak"
+                LoadingWindow.LblNameStatus.Text = ("        Loading " & companyName)
+                If File.Exists(imagePath) Then
+                    LoadingWindow.PictureBox1.BackgroundImage = System.Drawing.Image.FromFile(imagePath)
+                End If
+
+            End If
+        Catch
+        End Try
+
+        ' The loading window is shown modally for every license status, before that status is
+        ' acted on below.
+        LoadingWindow.ShowDialog()
+        ' Any status not listed here closes the form. Only the first case and a successful
+        ' registration disable the license menus. The backup reminder leaves them enabled.
+        Select Case status
+            Case StringResources.GetString(1040315143)
+                GetToolStripMenuItem78().Enabled = False
+                LicenseMenu.Enabled = False
+            Case "STOP"
+                ' Exit Sub stops the rest of Load from running against a form that is closing.
+                Me.Close()
+                Exit Sub
+            Case "CORRUPT"
+                LicenseManager.ShowXmlMessage(104, MsgBoxStyle.Critical)
+                Me.Close()
+                Exit Sub
+            Case "TRIAL PERIOD EXPIRED"
+                Dim trialAnswer As DialogResult = LicenseManager.ShowXmlMessage(306, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question)
+                If trialAnswer = DialogResult.Yes Then
+                    RegWin.ShowDialog()
+                    ' Register reads IsSearching. Startup goes on only if it is True once the
+                    ' registration dialog has closed.
+                    If Register = True Then
+                        GetToolStripMenuItem78().Enabled = False
+                        LicenseMenu.Enabled = False
+                    Else
+                        LicenseManager.ShowXmlMessage(105, MsgBoxStyle.Critical)
+                        Me.Close()
+                        Exit Sub
+                    End If
+                Else
+                    LicenseManager.ShowXmlMessage(105, MsgBoxStyle.Critical)
+                    Me.Close()
+                    Exit Sub
+                End If
+            Case "BACKUP REQUIRED"
+                Dim backupDays As String = String.Empty
+                Dim lastAccessed As String = Registry.GetValue(StringResources.GetString(1040317621), "LastAccessedDate", String.Empty)
+                backupDays = Registry.GetValue(StringResources.GetString(1040317621), "BackupDaysNo", String.Empty)
+
+                ' Both registry values pass through TransformLicenseData. The first payload must
+                ' be a whole number for CInt, and the second a date for CDate. Either conversion
+                ' throws otherwise, and no Try surrounds them.
+                Dim record As LicenseManager.LicenseRecord = LicenseManager.TransformLicenseData(backupDays, StringResources.GetString(1040317528), String.Empty)
+
+                daysCount = CInt(record.Payload)
+
+                record = LicenseManager.TransformLicenseData(lastAccessed, StringResources.GetString(1040317528), String.Empty)
+                lastAccessed = record.Payload
+                Feedback.ShowMessage("Your database is (" & CStr(CDate(lastAccessed)) & StringResources.GetString(1040317911) & Environment.NewLine & "It is recommended to backup every" & Environment.NewLine & "(" & daysCount & ") days.", String.Empty)
+
+                GetToolStripMenuItem78().Enabled = True
+                LicenseMenu.Enabled = True
+            Case Else
+                Me.Close()
+                Exit Sub
+        End Select
+
+
+        ' Code to handle version update
+        Dim updateFeedback As New SSFeedback
+        Dim statusLabel As ToolStripStatusLabel
+
+        ' Any failure here is ignored and startup goes on: no network, a timeout, an HTTP error or
+        ' a non-numeric reply. The status label is cleared below in every case.
+        Try
+
+            updateFeedback.ClearStatusMessage = "Checking for updates, please wait..."
+            statusLabel = GetStatusLabel()
+            updateFeedback.ShowStatus("Checking for updates, please wait...", statusLabel)
+            StoreValue(statusLabel)
+            ' DoEvents lets the status text paint before the web request, which blocks the UI
+            ' thread for up to the 10000 ms (10 s) timeout.
+            System.Windows.Forms.Application.DoEvents()
+            Dim request As System.Net.HttpWebRequest = HttpWebRequest.Create("http://www.fabrikam.example/zsm.html")
+            request.Method = "GET"
+            request.Timeout = 10000
+
+            Dim response As System.Net.HttpWebResponse = request.GetResponse()
+            Dim responseStream As IO.Stream = response.GetResponseStream()
+            Dim reader As New IO.StreamReader(responseStream)
+            Dim latestText As String = reader.ReadToEnd()
+            reader.Close()
+            response.Close()
+            ' Major and minor are joined into text and converted to Single, so versions are
+            ' compared as single numbers and not part by part.
+            Dim currentVersion As Single = My.Application.Info.Version.Major & StringResources.GetString(1040317911) & My.Application.Info.Version.Minor
+
+            ' The page body must be a bare number that CSng can read. Any other reply throws, and
+            ' the empty Catch below then skips the update prompt. A reply of 1.10 reads as 1.1, so
+            ' it ranks below 1.9.
+            Dim latestVersion As Single = CSng(latestText)
+
+            If currentVersion < latestVersion Then
+
+                Dim updateAnswer As DialogResult = DialogResult.No
+                updateAnswer = MsgBox("Your version (" & CStr(currentVersion) & ") is out of date." & vbNewLine & "The current version is " & CStr(latestVersion) & Environment.NewLine & "Do you wish to update now?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, My.Application.Info.ProductName)
+
+                If updateAnswer = DialogResult.Yes Then
+                    GetUpdate()
+                    ' Leaves Load at once, so the login prompt and combo box setup never run while
+                    ' the updater takes over.
+                    Exit Sub
+
+                End If
+
+
+            End If
+
+        Catch
+        End Try
+
+        statusLabel = GetStatusLabel()
+        updateFeedback.ClearStatus(statusLabel)
+        StoreValue(statusLabel)
+        System.Windows.Forms.Application.DoEvents()
+
+' A failed login offers a retry that jumps back here. The number of retries has no limit.
+Wakeup:
+
+        Dim settings As AppSettings = GetCurrentSelection()
+
+        ' The login prompt only appears when the current settings' Filter matches this resource
+        ' string.
+        If settings.Filter = StringResources.GetString(1040318345) Then
+            Dim result As DialogResult = DialogResult.Cancel
+            result = RegTool.ShowDialog
+
+            If result = DialogResult.OK Then
+
+                Results.FirstName = RegTool.CompRegMonth.Text
+                Results.LastName = RegTool.CompRegYear.Text
+                SetSelectedItem(LicenseManager.LoadUserPermissions(Results.FirstName))
+
+                ' Login passes only when the loaded permissions' Role equals the second entered
+                ' field and loading reported no errors.
+                If SelectedItem.Role = Results.LastName And SelectedItem.ErrorStatus.HasErrors = False Then
+                Else
+                    LicenseManager.ShowXmlMessage(107, MsgBoxStyle.Exclamation)
+
+                    result = LicenseManager.ShowXmlMessage(307, MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
+                    If result = DialogResult.Yes Then
+                        GoTo Wakeup
+                    Else
+                        Application.Exit()
+                        Exit Sub
+                    End If
+                End If
+
+            Else
+                LicenseManager.ShowXmlMessage(107, MsgBoxStyle.Exclamation)
+
+                result = LicenseManager.ShowXmlMessage(307, MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
+                If result = DialogResult.Yes Then
+                    GoTo Wakeup
+                Else
+                    Application.Exit()
+                    Exit Sub
+                End If
+            End If
+        End If
+
+        ' Load/Setup combo boxes
+        Session.SetupComboBoxes(GetDefaultTabPage())
+        CurrentTab = GetDefaultTabPage()
+        ' Every child is cast to ComboBox. Other controls throw and are skipped by the empty
+        ' Catch, so only combo boxes get the two items. InActive is index 0 and Active is index 1.
+        For Each child As Control In GetLayoutPanel().Controls
+
+            Try
+                Dim statusCombo As ComboBox = CType(child, ComboBox)
+                With statusCombo.Items
+                    .Clear()
+                    .Add("InActive")
+                    .Add("Active")
+                End With
+            Catch ex As Exception
+            End Try
+        Next
+
+    End Sub
+
+    Private Sub OpenRegistration(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            RegWin.ShowDialog()
+        Catch ex As Exception
+            LicenseManager.ShowXmlMessage(103, MsgBoxStyle.Information)
+            ' An error log is written only when the current settings' Author matches this resource
+            ' string.
+            If GetCurrentSelection().Author = StringResources.GetString(1040318345) Then
+                LicenseManager.WriteErrorLog(GetDataCompact(), ex)
+            End If
+            Application.Exit()
+        End Try
+
+        If IsSearching = True Then
+            GetToolStripMenuItem78().Enabled = False
+            LicenseMenu.Enabled = False
+        End If
+
+    End Sub
+
+    Private Sub OpenAbout(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            AboutWindow.ShowDialog()
+        Catch ex As Exception
+            LicenseManager.ShowXmlMessage(103, MsgBoxStyle.Information)
+            If GetCurrentSelection().Author = StringResources.GetString(1040318345) Then
+                LicenseManager.WriteErrorLog(GetDataCompact(), ex)
+            End If
+            Application.Exit()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' SaveRecord3 switches on this mode text. "Login" inserts, "Log Out" edits, and any other
+    ''' value only resets the form.
+    ''' </summary>
+    Friend Function GetMode() As String
+        Return ExportPath
+    End Function
+
+    Friend Sub SetMode(ByVal value As String)
+        ExportPath = value
+    End Sub
+
+#End Region
+
+#Region "Data Navigator Events"
+
+    ''' <summary>
+    ''' Saves the form as a new or edited row. The four required boxes must be filled. The row
+    ''' update and its log entry are committed in one transaction, or both are rolled back.
+    ''' </summary>
+    Private Sub SaveRecord3(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim mode As String = GetMode()
+
+        ' Or evaluates all four boxes. Any empty one stops the save before the data is touched.
+        If GetFourthTextBox().Text = String.Empty Or _
+            GetThirdTextBox().Text = String.Empty Or _
+            GetTextBox98().Text = String.Empty Or _
+            GetFirstTextBox().Text = String.Empty Then
+
+            LicenseManager.ShowXmlMessage(328, MsgBoxStyle.Information)
+            Exit Sub
+        End If
+
+        ' Code to take action based on form view
+        Select Case mode
+
+            ' Insert Action
+            Case "Login"
+                Try
+                    Dim newRow As System.Data.DataRow
+
+                    ' Add new row
+                    newRow = DataTable.NewRow()
+                    ' Each inserted row gets a new GUID key.
+                    newRow(StringResources.GetString(1040318219)) = System.Guid.NewGuid()
+                    newRow("Id") = GetFourthTextBox().Text
+                    newRow("CompanyName") = GetThirdTextBox().Text
+                    newRow(StringResources.GetString(1040318225)) = GetSecondTextBox().Text
+                    newRow(StringResources.GetString(1040318271)) = GetFirstTextBox().Text
+                    newRow(StringResources.GetString(1040318283)) = PriceBox.Text
+
+
+                    ' Save Image
+                    GetDataCompact().SaveBLOB(newRow, "Image", GetJobSheetImage().ImageLocation)
+                    ' The image path is cleared once its contents are stored in the row, so the
+                    ' next save does not store it again.
+                    GetJobSheetImage().ImageLocation = String.Empty
+                    DataTable.Rows.Add(newRow)
+
+                    ' Check for errors before opening connections
+                    If GetDataCompact().Errors.HasErrors Then
+                        LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
+                        Exit Select
+                    End If
+                    ' Order matters. The connection is opened and the transaction begun, then
+                    ' handed to the data layer, so the log write and the Update below share one
+                    ' transaction.
+                    Connection.Open()
+                    ActiveTransaction = Connection.BeginTransaction()
+                    GetDataCompact().Transaction = ActiveTransaction
+                    GetDataCompact().SetTransaction(Connection)
+                    InTransaction = True
+                    Try
+                        ' Write any log entries
+                        SetBusy(LicenseManager.ApplyStockAdjustment(newRow, CInt(GetTextBox98().Text), CStr(GetComboBox100().SelectedValue), "ADD", ActiveTransaction, False, GetComboBox100().Text))
+
+                    Catch
+                    End Try
+
+                    ' No point updating without errors, this means update without something errorenous - Logs must always write
+                    If GetDataCompact().Errors.HasErrors Or IsBusy = False Then
+                        LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
+
+                        ' Roll back transaction
+                        Try
+                            ActiveTransaction.Rollback()
+                            Connection.Close()
+                            GetDataCompact().ReleaseTransaction()
+                        Catch
+                        End Try
+
+                        ' The flag is reset even if the rollback itself failed.
+                        InTransaction = False
+                        Exit Select
+                    End If
+                    GetDataCompact().Update(DataTable)
+                    ActiveTransaction.Commit()
+                    Connection.Close()
+                    GetDataCompact().ReleaseTransaction()
+                    InTransaction = False
+
+                    ' Cancel on error
+                Catch ex As Exception
+
+                    LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
+
+                    ' Roll back transaction
+                    Try
+                        ActiveTransaction.Rollback()
+                        Connection.Close()
+                        GetDataCompact().ReleaseTransaction()
+                    Catch
+                    End Try
+
+                    InTransaction = False
+                End Try
+
+
+                ' Edit Action
+            Case "Log Out"
+                Try
+
+                    ' Find userguid
+                    Dim rowNumbers As System.Collections.Generic.List(Of Integer) = GetDataCompact().FindSingle(DataTable, "Id", "Id", CType(GetResultsGrid().SelectedRows(0).Cells("Id").Value, String)).RowNumbers
+                    Dim editRow As System.Data.DataRow
+
+                    ' Set Row
+                    editRow = DataTable.Rows(rowNumbers(0))
+
+                    ' Set values
+                    editRow("Id") = GetFourthTextBox().Text
+                    editRow("CompanyName") = GetThirdTextBox().Text
+                    editRow(StringResources.GetString(1040318225)) = GetSecondTextBox().Text
+                    editRow(StringResources.GetString(1040318271)) = GetFirstTextBox().Text
+                    editRow(StringResources.GetString(1040318283)) = PriceBox.Text
+
+
+                    ' With no new image path, the row keeps the image it already had.
+                    If GetJobSheetImage().ImageLocation <> String.Empty Then
+                        GetDataCompact().SaveBLOB(editRow, "Image", GetJobSheetImage().ImageLocation)
+                        GetJobSheetImage().ImageLocation = String.Empty
+                    End If
+
+                    Connection.Open()
+                    ActiveTransaction = Connection.BeginTransaction()
+                    GetDataCompact().Transaction = ActiveTransaction
+                    GetDataCompact().SetTransaction(Connection)
+                    InTransaction = True
+
+                    SetBusy(LicenseManager.ApplyStockAdjustment(editRow, CInt(GetTextBox98().Text), CStr(GetComboBox100().SelectedValue), "EDIT", ActiveTransaction, False, GetComboBox100().Text))
+                    ' No point updating without errors, this means update without something errorenous - Logs must always write
+                    If GetDataCompact().Errors.HasErrors Or IsBusy = False Then
+                        LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
+
+                        ' Roll back transaction
+                        ActiveTransaction.Rollback()
+                        Connection.Close()
+                        GetDataCompact().ReleaseTransaction()
+                        InTransaction = False
+
+                        Exit Select
+                    End If
+
+                    GetDataCompact().Update(DataTable)
+                    ' Update can still report errors. In that case the log write is rolled back
+                    ' with it.
+                    If GetDataCompact().Errors.HasErrors = True And IsBusy = True Then
+
+                        LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
+
+                        ' Roll back transaction
+                        Try
+                            ActiveTransaction.Rollback()
+                            Connection.Close()
+                            GetDataCompact().ReleaseTransaction()
+                            InTransaction = False
+                        Catch
+                        End Try
+
+                        Exit Select
+                    End If
+                    ActiveTransaction.Commit()
+                    Connection.Close()
+                    GetDataCompact().ReleaseTransaction()
+                    InTransaction = False
+
+                    ' Cancel on error
+                Catch ex As Exception
+
+                    LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
+
+                    ' Roll back transaction
+                    Try
+                        ActiveTransaction.Rollback()
+                        Connection.Close()
+                        GetDataCompact().ReleaseTransaction()
+                        InTransaction = False
+                    Catch
+                    End Try
+
+                End Try
+
+        End Select
+        ' Requery dataset
+        DataTable = GetDataCompact().Requery(DataTable)
+        RecordView.Table = DataTable
+        GetFourthTextBox().Enabled = True : GetThirdTextBox().Enabled = True : GetSsPanel82().Enabled = True
+        GetBottomPanel().Enabled = False : GetResultsGrid().Enabled = True : GetComboBox100().Enabled = False
+        LicenseManager.UpdateNavigationLinks("Login")
+        SetMode(String.Empty)
+        GetJobSheetImage().Enabled = False
+    End Sub
+
+    ' Load the first page
+    Private Sub GoToFirstPage(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+
+        Dim dataCompact As SSDataCompact = GetDataCompact()
+        Dim page As DataTable = PageNavigator.FirstPage(dataCompact)
+        StoreValue(dataCompact)
+        DataTable = page
+        ' DataTable is replaced before this check. On a paging error, RecordView keeps showing the
+        ' previous table.
+        If PageNavigator.Errors.HasErrors = False Then
+            RecordView.Table = DataTable
+            LicenseManager.UpdateNavigationLinks(GetMainTabControl().SelectedTab.Name)
+        End If
+
+    End Sub
+    ' Load the next page
+    Private Sub GoToNextPage(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        Dim dataCompact As SSDataCompact = GetDataCompact()
+        Dim page As DataTable = PageNavigator.NextPage(dataCompact)
+        StoreValue(dataCompact)
+        DataTable = page
+        If PageNavigator.Errors.HasErrors = False Then
+            RecordView.Table = DataTable
+            LicenseManager.UpdateNavigationLinks(GetMainTabControl().SelectedTab.Name)
+        End If
+
+    End Sub
+    ' Load the previous page
+    Private Sub GoToPreviousPage(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        Dim dataCompact As SSDataCompact = GetDataCompact()
+        Dim page As DataTable = PageNavigator.PreviousPage(dataCompact)
+        StoreValue(dataCompact)
+        DataTable = page
+        If PageNavigator.Errors.HasErrors = False Then
+            RecordView.Table = DataTable
+            LicenseManager.UpdateNavigationLinks(GetMainTabControl().SelectedTab.Name)
+        End If
+
+    End Sub
+    ' Load the last page
+    Private Sub GoToLastPage(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        Dim dataCompact As SSDataCompact = GetDataCompact()
+        Dim page As DataTable = PageNavigator.LastPage(dataCompact)
+        StoreValue(dataCompact)
+        DataTable = page
+        If PageNavigator.Errors.HasErrors = False Then
+            RecordView.Table = DataTable
+            LicenseManager.UpdateNavigationLinks(GetMainTabControl().SelectedTab.Name)
+        End If
+
+    End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,60 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ContentsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpMenuSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HintToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents MainStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusBar As System.Windows.Forms.StatusStrip
+    Friend WithEvents ExitMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MainMenuBar As System.Windows.Forms.MenuStrip
+    Friend WithEvents EditMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReportsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MainTabControl As System.Windows.Forms.TabControl
+    Friend WithEvents ProductsTab As System.Windows.Forms.TabPage
+    Friend WithEvents UserAccessTab As System.Windows.Forms.TabPage
+    Friend WithEvents LogTab As System.Windows.Forms.TabPage
+    Friend WithEvents BranchesTab As System.Windows.Forms.TabPage
+    Friend WithEvents InfoTab As System.Windows.Forms.TabPage
+    Friend WithEvents TransactionTab As System.Windows.Forms.TabPage
+    Friend WithEvents AlertsTab As System.Windows.Forms.TabPage
+    Friend WithEvents BackupTab As System.Windows.Forms.TabPage
+    Friend WithEvents TasksPanel As TordeVio.SSPanel
+    Friend WithEvents HelpTopicLink3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents HelpTopicLink2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents HelpTopicLink4 As System.Windows.Forms.LinkLabel
+    Friend WithEvents HelpTopicLink1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents HelpTopicLink5 As System.Windows.Forms.LinkLabel
+    Friend WithEvents HeaderShapes As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents HeaderDivider3 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents HeaderDivider4 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents ChangeSettingsLink As System.Windows.Forms.LinkLabel
+    Friend WithEvents CompanyPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents ProductsGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents ExtraTab9 As System.Windows.Forms.TabPage
+    Friend WithEvents ExtraGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents ProductsPanel As TordeVio.SSPanel
+    Friend WithEvents SearchResultsList As System.Windows.Forms.ListBox
+    Friend WithEvents LogoPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel4 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel5 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel6 As System.Windows.Forms.LinkLabel
+    Friend WithEvents ShapeContainer3 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents LineShape6 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape7 As Microsoft.VisualBasic.PowerPacks.LineShape
+
+End Class

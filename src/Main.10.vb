@@ -9,7 +9,7 @@ Partial Public Class Main
 
 #Region "Ao clicar botões salvar"
 
-    Private Sub SaveRecord2(ByVal e As Object, ByVal [as] As EventArgs)
+    Private Sub SaveRecord2(ByVal e As Object, ByVal [as] As EventArgs) Handles SaveBranchButton.Click
 
         Dim mode As String = GetMode()
 
@@ -115,7 +115,7 @@ Partial Public Class Main
 
 #Region "Ao selecionar celula/coluna Área Representada"
 
-    Private Sub ShowRecordPreview(ByVal e As Object, ByVal [as] As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub ShowRecordPreview(ByVal e As Object, ByVal [as] As System.Windows.Forms.DataGridViewCellEventArgs) Handles AlertsGrid.CellDoubleClick
 
         ' This needs a selected row. There is no try here, so SelectedRows(0) throws when none is
         ' selected.
@@ -191,7 +191,7 @@ Partial Public Class Main
 
 #Region "Remover coluna conteúdo byte[] da DataGridView"
 
-    Private Sub RemoveIdColumn(ByVal e As Object, ByVal [as] As EventArgs)
+    Private Sub RemoveIdColumn(ByVal e As Object, ByVal [as] As EventArgs) Handles AlertsGrid.DataBindingComplete
         Try
             ' Columns.Remove throws when the column is absent. The catch turns later calls, made
             ' after the column is gone, into no-ops.
@@ -205,7 +205,7 @@ Partial Public Class Main
 
 
 #Region "Cancela operação edição linha"
-    Private Sub EnableRecordEditing(ByVal e As Object, ByVal [as] As EventArgs)
+    Private Sub EnableRecordEditing(ByVal e As Object, ByVal [as] As EventArgs) Handles CancelAlertButton.Click
 
         GetSSPanel28().Enabled = False
         GetDataGridView38().Enabled = True
@@ -216,7 +216,7 @@ Partial Public Class Main
 #End Region
 
 #Region "Botão salvar edição"
-    Private Sub UpdateRecord(ByVal e As Object, ByVal [as] As EventArgs)
+    Private Sub UpdateRecord(ByVal e As Object, ByVal [as] As EventArgs) Handles SaveAlertButton.Click
 
         Dim dataCompact As New TordeVio.SSDataCompact(CType(CachedState(), String), GetHeaderText())
         Dim settingsTable As New DataTable()
@@ -251,7 +251,7 @@ Partial Public Class Main
 #End Region
 
 #Region "Botão cancelar novo registro"
-    Private Sub CancelAdd(ByVal e As Object, ByVal [as] As EventArgs)
+    Private Sub CancelAdd(ByVal e As Object, ByVal [as] As EventArgs) Handles CancelInfoButton.Click
 
         GetLeftPanel().Enabled = False
         GetLinkLabel96().Enabled = True
@@ -263,7 +263,7 @@ Partial Public Class Main
 #End Region
 
 #Region "Botão salvar novo registro"
-    Private Sub SaveFirstRow(ByVal e As Object, ByVal [as] As EventArgs)
+    Private Sub SaveFirstRow(ByVal e As Object, ByVal [as] As EventArgs) Handles SaveInfoButton.Click
 
         Dim targetTable As DataTable
 
@@ -316,7 +316,7 @@ Partial Public Class Main
 
 #Region "Menu Ações Sistema"
 #Region "Seleção menus"
-    Private Sub LoadSelectedRecord(ByVal e As Object, ByVal [as] As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub LoadSelectedRecord(ByVal e As Object, ByVal [as] As System.Windows.Forms.DataGridViewCellEventArgs) Handles TransactionGrid.CellDoubleClick
 
         Try
 
@@ -498,7 +498,7 @@ Partial Public Class Main
     ''' This fills the same tabs as LoadSelectedRecord. It does no permission checks and no mode
     ''' change, then loads the record's picture.
     ''' </summary>
-    Private Sub LoadRecordImage(ByVal e As Object, ByVal [as] As EventArgs)
+    Private Sub LoadRecordImage(ByVal e As Object, ByVal [as] As EventArgs) Handles TransactionGrid.SelectionChanged
 
         Try
 

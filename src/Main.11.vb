@@ -7,7 +7,7 @@ Partial Public Class Main
     Inherits Form
 
 #Region " Procedures "
-    Private Sub OnActionButtonClick(ByVal e As Object, ByVal args As EventArgs)
+    Private Sub OnActionButtonClick(ByVal e As Object, ByVal args As EventArgs) Handles SavePurchaseButton.Click, SaveSaleButton.Click, SaveTranButton.Click
         Dim TheButton As Button = CType(e, Button)
 
         If GetCurrentSelection().Filter = StringResources.GetString(1040318345) Then
@@ -69,7 +69,7 @@ Partial Public Class Main
                             GetMainAdapter().SetTransaction(Connection)
                             InTransaction = True
                             GetMainAdapter().Update(DataTable)
-                            If GetMainAdapter().Errors.HasErrors Then LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation) : Exit Select
+                            If GetMainAdapter().Errors.HasErrors Then Throw New DataException()
 
                             Try
                                 SetBusy(LicenseManager.ApplyStockAdjustment(NewRwTran, CInt(GetEleventhTextBox().Text), CStr(rows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, GetFirstComboBox().Text))
@@ -260,7 +260,7 @@ Partial Public Class Main
                             GetMainAdapter().SetTransaction(Connection)
                             InTransaction = True
                             GetMainAdapter().Update(DataTable)
-                            If GetMainAdapter().Errors.HasErrors Then LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation) : Exit Select
+                            If GetMainAdapter().Errors.HasErrors Then Throw New DataException()
 
                             Try
                                 SetBusy(LicenseManager.ApplyStockAdjustment(NewRwTransaction, CInt(GetThirteenthTextBox().Text), CStr(ItemValRows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
@@ -354,7 +354,7 @@ Partial Public Class Main
                                 End Try
 
                                 If LastItemNumber <> .Item(StringResources.GetString(1040316946)) Or OldTransType <> .Item(StringResources.GetString(1040317218)) Then
-                                    SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetThirteenthTextBox().Text - SumToReduce), CStr(ItemValRows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
+                                    SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetThirteenthTextBox().Text), CStr(ItemValRows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
 
                                     If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
                                         LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
@@ -365,7 +365,7 @@ Partial Public Class Main
                                         Exit Select
                                     End If
                                     If OldTransType = .Item(StringResources.GetString(1040317218)) Then
-                                        SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetThirteenthTextBox().Text), LastItemNumber, StringResources.GetString(1040317261), ActiveTransaction, True, GetThirdComboBox().Text))
+                                        SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetThirteenthTextBox().Text - SumToReduce), LastItemNumber, StringResources.GetString(1040317261), ActiveTransaction, True, String.Empty))
                                         If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
                                             LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                             ActiveTransaction.Rollback()
@@ -589,7 +589,7 @@ Partial Public Class Main
                                         End If
                                         If OldTransType = .Item(StringResources.GetString(1040317218)) Then
                                             Try
-                                                SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetTextBox20().Text - SumToReduce), OldItem, StringResources.GetString(1040317261), ActiveTransaction, True, GetComboBox24().Text))
+                                                SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetTextBox20().Text - SumToReduce), OldItem, StringResources.GetString(1040317261), ActiveTransaction, True, String.Empty))
                                             Catch
                                             End Try
                                             If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then

@@ -29,7 +29,7 @@ Partial Public Class Main
         Friend Height As Int32
     End Structure
 
-    Private Sub CompactDatabase(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CompactDatabase(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         Dim newFile As IO.FileInfo
         Dim oldFile As IO.FileInfo
         Dim engine As SqlServerCe.SqlCeEngine
@@ -37,9 +37,10 @@ Partial Public Class Main
             Feedback.ShowStatus(StringResources.GetString(1040312080), GetStatusLabel)
             ' Lets the status label repaint before the compaction blocks the UI thread.
             Windows.Forms.Application.DoEvents()
-            engine = New SqlServerCe.SqlCeEngine(ConnectionStringBuilder.ConnectionString)
+            engine = New SqlServerCe.SqlCeEngine(Connection.ConnectionString)
             oldFile = New IO.FileInfo(CStr(CachedState()))
-            engine.Compact(ConnectionStringBuilder.ConnectionString)
+            oldFile.Refresh()
+            engine.Compact(Connection.ConnectionString)
             engine.Shrink()
             engine.Dispose()
             ' A new FileInfo is created after compaction so the size is read from the file as it
@@ -62,7 +63,7 @@ Partial Public Class Main
     Private Sub DoNothing(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub ValidateTextLength(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub ValidateTextLength(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ProductIdTextBox.Validating, ProductNameTextBox.Validating, DescriptionTextBox.Validating, ReorderTextBox.Validating, PriceBox.Validating, UnitTextBox.Validating, UserNameTextBox.Validating, FullNameTextBox.Validating, PasswordTextBox.Validating, Password2TextBox.Validating, IdBranchTextBox.Validating, NameBranchTextBox.Validating, LocationBranchTextBox.Validating, NameInfoTextBox.Validating, TelephoneInfoTextBox.Validating, AddressInfoTextBox.Validating, FaxInfoTextBox.Validating, EmailTextBox.Validating, IdPurchaseTextBox.Validating, DescPurchaseTextBox.Validating, UnitsPurchaseTextBox.Validating, IdSaleTextBox.Validating, DescSaleTextBox.Validating, UnitsSaleTextBox.Validating, SalePriceBox.Validating, IdTranTextBox.Validating, DescTranTextBox.Validating, UnitsTranTextBox.Validating
         Try
             Dim box As TextBox
             box = CType(sender, System.Windows.Forms.TextBox)
@@ -77,7 +78,7 @@ Partial Public Class Main
     End Sub
 
 
-    Private Sub OpenHelpLink(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenHelpLink(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContentsMenuItem.Click
         Try
             System.Diagnostics.Process.Start(StringResources.GetString(1040310485))
         Catch ex As Exception
@@ -85,7 +86,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub ImportDatabaseFile(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ImportDatabaseFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExtraMenu.Click
         Try
             Dim dialog As New OpenFileDialog
             Dim result As System.Windows.Forms.DialogResult

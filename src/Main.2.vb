@@ -17,7 +17,7 @@ Partial Public Class Main
         ActiveTab = GetFirstTabPage()
         Connection = New SqlCeConnection()
         Session = New TabHelper
-        ImportDataComp = New SSDataCompact(CStr(CachedState()), GetHeaderText())
+        DataStore = New SSDataCompact(CStr(CachedState()), GetHeaderText())
         ResultLimits = New SSResultLimitValues
         Feedback = New SSFeedback
         RecordView = New DataView

@@ -49,7 +49,7 @@ Partial Public Class Main
         CurrentTag = value
     End Sub
 
-    Private Sub CloseForm(sender As System.Object, e As System.EventArgs)
+    Private Sub CloseForm(sender As System.Object, e As System.EventArgs) Handles ExitMenuItem.Click
         Me.Close()
     End Sub
 
@@ -71,7 +71,7 @@ Partial Public Class Main
     ''' page in PreviousTab, then sets GetExitMenuItem from the clipboard contents. Any failure is
     ''' swallowed.
     ''' </summary>
-    Private Sub CopySelectedText(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CopySelectedText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutMenuItem.Click
         ' The outer Try also covers a PreviousTab of Nothing, in which case the handler does
         ' nothing at all.
         Try

@@ -12,7 +12,7 @@ Partial Public Class Main
     ''' clipboard. Each branch tries TextBox first, then ComboBox, and returns quietly when neither
     ''' works.
     ''' </summary>
-    Private Sub CopySelection(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CopySelection(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyMenuItem.Click
         Try
             ' When PreviousTab is Nothing this throws, and the outer handler returns without
             ' copying.
@@ -180,7 +180,7 @@ Partial Public Class Main
     ''' Writes clipboard text into the focused text or combo box on the current screen. It uses the
     ''' same screen and panel dispatch as CopySelection, so any change there must be repeated here.
     ''' </summary>
-    Private Sub PasteIntoSelection(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PasteIntoSelection(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteMenuItem.Click
         Try
             Select Case PreviousTab.Name
                 Case StringResources.GetString(1040305607)

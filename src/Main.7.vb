@@ -92,7 +92,7 @@ Partial Public Class Main
         ' Load company details into class
         Dim companyData As New SSDataCompact(CurrentStatusText, GetHeaderText())
         Dim companyTable As New DataTable
-        companyData.SelectCommand = "SELECT * FROM Company"
+        companyData.SelectCommand = "SELECT * FROM Settings"
         companyTable = companyData.GetData(companyTable, False)
 
         ' Each company field is read in its own Try. If the table has fewer than seven rows, only
@@ -181,7 +181,7 @@ Partial Public Class Main
             Case "TRIAL PERIOD EXPIRED"
                 Dim trialAnswer As DialogResult = LicenseManager.ShowXmlMessage(306, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question)
                 If trialAnswer = DialogResult.Yes Then
-                    RegWin.ShowDialog()
+                    Registration_Manager.ShowDialog()
                     ' Register reads IsSearching. Startup goes on only if it is True once the
                     ' registration dialog has closed.
                     If Register = True Then
@@ -344,9 +344,9 @@ Wakeup:
 
     End Sub
 
-    Private Sub OpenRegistration(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenRegistration(ByVal sender As Object, ByVal e As System.EventArgs) Handles RegisterMenuItem.Click
         Try
-            RegWin.ShowDialog()
+            Registration_Manager.ShowDialog()
         Catch ex As Exception
             LicenseManager.ShowXmlMessage(103, MsgBoxStyle.Information)
             ' An error log is written only when the current settings' Author matches this resource
@@ -364,9 +364,9 @@ Wakeup:
 
     End Sub
 
-    Private Sub OpenAbout(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenAbout(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutMenuItem.Click
         Try
-            AboutWindow.ShowDialog()
+            CALDAVIOAbout.ShowDialog()
         Catch ex As Exception
             LicenseManager.ShowXmlMessage(103, MsgBoxStyle.Information)
             If GetCurrentSelection().Author = StringResources.GetString(1040318345) Then
@@ -377,8 +377,8 @@ Wakeup:
     End Sub
 
     ''' <summary>
-    ''' SaveRecord3 switches on this mode text. "Login" inserts, "Log Out" edits, and any other
-    ''' value only resets the form.
+    ''' SaveRecord3 switches on this mode text. The insert mode inserts, the edit mode edits, and
+    ''' any other value only resets the form.
     ''' </summary>
     Friend Function GetMode() As String
         Return ExportPath
@@ -396,7 +396,7 @@ Wakeup:
     ''' Saves the form as a new or edited row. The four required boxes must be filled. The row
     ''' update and its log entry are committed in one transaction, or both are rolled back.
     ''' </summary>
-    Private Sub SaveRecord3(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SaveRecord3(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
         Dim mode As String = GetMode()
 
         ' Or evaluates all four boxes. Any empty one stops the save before the data is touched.
@@ -413,7 +413,7 @@ Wakeup:
         Select Case mode
 
             ' Insert Action
-            Case "Login"
+            Case StringResources.GetString(1040303391)
                 Try
                     Dim newRow As System.Data.DataRow
 
@@ -421,15 +421,15 @@ Wakeup:
                     newRow = DataTable.NewRow()
                     ' Each inserted row gets a new GUID key.
                     newRow(StringResources.GetString(1040318219)) = System.Guid.NewGuid()
-                    newRow("Id") = GetFourthTextBox().Text
-                    newRow("CompanyName") = GetThirdTextBox().Text
+                    newRow(StringResources.GetString(1040318208)) = GetFourthTextBox().Text
+                    newRow(StringResources.GetString(1040315198)) = GetThirdTextBox().Text
                     newRow(StringResources.GetString(1040318225)) = GetSecondTextBox().Text
                     newRow(StringResources.GetString(1040318271)) = GetFirstTextBox().Text
                     newRow(StringResources.GetString(1040318283)) = PriceBox.Text
 
 
                     ' Save Image
-                    GetDataCompact().SaveBLOB(newRow, "Image", GetJobSheetImage().ImageLocation)
+                    GetDataCompact().SaveBLOB(newRow, StringResources.GetString(1040318303), GetJobSheetImage().ImageLocation)
                     ' The image path is cleared once its contents are stored in the row, so the
                     ' next save does not store it again.
                     GetJobSheetImage().ImageLocation = String.Empty
@@ -495,19 +495,19 @@ Wakeup:
 
 
                 ' Edit Action
-            Case "Log Out"
+            Case StringResources.GetString(1040303396)
                 Try
 
                     ' Find userguid
-                    Dim rowNumbers As System.Collections.Generic.List(Of Integer) = GetDataCompact().FindSingle(DataTable, "Id", "Id", CType(GetResultsGrid().SelectedRows(0).Cells("Id").Value, String)).RowNumbers
+                    Dim rowNumbers As System.Collections.Generic.List(Of Integer) = GetDataCompact().FindSingle(DataTable, StringResources.GetString(1040318208), StringResources.GetString(1040318208), CType(GetResultsGrid().SelectedRows(0).Cells(StringResources.GetString(1040318208)).Value, String)).RowNumbers
                     Dim editRow As System.Data.DataRow
 
                     ' Set Row
                     editRow = DataTable.Rows(rowNumbers(0))
 
                     ' Set values
-                    editRow("Id") = GetFourthTextBox().Text
-                    editRow("CompanyName") = GetThirdTextBox().Text
+                    editRow(StringResources.GetString(1040318208)) = GetFourthTextBox().Text
+                    editRow(StringResources.GetString(1040315198)) = GetThirdTextBox().Text
                     editRow(StringResources.GetString(1040318225)) = GetSecondTextBox().Text
                     editRow(StringResources.GetString(1040318271)) = GetFirstTextBox().Text
                     editRow(StringResources.GetString(1040318283)) = PriceBox.Text
@@ -515,7 +515,7 @@ Wakeup:
 
                     ' With no new image path, the row keeps the image it already had.
                     If GetJobSheetImage().ImageLocation <> String.Empty Then
-                        GetDataCompact().SaveBLOB(editRow, "Image", GetJobSheetImage().ImageLocation)
+                        GetDataCompact().SaveBLOB(editRow, StringResources.GetString(1040318303), GetJobSheetImage().ImageLocation)
                         GetJobSheetImage().ImageLocation = String.Empty
                     End If
 
@@ -584,13 +584,13 @@ Wakeup:
         RecordView.Table = DataTable
         GetFourthTextBox().Enabled = True : GetThirdTextBox().Enabled = True : GetSsPanel82().Enabled = True
         GetBottomPanel().Enabled = False : GetResultsGrid().Enabled = True : GetComboBox100().Enabled = False
-        LicenseManager.UpdateNavigationLinks("Login")
+        LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040305607))
         SetMode(String.Empty)
         GetJobSheetImage().Enabled = False
     End Sub
 
     ' Load the first page
-    Private Sub GoToFirstPage(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub GoToFirstPage(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles FirstLink.LinkClicked
 
         Dim dataCompact As SSDataCompact = GetDataCompact()
         Dim page As DataTable = PageNavigator.FirstPage(dataCompact)
@@ -605,7 +605,7 @@ Wakeup:
 
     End Sub
     ' Load the next page
-    Private Sub GoToNextPage(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GoToNextPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles NextLink.LinkClicked
 
         Dim dataCompact As SSDataCompact = GetDataCompact()
         Dim page As DataTable = PageNavigator.NextPage(dataCompact)
@@ -618,7 +618,7 @@ Wakeup:
 
     End Sub
     ' Load the previous page
-    Private Sub GoToPreviousPage(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GoToPreviousPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles PreviousLink.LinkClicked
 
         Dim dataCompact As SSDataCompact = GetDataCompact()
         Dim page As DataTable = PageNavigator.PreviousPage(dataCompact)
@@ -631,7 +631,7 @@ Wakeup:
 
     End Sub
     ' Load the last page
-    Private Sub GoToLastPage(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GoToLastPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles LastLink.LinkClicked
 
         Dim dataCompact As SSDataCompact = GetDataCompact()
         Dim page As DataTable = PageNavigator.LastPage(dataCompact)

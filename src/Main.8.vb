@@ -11,7 +11,7 @@ Partial Public Class Main
     '-----------------------------------------------------------------------------------------'
     ' DataGridView events
     '-----------------------------------------------------------------------------------------'
-    Private Sub ShowSelectedRecord(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+    Private Sub ShowSelectedRecord(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles ProductsGrid.CellDoubleClick
         Try
             Dim settings As AppSettings = GetCurrentSelection()
             ' The permission check runs before any control is changed, so a refusal leaves the
@@ -119,7 +119,7 @@ Partial Public Class Main
     ''' Enables the text boxes again that ShowSelectedRecord may have disabled, then returns to the
     ''' browsing state.
     ''' </summary>
-    Private Sub CancelEdit(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CancelEdit(ByVal sender As Object, ByVal e As EventArgs) Handles CancelButton.Click
         GetFourthTextBox().Enabled = True : GetThirdTextBox().Enabled = True
 
         CType(GetBottomPanel(), Control).Enabled = False
@@ -135,7 +135,7 @@ Partial Public Class Main
     ''' Logs each row as the adapter is about to write it, but only when the current selection's
     ''' Title matches.
     ''' </summary>
-    Private Sub HandleRowUpdating(ByVal sender As Object, ByVal e As SqlCeRowUpdatingEventArgs)
+    Private Sub HandleRowUpdating(ByVal sender As Object, ByVal e As SqlCeRowUpdatingEventArgs) Handles DataStore.BeforeUpdate
         If GetCurrentSelection().Title = StringResources.GetString(1040318345) Then
             Dim logTable As New DataTable, dataCompact As New SSDataCompact(CStr(CachedState()), GetHeaderText())
             Dim limits As New SSResultLimitValues
@@ -194,7 +194,7 @@ Partial Public Class Main
             End If
         End If
     End Sub
-    Private Sub RefreshDetails(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RefreshDetails(ByVal sender As Object, ByVal e As EventArgs) Handles ProductsGrid.SelectionChanged
         Try
             ' Remove throws when a column is absent, and the empty catch ignores it. If the first
             ' Remove throws, the second is skipped.
@@ -232,7 +232,7 @@ Partial Public Class Main
 
         End Try
     End Sub
-    Private Sub BrowseImage(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BrowseImage(ByVal sender As Object, ByVal e As EventArgs) Handles LogoPictureBox.Click
         Dim openDialog As New OpenFileDialog : Dim result As DialogResult
         With openDialog
             .Filter = StringResources.GetString(1040316503) : .Title = StringResources.GetString(1040316830)
@@ -244,7 +244,7 @@ Partial Public Class Main
         ' database here.
         If result = DialogResult.OK Then GetItemPicture().ImageLocation = openDialog.FileName
     End Sub
-    Private Sub LoadLookupText(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub LoadLookupText(ByVal sender As Object, ByVal e As EventArgs) Handles BranchComboBox.SelectedIndexChanged
         Dim dataCompact As New SSDataCompact(CStr(CachedState()), GetHeaderText())
         Dim priceTable As New DataTable
         Try
@@ -260,12 +260,12 @@ Partial Public Class Main
         dataCompact = Nothing : priceTable.Dispose()
     End Sub
 
-    Private Sub BeginEdit(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BeginEdit(ByVal sender As Object, ByVal e As EventArgs) Handles CancelUserAccessButton.Click
         CType(GetRightPanel(), Control).Enabled = False : GetDataGridView80().Enabled = True : CType(GetSsPanel82(), Control).Enabled = True
         SetMode(String.Empty)
         LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040306075))
     End Sub
-    Private Sub SaveRecord(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveRecord(ByVal sender As Object, ByVal e As EventArgs) Handles SaveUserAccessButton.Click
         Dim rowNumbers As List(Of Integer), record As DataRow
 
         Try
@@ -286,7 +286,7 @@ Partial Public Class Main
                     If GetPriceTextBox().Text = StringResources.GetString(1040316879) Then : record(StringResources.GetString(1040316879)) = StringResources.GetString(1040318363) : Else : record(StringResources.GetString(1040316879)) = StringResources.GetString(1040318382) : End If
                     record(StringResources.GetString(1040316867)) = GetQuantityTextBox().Text
 
-                    record(StringResources.GetString(1040303165)) = GetDescriptionTextBox().Text : record(StringResources.GetString(1040303199)) = GetTypeCombo().Text : record(StringResources.GetString(1040303205)) = GetStatusCombo().Text : record(StringResources.GetString(1040303495)) = GetRegionCombo().Text
+                    record(StringResources.GetString(1040303165)) = GetCategoryField().Text : record(StringResources.GetString(1040303199)) = GetTypeCombo().Text : record(StringResources.GetString(1040303205)) = GetStatusCombo().Text : record(StringResources.GetString(1040303495)) = GetRegionCombo().Text
                     record(StringResources.GetString(1040303530)) = GetCurrencyCombo().Text : record(StringResources.GetString(1040316883)) = GetUnitCombo().Text : record(StringResources.GetString(1040316901)) = GetSourceCombo().Text
                     record(StringResources.GetString(1040316916)) = GetTargetCombo().Text : record(StringResources.GetString(1040316678)) = GetPeriodCombo().Text : record(StringResources.GetString(1040316701)) = GetYearCombo().Text
                     record(StringResources.GetString(1040316479)) = GetReferenceTextBox().Text
@@ -305,7 +305,7 @@ Partial Public Class Main
                         rowNumbers = GetDataCompact().FindSingle(DataTable, StringResources.GetString(1040316860), StringResources.GetString(1040316860), GetDataGridView80().SelectedRows(0).Cells(StringResources.GetString(1040316860)).Value).RowNumbers
                         record = DataTable.Rows(rowNumbers(0))
                         record(StringResources.GetString(1040316860)) = GetPriceTextBox().Text
-                        record(StringResources.GetString(1040303165)) = GetDescriptionTextBox().Text : record(StringResources.GetString(1040303199)) = GetTypeCombo().Text
+                        record(StringResources.GetString(1040303165)) = GetCategoryField().Text : record(StringResources.GetString(1040303199)) = GetTypeCombo().Text
                         record(StringResources.GetString(1040303205)) = GetStatusCombo().Text : record(StringResources.GetString(1040303495)) = GetRegionCombo().Text : record(StringResources.GetString(1040303530)) = GetCurrencyCombo().Text
                         record(StringResources.GetString(1040316883)) = GetUnitCombo().Text : record(StringResources.GetString(1040316901)) = GetSourceCombo().Text : record(StringResources.GetString(1040316916)) = GetTargetCombo().Text
                         record(StringResources.GetString(1040316678)) = GetPeriodCombo().Text : record(StringResources.GetString(1040316701)) = GetYearCombo().Text

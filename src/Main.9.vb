@@ -1,10 +1,10 @@
 Imports System.Data.SqlServerCe
-Imports SegSolutions
+Imports TordeVio
 
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
-    Private Sub EditSelectedRecord(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub EditSelectedRecord(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles UsersGrid.CellDoubleClick
         Dim selectedRow As DataGridViewRow
         Dim rowNumbers As List(Of Integer)
         Dim recordRow As DataRow
@@ -137,7 +137,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub LoadRecordFields(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub LoadRecordFields(ByVal sender As Object, ByVal e As EventArgs) Handles UsersGrid.SelectionChanged
         Dim selectedRow As DataGridViewRow
 
         ' Columns.Remove by name throws when the column is already gone; swallowing it lets this
@@ -179,13 +179,13 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub RestartApp(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RestartApp(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem2.Click
         ' Application.Restart closes this instance and starts a new one, so unsaved edits are
         ' lost.
         Application.Restart()
     End Sub
 
-    Private Sub ResetPanels(ByVal sender As Object, ByVal e As TabControlCancelEventArgs)
+    Private Sub ResetPanels(ByVal sender As Object, ByVal e As TabControlCancelEventArgs) Handles MainTabControl.Deselecting
         ' Switching tabs is refused while an edit is in progress, because the edit state belongs
         ' to the current tab.
         If GetMode() <> String.Empty Then
@@ -203,9 +203,9 @@ Partial Public Class Main
         GetDataGridView38().DataSource = Nothing
     End Sub
 
-    Private Sub OnTabChanged(ByVal sender As Object, ByVal e As TabControlCancelEventArgs)
+    Private Sub OnTabChanged(ByVal sender As Object, ByVal e As TabControlCancelEventArgs) Handles MainTabControl.Selecting
         Session.ApplyStyle(e.TabPage)
-        CurrentTab(e.TabPage)
+        CurrentTab = e.TabPage
 
         If e.TabPage.Name = StringResources.GetString(1040306021) Then
             ' On this one tab the button's state is the opposite of the menu item's.
@@ -217,7 +217,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub ShowRelatedRecords(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+    Private Sub ShowRelatedRecords(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles LogGrid.CellDoubleClick
         ' Column 3 only shows a cell value in a message box; any other column looks up linked
         ' records.
         If e.ColumnIndex <> 3 Then
@@ -285,7 +285,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub RemoveHiddenColumn(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub RemoveHiddenColumn(ByVal sender As Object, ByVal e As EventArgs) Handles LogGrid.DataBindingComplete
         Try
             ' Rows(0) throws on an empty DataTable, so the column is removed only once data has
             ' loaded.
@@ -295,7 +295,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub BeginEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+    Private Sub BeginEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles BranchesGrid.CellDoubleClick
         Try
             Dim selectedRow As DataGridViewRow
             Dim isUniqueFirst, isUniqueSecond As Boolean
@@ -363,7 +363,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub PopulateDetails(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PopulateDetails(ByVal sender As Object, ByVal e As EventArgs) Handles BranchesGrid.SelectionChanged
         Try
             ' Throws once the column is already removed; ignored so later selections still fill
             ' the panel.
@@ -387,7 +387,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub CancelEdit2(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CancelEdit2(ByVal sender As Object, ByVal e As EventArgs) Handles CancelBranchButton.Click
         ' These text boxes are re-enabled because BeginEdit may have disabled them; clearing the
         ' mode lets tabs be switched again.
         GetSeventhTextBox().Enabled = True

@@ -216,13 +216,13 @@ Partial Public NotInheritable Class MainDataSet
         
         Private _priceColumn As Global.System.Data.DataColumn
         
-        Private _productsRowChanging As ProductsRowDeletedHandler
+        Private _productsRowChanging As LogRowDeletedHandler
         
-        Private _productsRowChanged As ProductsRowDeletedHandler
+        Private _productsRowChanged As LogRowDeletedHandler
         
-        Private _productsRowDeleting As ProductsRowDeletedHandler
+        Private _productsRowDeleting As LogRowDeletedHandler
         
-        Private _productsRowDeleted As ProductsRowDeletedHandler
+        Private _productsRowDeleted As LogRowDeletedHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub New()
@@ -294,50 +294,50 @@ Partial Public NotInheritable Class MainDataSet
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddProductsRowChanging(ByVal e As ProductsRowDeletedHandler)
-            Me._productsRowChanging = CType(Global.System.Delegate.Combine(Me._productsRowChanging, e),ProductsRowDeletedHandler)
+        Public Sub AddProductsRowChanging(ByVal e As LogRowDeletedHandler)
+            Me._productsRowChanging = CType(Global.System.Delegate.Combine(Me._productsRowChanging, e),LogRowDeletedHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveProductsRowChanging(ByVal e As ProductsRowDeletedHandler)
-            Me._productsRowChanging = CType(Global.System.Delegate.Remove(Me._productsRowChanging, e),ProductsRowDeletedHandler)
+        Public Sub RemoveProductsRowChanging(ByVal e As LogRowDeletedHandler)
+            Me._productsRowChanging = CType(Global.System.Delegate.Remove(Me._productsRowChanging, e),LogRowDeletedHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddProductsRowChanged(ByVal e As ProductsRowDeletedHandler)
-            Me._productsRowChanged = CType(Global.System.Delegate.Combine(Me._productsRowChanged, e),ProductsRowDeletedHandler)
+        Public Sub AddProductsRowChanged(ByVal e As LogRowDeletedHandler)
+            Me._productsRowChanged = CType(Global.System.Delegate.Combine(Me._productsRowChanged, e),LogRowDeletedHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveProductsRowChanged(ByVal e As ProductsRowDeletedHandler)
-            Me._productsRowChanged = CType(Global.System.Delegate.Remove(Me._productsRowChanged, e),ProductsRowDeletedHandler)
+        Public Sub RemoveProductsRowChanged(ByVal e As LogRowDeletedHandler)
+            Me._productsRowChanged = CType(Global.System.Delegate.Remove(Me._productsRowChanged, e),LogRowDeletedHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddProductsRowDeleting(ByVal e As ProductsRowDeletedHandler)
-            Me._productsRowDeleting = CType(Global.System.Delegate.Combine(Me._productsRowDeleting, e),ProductsRowDeletedHandler)
+        Public Sub AddProductsRowDeleting(ByVal e As LogRowDeletedHandler)
+            Me._productsRowDeleting = CType(Global.System.Delegate.Combine(Me._productsRowDeleting, e),LogRowDeletedHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveProductsRowDeleting(ByVal e As ProductsRowDeletedHandler)
-            Me._productsRowDeleting = CType(Global.System.Delegate.Remove(Me._productsRowDeleting, e),ProductsRowDeletedHandler)
+        Public Sub RemoveProductsRowDeleting(ByVal e As LogRowDeletedHandler)
+            Me._productsRowDeleting = CType(Global.System.Delegate.Remove(Me._productsRowDeleting, e),LogRowDeletedHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddProductsRowDeleted(ByVal e As ProductsRowDeletedHandler)
-            Me._productsRowDeleted = CType(Global.System.Delegate.Combine(Me._productsRowDeleted, e),ProductsRowDeletedHandler)
+        Public Sub AddProductsRowDeleted(ByVal e As LogRowDeletedHandler)
+            Me._productsRowDeleted = CType(Global.System.Delegate.Combine(Me._productsRowDeleted, e),LogRowDeletedHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveProductsRowDeleted(ByVal e As ProductsRowDeletedHandler)
-            Me._productsRowDeleted = CType(Global.System.Delegate.Remove(Me._productsRowDeleted, e),ProductsRowDeletedHandler)
+        Public Sub RemoveProductsRowDeleted(ByVal e As LogRowDeletedHandler)
+            Me._productsRowDeleted = CType(Global.System.Delegate.Remove(Me._productsRowDeleted, e),LogRowDeletedHandler)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _

@@ -26,6 +26,10 @@ Partial Public NotInheritable Class DataTableAdapter
         Me.SetClearBeforeFill(True)
     End Sub
 
+    Public Sub SetClearBeforeFill(ByVal value As Boolean)
+        Me._clearBeforeFill = value
+    End Sub
+
 End Class
 
 '''<summary>
@@ -56,6 +60,10 @@ Partial Public NotInheritable Class LookupTableAdapter
         Me.SetClearBeforeFill(True)
     End Sub
 
+    Public Sub SetClearBeforeFill(ByVal value As Boolean)
+        Me._clearBeforeFill = value
+    End Sub
+
 End Class
 
 '''<summary>
@@ -84,6 +92,10 @@ Partial Public NotInheritable Class SearchTableAdapter
     Public Sub New()
         MyBase.New
         Me.SetClearBeforeFill(True)
+    End Sub
+
+    Public Sub SetClearBeforeFill(ByVal value As Boolean)
+        Me._clearBeforeFill = value
     End Sub
 
 End Class

@@ -1,10 +1,10 @@
 Public Class MultiSale
     'Sale Variables
-    Private WithEvents MultiData As New TordeVio.SSDataCompact(ObjectProvider.Forms.mdiParent.OLEDBCMD, ObjectProvider.Forms.mdiParent.OLEDBConn)
+    Private WithEvents MultiData As New TordeVio.SSDataCompact(My.Forms.Main.CachedState(), My.Forms.Main.GetHeaderText())
     Private SaleDT As New MainDataSet.TransactionsDataTable
     Private MultiState As Boolean
     'Category Variables
-    Private CategoryData As New TordeVio.SSDataCompact(ObjectProvider.Forms.mdiParent.OLEDBCMD, ObjectProvider.Forms.mdiParent.OLEDBConn)
+    Private CategoryData As New TordeVio.SSDataCompact(My.Forms.Main.CachedState(), My.Forms.Main.GetHeaderText())
     Private CategoryDT As New DataTable
 
     Sub New()
@@ -34,9 +34,9 @@ Public Class MultiSale
             'Check whether companies wants different color
             Try
                 Dim MyDiaG As New ColorDialog
-                If (ObjectProvider.Forms.mdiParent.General.BackColor <> String.Empty And (ObjectProvider.Forms.mdiParent.MainPanel.StartColor <> Color.FromArgb(ObjectProvider.Forms.mdiParent.General.BackColor))) Then
-                    Me.SP_Input.StartColor = Color.FromArgb(ObjectProvider.Forms.mdiParent.General.BackColor)
-                    Me.SP_Controls.EndColor = Color.FromArgb(ObjectProvider.Forms.mdiParent.General.BackColor)
+                If (My.Forms.Main.GetCurrentSelection().SourcePath <> String.Empty And (My.Forms.Main.TaskPanel.StartColor <> Color.FromArgb(My.Forms.Main.GetCurrentSelection().SourcePath))) Then
+                    Me.SP_Input.StartColor = Color.FromArgb(My.Forms.Main.GetCurrentSelection().SourcePath)
+                    Me.SP_Controls.EndColor = Color.FromArgb(My.Forms.Main.GetCurrentSelection().SourcePath)
                 End If
             Catch ex As Exception
                 Me.SP_Input.StartColor = Color.WhiteSmoke
@@ -44,9 +44,9 @@ Public Class MultiSale
             End Try
 
             Try
-                If (ObjectProvider.Forms.mdiParent.General.TextColor <> String.Empty And (ObjectProvider.Forms.mdiParent.MainPanel.EndColor <> Color.FromArgb(ObjectProvider.Forms.mdiParent.General.TextColor))) Then
-                    Me.SP_Input.EndColor = Color.FromArgb(ObjectProvider.Forms.mdiParent.General.TextColor)
-                    Me.SP_Controls.StartColor = Color.FromArgb(ObjectProvider.Forms.mdiParent.General.TextColor)
+                If (My.Forms.Main.GetCurrentSelection().TargetPath <> String.Empty And (My.Forms.Main.TaskPanel.EndColor <> Color.FromArgb(My.Forms.Main.GetCurrentSelection().TargetPath))) Then
+                    Me.SP_Input.EndColor = Color.FromArgb(My.Forms.Main.GetCurrentSelection().TargetPath)
+                    Me.SP_Controls.StartColor = Color.FromArgb(My.Forms.Main.GetCurrentSelection().TargetPath)
                 End If
             Catch ex As Exception
                 Me.SP_Input.EndColor = Color.Silver
@@ -57,7 +57,7 @@ Public Class MultiSale
             Me.SP_Controls.Refresh()
 
 
-            Dim data As New TordeVio.SSDataCompact(ObjectProvider.Forms.mdiParent.OLEDBCMD, ObjectProvider.Forms.mdiParent.OLEDBConn)
+            Dim data As New TordeVio.SSDataCompact(My.Forms.Main.CachedState(), My.Forms.Main.GetHeaderText())
             Dim checkDT As New DataTable
             Dim Branch As New DataTable
 
@@ -84,8 +84,8 @@ Public Class MultiSale
         Try
 
             'Check User Permissions
-            If ObjectProvider.Forms.mdiParent.General.UserType = StringResources.GetString(1040318345) Then
-                If ObjectProvider.Forms.mdiParent.UserPermissions.CanReverse = False Or ObjectProvider.Forms.mdiParent.UserPermissions.CanEdit = False Then
+            If My.Forms.Main.GetCurrentSelection().Filter = StringResources.GetString(1040318345) Then
+                If My.Forms.Main.SelectedItem().CanReverse = False Or My.Forms.Main.SelectedItem().CanEdit = False Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -129,8 +129,8 @@ Public Class MultiSale
         Try
 
             'Check User Permissions
-            If ObjectProvider.Forms.mdiParent.General.UserType = StringResources.GetString(1040318345) Then
-                If ObjectProvider.Forms.mdiParent.UserPermissions.CanSubmit = False Or ObjectProvider.Forms.mdiParent.UserPermissions.CanEdit = False Then
+            If My.Forms.Main.GetCurrentSelection().Filter = StringResources.GetString(1040318345) Then
+                If My.Forms.Main.SelectedItem().CanSubmit = False Or My.Forms.Main.SelectedItem().CanEdit = False Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -174,7 +174,7 @@ Public Class MultiSale
     Private Sub Btn_Add_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Add.Click
         Try
 
-            Dim data As New TordeVio.SSDataCompact(ObjectProvider.Forms.mdiParent.OLEDBCMD, ObjectProvider.Forms.mdiParent.OLEDBConn)
+            Dim data As New TordeVio.SSDataCompact(My.Forms.Main.CachedState(), My.Forms.Main.GetHeaderText())
             Dim checkDT As New DataTable
             data.SelectCommand = StringResources.GetString(1040311549) & Replace(Me.Txt_ID_Sale.Text, "'", "''") & StringResources.GetString(1040316653) & Me.Cmb_Branch_Sale.SelectedValue & StringResources.GetString(1040316661)
             checkDT = data.GetData(checkDT, False)
@@ -279,8 +279,8 @@ Public Class MultiSale
         Try
 
             'Check User Permissions
-            If ObjectProvider.Forms.mdiParent.General.UserType = StringResources.GetString(1040318345) Then
-                If ObjectProvider.Forms.mdiParent.UserPermissions.CanReverse = False Or ObjectProvider.Forms.mdiParent.UserPermissions.CanEdit = False Then
+            If My.Forms.Main.GetCurrentSelection().Filter = StringResources.GetString(1040318345) Then
+                If My.Forms.Main.SelectedItem().CanReverse = False Or My.Forms.Main.SelectedItem().CanEdit = False Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -324,8 +324,8 @@ Public Class MultiSale
         Try
 
             'Check User Permissions
-            If ObjectProvider.Forms.mdiParent.General.UserType = StringResources.GetString(1040318345) Then
-                If ObjectProvider.Forms.mdiParent.UserPermissions.CanRefund = False Then
+            If My.Forms.Main.GetCurrentSelection().Filter = StringResources.GetString(1040318345) Then
+                If My.Forms.Main.SelectedItem().CanRefund = False Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -355,9 +355,9 @@ Public Class MultiSale
                 Me.MultiData.SelectCommand = StringResources.GetString(1040288561)
                 Me.MultiData.BeginTransaction()
                 'Assign Transaction variables to global variables so that changes can be rolled back if ex occurs
-                ObjectProvider.Forms.mdiParent.MainSaleCon = Me.MultiData.Connection
-                ObjectProvider.Forms.mdiParent.MainSaleTr = Me.MultiData.Transaction
-                ObjectProvider.Forms.mdiParent.TransState = True
+                My.Forms.Main.Connection = Me.MultiData.Connection
+                My.Forms.Main.ActiveTransaction = Me.MultiData.Transaction
+                My.Forms.Main.InTransaction = True
 
                 Me.MultiData.Update(Me.SaleDT)
 
@@ -365,7 +365,7 @@ Public Class MultiSale
                     LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
                     'End Transaction
                     Me.MultiData.EndTransaction(False)
-                    ObjectProvider.Forms.mdiParent.TransState = False
+                    My.Forms.Main.InTransaction = False
 
                     'Close Form
                     Me.Close()
@@ -376,7 +376,7 @@ Public Class MultiSale
                     LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                     'End Transaction
                     Me.MultiData.EndTransaction(False)
-                    ObjectProvider.Forms.mdiParent.TransState = False
+                    My.Forms.Main.InTransaction = False
 
                     'Close Form
                     Me.Close()
@@ -384,24 +384,24 @@ Public Class MultiSale
                 End If
                 Me.MultiData.EndTransaction(True)
                 'Reset Transaction State 
-                ObjectProvider.Forms.mdiParent.TransState = False
+                My.Forms.Main.InTransaction = False
             End If
             Me.Close()
         Catch ex As Exception
             LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
             'End Transaction
             Me.MultiData.EndTransaction(False)
-            ObjectProvider.Forms.mdiParent.TransState = False
+            My.Forms.Main.InTransaction = False
 
             'Close Form
             Me.Close()
         End Try
 
         'Reload Form
-        If ObjectProvider.Forms.mdiParent.ReloadForm.Name = StringResources.GetString(1040305697) Then
-            ObjectProvider.Forms.mdiParent.SaleTable = ObjectProvider.Forms.mdiParent.GetDataSale.Requery(ObjectProvider.Forms.mdiParent.SaleTable)
-            ObjectProvider.Forms.mdiParent.SaleBind.Table = ObjectProvider.Forms.mdiParent.SaleTable
-            ObjectProvider.Forms.mdiParent.SaleDG.DataSource = ObjectProvider.Forms.mdiParent.SaleBind
+        If My.Forms.Main.CurrentTab.Name = StringResources.GetString(1040305697) Then
+            My.Forms.Main.DataTable = My.Forms.Main.GetDataCompact().Requery(My.Forms.Main.DataTable)
+            My.Forms.Main.RecordView.Table = My.Forms.Main.DataTable
+            My.Forms.Main.GetMainGrid().DataSource = My.Forms.Main.RecordView
         End If
     End Sub
 
@@ -416,7 +416,7 @@ Public Class MultiSale
         Try
 
 
-            Me.MultiState = LicenseManager.ApplyStockAdjustment(cDR, ValueSale, UserSale, StringResources.GetString(1040311448), ObjectProvider.Forms.mdiParent.MainSaleTr, True, String.Empty)
+            Me.MultiState = LicenseManager.ApplyStockAdjustment(cDR, ValueSale, UserSale, StringResources.GetString(1040311448), My.Forms.Main.ActiveTransaction, True, String.Empty)
 
             If Not Me.MultiState Then
 
@@ -431,19 +431,19 @@ Public Class MultiSale
         'Check User Permissions
         Dim checkDT As DataTable
         Dim checkData As TordeVio.SSDataCompact
-        If ObjectProvider.Forms.mdiParent.General.AccessType = StringResources.GetString(1040318345) Then
+        If My.Forms.Main.GetCurrentSelection().Title = StringResources.GetString(1040318345) Then
             'Instantiate objects
             checkDT = New DataTable
-            checkData = New TordeVio.SSDataCompact(ObjectProvider.Forms.mdiParent.OLEDBCMD, ObjectProvider.Forms.mdiParent.OLEDBConn)
+            checkData = New TordeVio.SSDataCompact(My.Forms.Main.CachedState(), My.Forms.Main.GetHeaderText())
             Dim Limit As New TordeVio.SSResultLimitValues
             checkData.SelectCommand = StringResources.GetString(1040316417)
             Limit.RecordSize = 1
             Limit.SourceTable = StringResources.GetString(1040316457)
             checkData.FetchLimit = Limit
 
-            If ObjectProvider.Forms.mdiParent.TransState Then
-                checkData.Transaction = ObjectProvider.Forms.mdiParent.MainSaleTr
-                checkData.SetTransaction(ObjectProvider.Forms.mdiParent.MainSaleCon)
+            If My.Forms.Main.InTransaction Then
+                checkData.Transaction = My.Forms.Main.ActiveTransaction
+                checkData.SetTransaction(My.Forms.Main.Connection)
             End If
 
             checkDT = checkData.GetData(checkDT, True)
@@ -453,17 +453,17 @@ Public Class MultiSale
                 Exit Sub
             End If
 
-            ObjectProvider.Forms.mdiParent.MainInvChanges.ExceptionColumns.Add(StringResources.GetString(1040318219))
+            My.Forms.Main.Log.ExceptionColumns.Add(StringResources.GetString(1040318219))
 
-            If Not ObjectProvider.Forms.mdiParent.UserPermissions.UserName = String.Empty Then
-                ObjectProvider.Forms.mdiParent.MainInvChanges.PerformLog(e.Row, e, ObjectProvider.Forms.mdiParent.UserPermissions.UserName, e.Row.Table.TableName, checkDT)
+            If Not My.Forms.Main.SelectedItem().UserName = String.Empty Then
+                My.Forms.Main.Log.PerformLog(e.Row, e, My.Forms.Main.SelectedItem().UserName, e.Row.Table.TableName, checkDT)
             Else
-                ObjectProvider.Forms.mdiParent.MainInvChanges.PerformLog(e.Row, e, StringResources.GetString(1040316494), e.Row.Table.TableName, checkDT)
+                My.Forms.Main.Log.PerformLog(e.Row, e, StringResources.GetString(1040316494), e.Row.Table.TableName, checkDT)
             End If
             'Get out all exceptions
-            ObjectProvider.Forms.mdiParent.MainInvChanges.ExceptionColumns.Clear()
+            My.Forms.Main.Log.ExceptionColumns.Clear()
 
-            If ObjectProvider.Forms.mdiParent.MainInvChanges.Errors.HasErrors Then
+            If My.Forms.Main.Log.Errors.HasErrors Then
                 LicenseManager.ShowXmlMessage(111, MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
@@ -499,11 +499,11 @@ Public Class MultiSale
             'Image
             Try
                 Dim ms As New System.IO.MemoryStream
-                ObjectProvider.Forms.mdiParent.GetDataSale.ReadBLOB(Me.CategoryDT.Rows(0), StringResources.GetString(1040318303), ms)
-                If (ObjectProvider.Forms.mdiParent.GetDataSale.Errors.HasErrors = False And ms.Length <> 0) Then
+                My.Forms.Main.GetDataCompact().ReadBLOB(Me.CategoryDT.Rows(0), StringResources.GetString(1040318303), ms)
+                If (My.Forms.Main.GetDataCompact().Errors.HasErrors = False And ms.Length <> 0) Then
                     Me.PB_Company.Image = Image.FromStream(ms)
                 Else
-                    Me.PB_Company.ImageLocation = ObjectProvider.Forms.mdiParent.AppPath & StringResources.GetString(1040315323)
+                    Me.PB_Company.ImageLocation = My.Forms.Main.GetFooterText() & StringResources.GetString(1040315323)
                 End If
             Catch ex As Exception
             End Try
@@ -560,7 +560,7 @@ Public Class MultiSale
 
     Private Sub Txt_ID_Sale_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles Txt_ID_Sale.Validating
         Try
-            Dim GetData As New TordeVio.SSDataCompact(ObjectProvider.Forms.mdiParent.OLEDBCMD, ObjectProvider.Forms.mdiParent.OLEDBConn)
+            Dim GetData As New TordeVio.SSDataCompact(My.Forms.Main.CachedState(), My.Forms.Main.GetHeaderText())
             Dim PriceDT As New DataTable
             Dim txtTemp As TextBox = CType(sender, TextBox)
 

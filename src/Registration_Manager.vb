@@ -17,7 +17,7 @@ Public Class Registration_Manager
         ' Only a successful registration sets flag_close, so any other way of closing leaves
         ' Register False.
         If flag_close = False Then
-            My.Forms.MainForm.Register = False
+            My.Forms.Main.Register = False
         End If
     End Sub
 
@@ -39,7 +39,7 @@ Public Class Registration_Manager
             Data = LicenseManager.TransformLicenseData(Data, App_Company, UID.GetMachineUniqueID).Value
             Registry.SetValue(Reg_Base, Reg_Registered, Data, RegistryValueKind.String)
 
-            My.Forms.MainForm.Register = True
+            My.Forms.Main.Register = True
 
             ' This must be set before Close, because FormClosing reads it to decide whether to
             ' clear Register.
@@ -51,7 +51,7 @@ Public Class Registration_Manager
         Else
             LicenseManager.ShowXmlMessage(116, MsgBoxStyle.Critical)
 
-            My.Forms.MainForm.Register = False
+            My.Forms.Main.Register = False
 
             Close()
         End If
@@ -72,6 +72,6 @@ Public Class Registration_Manager
 
     Private Sub Btn_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseButton.Click
         Close()
-        My.Forms.MainForm.Register = False
+        My.Forms.Main.Register = False
     End Sub
 End Class

@@ -9,14 +9,15 @@ Public Class Returns
         InitializeComponent()
 
     End Sub
+    Private ReadOnly _General As Main = My.Forms.Main
     ''' <summary>
     ''' This is declared WithEvents so Multidata_BeforeUpdate receives each row before it is
     ''' written.
     ''' </summary>
-    Private WithEvents Multidata As New SSDataCompact(CStr(_General.NewSales_SS_CONNECTION_STRING), _General.SS_Database)
+    Private WithEvents Multidata As New SSDataCompact(CStr(_General.CachedState()), _General.GetHeaderText())
     Private ItmDT As DataTable = New MainDataSet.TransactionsDataTable
     Private Retvalue As Boolean
-    Private Additon As New SSDataCompact(CStr(_General.NewSales_SS_CONNECTION_STRING), _General.SS_Database)
+    Private Additon As New SSDataCompact(CStr(_General.CachedState()), _General.GetHeaderText())
     Private AdditonTable As New DataTable
 
 
@@ -42,12 +43,12 @@ Public Class Returns
                 Dim tcolor2 As New ColorDialog
                 ' And evaluates both sides, so an empty setting still reaches CInt, throws, and
                 ' falls back to WhiteSmoke. A set value is an ARGB integer stored as text.
-                If _Tables.General_Settings.Start_Color <> String.Empty And _
-                _General.DisplayForm_Definitions.StartColor <> Color.FromArgb(CInt(_Tables.General_Settings.Start_Color)) Then
+                If _General.GetCurrentSelection().SourcePath <> String.Empty And _
+                _General.TaskPanel.StartColor <> Color.FromArgb(CInt(_General.GetCurrentSelection().SourcePath)) Then
                     ' The input panel's start color matches the controls panel's end color so the
                     ' two gradients meet.
-                    Me.InputPanel.StartColor = Color.FromArgb(CInt(_Tables.General_Settings.Start_Color))
-                    Me.ControlsPanel.EndColor = Color.FromArgb(CInt(_Tables.General_Settings.Start_Color))
+                    Me.InputPanel.StartColor = Color.FromArgb(CInt(_General.GetCurrentSelection().SourcePath))
+                    Me.ControlsPanel.EndColor = Color.FromArgb(CInt(_General.GetCurrentSelection().SourcePath))
 
                 End If
             Catch exp As Exception
@@ -55,10 +56,10 @@ Public Class Returns
                 Me.ControlsPanel.EndColor = Color.WhiteSmoke
             End Try
             Try
-                If _Tables.General_Settings.End_Color <> String.Empty And _
-                _General.DisplayForm_Definitions.EndColor <> Color.FromArgb(CInt(_Tables.General_Settings.End_Color)) Then
-                    Me.InputPanel.EndColor = Color.FromArgb(CInt(_Tables.General_Settings.End_Color))
-                    Me.ControlsPanel.StartColor = Color.FromArgb(CInt(_Tables.General_Settings.End_Color))
+                If _General.GetCurrentSelection().TargetPath <> String.Empty And _
+                _General.TaskPanel.EndColor <> Color.FromArgb(CInt(_General.GetCurrentSelection().TargetPath)) Then
+                    Me.InputPanel.EndColor = Color.FromArgb(CInt(_General.GetCurrentSelection().TargetPath))
+                    Me.ControlsPanel.StartColor = Color.FromArgb(CInt(_General.GetCurrentSelection().TargetPath))
                 End If
             Catch exp As Exception
                 Me.InputPanel.EndColor = Color.Silver
@@ -66,7 +67,7 @@ Public Class Returns
             End Try
             Me.InputPanel.Refresh()
             Me.ControlsPanel.Refresh()
-            Dim ComdSS As New SSDataCompact(CStr(_General.NewSales_SS_CONNECTION_STRING), _General.SS_Database)
+            Dim ComdSS As New SSDataCompact(CStr(_General.CachedState()), _General.GetHeaderText())
             Dim TablesNames As New DataTable
             Dim TableAtr As New DataTable
             ComdSS.SelectCommand = "SELECT DB_Display_Name, DB_Real_Name FROM DB_Names"
@@ -91,8 +92,8 @@ Public Class Returns
 
             ' Checks apply only when the setting is the exact text "True". Editing needs both
             ' CanReverse and CanEdit.
-            If _Tables.General_Settings.Apply_Permissions = "True" Then
-                If Not _General.selected_User_Definitions.CanReverse Or Not _General.selected_User_Definitions.CanEdit Then
+            If _General.GetCurrentSelection().Filter = "True" Then
+                If Not _General.SelectedItem().CanReverse Or Not _General.SelectedItem().CanEdit Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -131,10 +132,10 @@ Public Class Returns
 
     Private Sub NewButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewButton.Click
         Try
-            If _Tables.General_Settings.Apply_Permissions = "True" Then
+            If _General.GetCurrentSelection().Filter = "True" Then
 
                 ' Starting a new line needs both CanSubmit and CanEdit.
-                If Not _General.selected_User_Definitions.CanSubmit Or Not _General.selected_User_Definitions.CanEdit Then
+                If Not _General.SelectedItem().CanSubmit Or Not _General.SelectedItem().CanEdit Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -248,8 +249,8 @@ Public Class Returns
 
     Private Sub EditButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditButton.Click
         Try
-            If _Tables.General_Settings.Apply_Permissions = "True" Then
-                If Not _General.selected_User_Definitions.CanReverse Or Not _General.selected_User_Definitions.CanEdit Then
+            If _General.GetCurrentSelection().Filter = "True" Then
+                If Not _General.SelectedItem().CanReverse Or Not _General.SelectedItem().CanEdit Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -287,9 +288,9 @@ Public Class Returns
 
     Private Sub Btn_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Delete.Click
         Try
-            If _Tables.General_Settings.Apply_Permissions = "True" Then
+            If _General.GetCurrentSelection().Filter = "True" Then
                 ' Deleting needs only CanRefund.
-                If Not _General.selected_User_Definitions.CanRefund Then
+                If Not _General.SelectedItem().CanRefund Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -318,8 +319,8 @@ Public Class Returns
                 Multidata.BeginTransaction()
                 ' BeforeUpdate reads these globals to run the stock changes and log writes on the
                 ' same connection and transaction, so they must be set before Update.
-                _General.SS_CE_Con = DirectCast(Multidata.Connection, SqlCeConnection)
-                _General.SS_CE_Trans = DirectCast(Multidata.Transaction, SqlCeTransaction)
+                _General.Connection = DirectCast(Multidata.Connection, SqlCeConnection)
+                _General.ActiveTransaction = DirectCast(Multidata.Transaction, SqlCeTransaction)
                 _General.InTransaction = True
                 Multidata.Update(ItmDT)
                 If Multidata.Errors.HasErrors Then
@@ -355,10 +356,10 @@ Public Class Returns
 
         End Try
         ' This runs whether the save committed or rolled back.
-        If _General.MainWindow.Name = "SummaryForm" Then
-            _General.SummaryList = _General.Ss_Data_Q.Requery(_General.SummaryList)
-            _General.MainList.Table = _General.SummaryList
-            _General.SummaryFormDataGrid.DataSource = _General.MainList
+        If _General.CurrentTab.Name = "SummaryForm" Then
+            _General.DataTable = _General.GetDataCompact().Requery(_General.DataTable)
+            _General.RecordView.Table = _General.DataTable
+            _General.GetMainGrid().DataSource = _General.RecordView
 
         End If
 
@@ -378,7 +379,7 @@ Public Class Returns
             ' A false result leaves Retvalue false, and RecordButton_Click checks it after Update
             ' to roll back the whole save. The last assignment below wins, so this row's status is
             ' to skip every remaining row.
-            Retvalue = LicenseManager.ApplyStockAdjustment(DR, itmid, rowstatus, "Return", _General.SS_CE_Trans, True, String.Empty)
+            Retvalue = LicenseManager.ApplyStockAdjustment(DR, itmid, rowstatus, "Return", _General.ActiveTransaction, True, String.Empty)
             If Not Retvalue Then
                 e.Status = System.Data.UpdateStatus.ErrorsOccurred
                 e.Status = System.Data.UpdateStatus.SkipAllRemainingRows
@@ -389,9 +390,9 @@ Public Class Returns
         Dim COM_Table As DataTable
         Dim COM_Multi As SSDataCompact
         Dim SSR_Values As SSResultLimitValues
-        If _Tables.General_Settings.Enable_Log = "True" Then
+        If _General.GetCurrentSelection().Title = "True" Then
             COM_Table = New DataTable
-            COM_Multi = New SSDataCompact(CStr(_General.NewSales_SS_CONNECTION_STRING), _General.SS_Database)
+            COM_Multi = New SSDataCompact(CStr(_General.CachedState()), _General.GetHeaderText())
             SSR_Values = New SSResultLimitValues
             COM_Multi.SelectCommand = "SELECT * FROM com"
             SSR_Values.RecordSize = 1
@@ -400,8 +401,8 @@ Public Class Returns
             ' The log adapter joins the open transaction, so each log row commits or rolls back
             ' together with its stock change.
             If _General.InTransaction Then
-                COM_Multi.Transaction = _General.SS_CE_Trans
-                COM_Multi.SetTransaction(_General.SS_CE_Con)
+                COM_Multi.Transaction = _General.ActiveTransaction
+                COM_Multi.SetTransaction(_General.Connection)
             End If
             COM_Table = COM_Multi.GetData(COM_Table, True)
             If COM_Multi.Errors.HasErrors Then
@@ -410,16 +411,16 @@ Public Class Returns
             End If
             ' Record_ID is left out of the log for this call only. The list is cleared after each
             ' row so entries do not pile up across rows.
-            _General.MainsTranLog.ExceptionColumns.Add("Record_ID")
-            With _General.selected_User_Definitions
+            _General.Log.ExceptionColumns.Add("Record_ID")
+            With _General.SelectedItem()
                 ' An empty user name is logged as "System".
                 If .UserName <> String.Empty Then
-                    _General.MainsTranLog.PerformLog(e.Row, e, _General.selected_User_Definitions.UserName, e.Row.Table.TableName, COM_Table)
+                    _General.Log.PerformLog(e.Row, e, _General.SelectedItem().UserName, e.Row.Table.TableName, COM_Table)
                 Else
-                    _General.MainsTranLog.PerformLog(e.Row, e, "System", e.Row.Table.TableName, COM_Table)
+                    _General.Log.PerformLog(e.Row, e, "System", e.Row.Table.TableName, COM_Table)
                 End If
-                _General.MainsTranLog.ExceptionColumns.Clear()
-                If _General.MainsTranLog.Errors.HasErrors Then
+                _General.Log.ExceptionColumns.Clear()
+                If _General.Log.Errors.HasErrors Then
                     LicenseManager.ShowXmlMessage(111, MsgBoxStyle.Exclamation)
                     Exit Sub
 
@@ -450,12 +451,12 @@ Public Class Returns
 
             Try
                 Dim imgsrtm As New IO.MemoryStream
-                _General.Ss_Data_Q.ReadBLOB(AdditonTable.Rows(0), "Item_Image", imgsrtm)
-                If Not _General.Ss_Data_Q.Errors.HasErrors And imgsrtm.Length <> 0 Then
+                _General.GetDataCompact().ReadBLOB(AdditonTable.Rows(0), "Item_Image", imgsrtm)
+                If Not _General.GetDataCompact().Errors.HasErrors And imgsrtm.Length <> 0 Then
                     Me.CompanyLogo.Image = Image.FromStream(imgsrtm)
                 Else
                     ' This is used when the image column is empty or the read reported errors.
-                    Me.CompanyLogo.ImageLocation = _General.DefaultItemImagePath() & "Default.jpg"
+                    Me.CompanyLogo.ImageLocation = _General.GetFooterText() & "Default.jpg"
                 End If
             Catch exp As Exception
 
@@ -509,7 +510,7 @@ Public Class Returns
     Private Sub IdTextBox_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles IdTextBox.Validating
         Try
 
-            Dim valid As New SSDataCompact(CStr(_General.NewSales_SS_CONNECTION_STRING), _General.SS_Database)
+            Dim valid As New SSDataCompact(CStr(_General.CachedState()), _General.GetHeaderText())
             Dim validtable As New DataTable
             Dim ctrthis As TextBox = CType(sender, TextBox)
             ' An empty code passes; any other code must exist in Sales.

@@ -190,7 +190,7 @@ Partial Class Sales_Report
         '
         Me.LlLast.AutoSize = True
         Me.LlLast.Location = New System.Drawing.Point(191, 13)
-        Me.LlLast.Name = "LL_Last"
+        Me.LlLast.Name = StringResources.GetString(1040314821)
         Me.LlLast.Size = New System.Drawing.Size(55, 13)
         Me.LlLast.TabIndex = 0
         Me.LlLast.TabStop = True
@@ -200,7 +200,7 @@ Partial Class Sales_Report
         '
         Me.LlNext.AutoSize = True
         Me.LlNext.Location = New System.Drawing.Point(134, 13)
-        Me.LlNext.Name = "LL_Next"
+        Me.LlNext.Name = StringResources.GetString(1040314855)
         Me.LlNext.Size = New System.Drawing.Size(57, 13)
         Me.LlNext.TabIndex = 0
         Me.LlNext.TabStop = True
@@ -210,7 +210,7 @@ Partial Class Sales_Report
         '
         Me.LlPrevious.AutoSize = True
         Me.LlPrevious.Location = New System.Drawing.Point(58, 13)
-        Me.LlPrevious.Name = "LL_Previous"
+        Me.LlPrevious.Name = StringResources.GetString(1040314633)
         Me.LlPrevious.Size = New System.Drawing.Size(76, 13)
         Me.LlPrevious.TabIndex = 0
         Me.LlPrevious.TabStop = True
@@ -220,7 +220,7 @@ Partial Class Sales_Report
         '
         Me.LlFirst.AutoSize = True
         Me.LlFirst.Location = New System.Drawing.Point(4, 13)
-        Me.LlFirst.Name = "LL_First"
+        Me.LlFirst.Name = StringResources.GetString(1040314659)
         Me.LlFirst.Size = New System.Drawing.Size(54, 13)
         Me.LlFirst.TabIndex = 0
         Me.LlFirst.TabStop = True

@@ -20,7 +20,7 @@ Public Class Sales_Report
     ''' One command object is shared by load, refresh and paging. The navigator reads its FetchLimit
     ''' and parameters to fetch other pages.
     ''' </summary>
-    Private SS_Comm As New SSDataCompact(CStr(ObjectProvider.axv().mx().baf()), ObjectProvider.axv().mx().baj())
+    Private SS_Comm As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
     Dim SS_Table As New DataTable
 
     Private SS_PageNavigation As New SSPageNavigator
@@ -80,7 +80,7 @@ Public Class Sales_Report
             .Add(sp_To)
         End With
 
-        Dim comp As New SSDataCompact(CStr(ObjectProvider.axv().mx().baf()), ObjectProvider.axv().mx().baj())
+        Dim comp As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
         Dim tbl As New DataTable
         Dim selval As String = String.Empty
 
@@ -156,7 +156,7 @@ Public Class Sales_Report
 
         ' Export is hidden only when both settings match. Either one alone leaves the button
         ' visible.
-        If ObjectProvider.axv().mx().bai().aby = StringResources.GetString(1040318345) And ObjectProvider.axv().mx().bah().lz = CBool(StringResources.GetString(1040318382)) Then
+        If My.Forms.Main.GetCurrentSelection().Filter = StringResources.GetString(1040318345) And My.Forms.Main.SelectedItem().can_export_reports = CBool(StringResources.GetString(1040318382)) Then
             CvSales.ShowExportButton = False
         Else
             CvSales.ShowExportButton = True

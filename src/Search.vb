@@ -1,6 +1,6 @@
 Public Class Search
     Private MyDataTable As New DataTable
-    Private MyCommand As New SegSolutions.SSDataCompact(CStr(ObjectProvider.Current.Settings.MyBillingConString), ObjectProvider.Current.Settings.MyCustomerSp), Report As New SegSolutions.SSPageNavigator
+    Private MyCommand As New TordeVio.SSDataCompact(CStr(My.Settings.MyBillingConString), My.Settings.MyCustomerSp), Report As New TordeVio.SSPageNavigator
     Private Sub btn_cncl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Close.Click
         Me.Close()
     End Sub
@@ -19,7 +19,7 @@ Public Class Search
             .DataType = GetType(String)
         End With
         'SP settings
-        MyCommand.FetchLimit = New SegSolutions.SSResultLimitValues With {.RecordSize = 50, .SourceTable = "Cus_Srno", .StartRow = 0}
+        MyCommand.FetchLimit = New TordeVio.SSResultLimitValues With {.RecordSize = 50, .SourceTable = "Cus_Srno", .StartRow = 0}
         ' Single quotes in the value are doubled so it stays inside the LIKE literal, and the % on
         ' both sides matches the value anywhere in the column.
         QueryString = "Select * From Cus_Srno Where " + FieldName + " Like '%" + FieldValue.Replace("'", "''") + "%'"
@@ -42,12 +42,12 @@ Public Class Search
     End Sub
 
     Function GetBranchInfo(ByVal Mytable As DataTable) As DataTable
-        Dim DummyTable As New DataTable, WorkTable As DataTable = Mytable.Copy, Selectcommand As SegSolutions.SSDataCompact
+        Dim DummyTable As New DataTable, WorkTable As DataTable = Mytable.Copy, Selectcommand As TordeVio.SSDataCompact
         ' Copy keeps the schema, including the two code columns, while clearing the rows so only
         ' rows with a match in Srno are returned.
         WorkTable.Rows.Clear()
         Try
-            Selectcommand = New SegSolutions.SSDataCompact(CStr(ObjectProvider.Current.Settings.MyBillingConString))
+            Selectcommand = New TordeVio.SSDataCompact(CStr(My.Settings.MyBillingConString))
             For Each Row As DataRow In Mytable.Rows
                 Selectcommand.SelectCommand = "Select " + My_Names.Branch_Code + "," + My_Names.Company_Code + " From Srno  Where Cus_Srno='" & Row.Item(My_Names.Cus_Srno).ToString().Replace("'", "''") & "'"
                 DummyTable = Selectcommand.GetData(DummyTable, False)

@@ -18,12 +18,12 @@ Public Class Terms
         Try
 
             Dim fileName As String = String.Empty
-            fileName = gCon.myCompany.ApplPath & "\terms.txt"
+            fileName = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "terms.txt")
             ' A missing terms file counts as declined, so acceptance is never recorded for terms
             ' that were not shown.
             If Not My.Computer.FileSystem.FileExists(fileName) Then
                 feedback.ShowMessage("Terms and condition file not found.", MsgBoxStyle.Critical, String.Empty)
-                gCon.myCompany.TermAccept = False
+                My.Forms.Main.TermAccept = False
                 Me.Close()
             Else
                 RT_Terms.LoadFile(fileName, RichTextBoxStreamType.PlainText)
@@ -32,19 +32,19 @@ Public Class Terms
         Catch ex As Exception
             ' Any read error is treated like a missing file and the terms count as declined.
             feedback.ShowMessage("Terms and condition file not found.", MsgBoxStyle.Critical, String.Empty)
-            gCon.myCompany.TermAccept = False
+            My.Forms.Main.TermAccept = False
             Me.Close()
         End Try
     End Sub
 
     Private Sub Btn_Decline_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Decline.Click
         feedback.ShowMessage("You have not accepted terms and condition statement.", String.Empty)
-        gCon.myCompany.TermAccept = False
+        My.Forms.Main.TermAccept = False
         Me.Close()
     End Sub
     Private Sub Btn_Accept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Accept.Click
         ' This is the only place in this form that sets TermAccept to True.
-        gCon.myCompany.TermAccept = True
+        My.Forms.Main.TermAccept = True
         Me.Close()
     End Sub
 

@@ -11,7 +11,7 @@ Public Class View_Transactions
 
     Dim Inputtable As New DataTable
     Dim ELOCRPT As New SectionedReport
-    Dim SSDC As New SSDataCompact(CALDAVIOSettings.CALDAVIOStartupFiles.DefaultDBConnection, CALDAVIOSettings.CALDAVIOStartupFiles.CreditTordeVioLogin)
+    Dim SSDC As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
     Dim SSF As New SSFeedback
     Private FlagA As Boolean = False
     ''' <summary>
@@ -136,12 +136,12 @@ Public Class View_Transactions
             ELOCRPT.GetThirdSection().ReportObjects("minBil").ObjectFormat.EnableSuppress = True
             ELOCRPT.GetThirdSection().ReportObjects("minAct").ObjectFormat.EnableSuppress = True
             ELOCRPT.GetFifthSection().ReportObjects("minAmt").ObjectFormat.EnableSuppress = True
-            ELOCRPT.GetFifthSection().ReportObjects("minBil").ObjectFormat.EnableSuppress = True
+            ELOCRPT.GetFifthSection().ReportObjects("minval").ObjectFormat.EnableSuppress = True
 
             ' Export is hidden only when the print method is "Screen Print" and silent mode is the
             ' text "True".
-            If CALDAVIOSettings.CALDAVIOStartupFiles.ReportPrintSettings.ReportPrintMethod = "Screen Print" And _
-            CALDAVIOSettings.CALDAVIOStartupFiles.ReportSilentSettings.ReportSilent = "True" Then
+            If ReportPrintSettings.ReportPrintMethod = "Screen Print" And _
+            ReportSilentSettings.ReportSilent = "True" Then
                 CRV_Transactions.ShowExportButton = False
             Else
                 CRV_Transactions.ShowExportButton = True

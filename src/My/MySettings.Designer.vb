@@ -39,5 +39,39 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("AccessDatabase.sdf")>  _
+        Public ReadOnly Property MyBillingConString() As String
+            Get
+                Return CType(Me("MyBillingConString"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("BlankDB.sdf")>  _
+        Public ReadOnly Property MyCustomerSp() As String
+            Get
+                Return CType(Me("MyCustomerSp"),String)
+            End Get
+        End Property
     End Class
+End Namespace
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()> _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
+        Friend ReadOnly Property Settings() As Global.WELNONOR._0.My.MySettings
+            Get
+                Return Global.WELNONOR._0.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace

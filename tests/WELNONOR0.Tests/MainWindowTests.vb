@@ -1,0 +1,148 @@
+''' <summary>
+''' The main window's start, licence gate and shell commands (jobs 1 to 9).
+''' </summary>
+Public Class MainWindowTests
+
+    <Fact>
+    Public Sub StartEndsAtTheLicenceGateOnAnUnregisteredMachine()
+        Ui.Run(Sub()
+                   Dim window As Main = WELNONOR._0.My.MyProject.Forms.Main
+                   Using answers As New Answers(DialogResult.No)
+                       window.Show()
+                       Application.DoEvents()
+                       Assert.Equal({Ui.Message(306), Ui.Message(105)}, answers.Shown.Where(Function(t) t.Contains(".")).ToArray())
+                   End Using
+                   Assert.False(window.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RegisterRefusesAWrongResponseCodeAndShowsTheMachineId()
+        Ui.Run(Sub()
+                   Dim window As Main = Ui.MainBehindGate()
+                   Dim machineId As String = Nothing
+                   Using answers As New Answers(DialogResult.OK)
+                       answers.Work = Sub(form)
+                                          Dim registration As Registration_Manager = CType(form, Registration_Manager)
+                                          machineId = registration.IdTextBox.Text
+                                          registration.RegistrationTextBox.Text = "0123456789ABCDEF0123"
+                                          registration.RegisterButton.PerformClick()
+                                      End Sub
+                       window.RegisterMenuItem.PerformClick()
+                       Assert.Contains(Ui.Message(116), answers.Shown)
+                   End Using
+                   Assert.False(String.IsNullOrEmpty(machineId))
+                   Assert.False(window.Register)
+                   Assert.True(window.RegisterMenuItem.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheVersionAndTheMachineId()
+        Ui.Run(Sub()
+                   Dim window As Main = Ui.MainBehindGate()
+                   Dim texts As New List(Of String)
+                   Using answers As New Answers(DialogResult.OK)
+                       answers.Work = Sub(form)
+                                          Dim about As CALDAVIOAbout = CType(form, CALDAVIOAbout)
+                                          texts.AddRange({about.LabelVersion.Text, about.Lbl_ID.Text})
+                                      End Sub
+                       window.AboutMenuItem.PerformClick()
+                   End Using
+                   Assert.Equal("Version " & GetType(Main).Assembly.GetName().Version.ToString(), texts(0))
+                   Assert.True(texts(1).Length > "Machine ID : ".Length)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditMenuCutsCopiesAndPastesOnTheFocusedBox()
+        Ui.Run(Sub()
+                   Dim window As Main = Ui.MainBehindGate()
+                   window.DetailsPanel.Enabled = True
+                   window.DetailsPanel.ActiveControl = window.ProductNameTextBox
+                   window.ProductNameTextBox.Text = "Widget"
+                   window.ProductNameTextBox.SelectAll()
+                   window.CutMenuItem.PerformClick()
+                   Assert.Equal(String.Empty, window.ProductNameTextBox.Text)
+                   Assert.True(window.PasteMenuItem.Enabled)
+                   window.PasteMenuItem.PerformClick()
+                   Assert.Equal("Widget", window.ProductNameTextBox.Text)
+
+                   window.DetailsPanel.ActiveControl = window.ReorderTextBox
+                   window.ProductNameTextBox.Text = "Gadget"
+                   window.DetailsPanel.ActiveControl = window.ProductNameTextBox
+                   window.ProductNameTextBox.SelectAll()
+                   window.CopyMenuItem.PerformClick()
+                   window.DetailsPanel.ActiveControl = window.ReorderTextBox
+                   window.PasteMenuItem.PerformClick()
+                   Assert.Equal("Gadget", window.ReorderTextBox.Text)
+                   Assert.Equal("Gadget", window.ProductNameTextBox.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingAsksWhileARecordIsEdited()
+        Ui.Run(Sub()
+                   Dim window As Main = Ui.MainBehindGate()
+                   window.SetMode(StringResources.GetString(1040303396))
+                   Using answers As New Answers(DialogResult.No)
+                       Dim closing As New FormClosingEventArgs(CloseReason.UserClosing, False)
+                       Ui.Raise(window, "OnFormClosing", closing)
+                       Assert.True(closing.Cancel)
+                       answers.Answer = DialogResult.Yes
+                       closing = New FormClosingEventArgs(CloseReason.UserClosing, False)
+                       Ui.Raise(window, "OnFormClosing", closing)
+                       Assert.False(closing.Cancel)
+                       Assert.Equal({Ui.Message(309), Ui.Message(309)}, answers.Shown.ToArray())
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TabsCannotBeLeftWhileEditingAndFollowTheChosenTab()
+        Ui.Run(Sub()
+                   Dim window As Main = Ui.MainBehindGate()
+                   window.ProductsGrid.DataSource = New DataTable()
+                   window.SetMode(StringResources.GetString(1040303396))
+                   Dim leaving As New TabControlCancelEventArgs(window.ProductsTab, 0, False, TabControlAction.Deselecting)
+                   Ui.Raise(window.MainTabControl, "OnDeselecting", leaving)
+                   Assert.True(leaving.Cancel)
+                   Assert.NotNull(window.ProductsGrid.DataSource)
+
+                   window.SetMode(String.Empty)
+                   leaving = New TabControlCancelEventArgs(window.ProductsTab, 0, False, TabControlAction.Deselecting)
+                   Ui.Raise(window.MainTabControl, "OnDeselecting", leaving)
+                   Assert.False(leaving.Cancel)
+                   Assert.Null(window.ProductsGrid.DataSource)
+                   Ui.Raise(window.MainTabControl, "OnSelecting", New TabControlCancelEventArgs(window.InfoTab, 4, False, TabControlAction.Selecting))
+                   Assert.Same(window.InfoTab, window.CurrentTab)
+                   Assert.False(window.LogoInfoButton.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PagingLinksMoveThroughThePagesOfTheScreen()
+        Ui.Run(Sub()
+                   Dim window As Main = Ui.MainBehindGate()
+                   Dim data As TordeVio.SSDataCompact = window.GetDataCompact()
+                   data.SelectCommand = "SELECT * FROM Settings"
+                   data.FetchLimit = New TordeVio.SSResultLimitValues With {.RecordSize = 3, .StartRow = 0, .SourceTable = "Settings"}
+                   window.DataTable.TableName = "Settings"
+                   window.DataTable = data.GetData(window.DataTable, True)
+                   window.PageNavigator.SetReportNavigation(window.DataTable, data)
+
+                   Ui.ClickLink(window.NextLink)
+                   Assert.Equal("StartColor", window.RecordView.Table.Rows(0)(0))
+                   Assert.True(window.PreviousLink.Enabled)
+                   Ui.ClickLink(window.LastLink)
+                   Assert.Equal({"SQLCleanup"}, window.RecordView.Table.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
+                   Assert.False(window.NextLink.Enabled)
+                   Ui.ClickLink(window.PreviousLink)
+                   Assert.Equal("StartColor", window.RecordView.Table.Rows(0)(0))
+                   Ui.ClickLink(window.FirstLink)
+                   Assert.Equal("Alerts", window.RecordView.Table.Rows(0)(0))
+                   Assert.False(window.FirstLink.Enabled)
+               End Sub)
+    End Sub
+
+End Class

@@ -17,6 +17,16 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub LoginGivesAnUnknownUserNoRole()
+        Ui.Run(Sub()
+                   Ui.MainBehindGate()
+                   Dim user As LicenseManager.UserPermissions = LicenseManager.LoadUserPermissions("ann")
+                   Assert.Null(user.Role)
+                   Assert.False(user.CanAdd Or user.CanEdit Or user.CanDelete)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RegisterRefusesAWrongResponseCodeAndShowsTheMachineId()
         Ui.Run(Sub()
                    Dim window As Main = Ui.MainBehindGate()

@@ -78,7 +78,11 @@ Friend Module Ui
     ''' the handlers wired to it run.
     ''' </summary>
     Friend Sub Raise(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
-        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {args.GetType()}, Nothing).Invoke(target, New Object() {args})
+        Try
+            target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {args.GetType()}, Nothing).Invoke(target, New Object() {args})
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
     End Sub
 
     ''' <summary>

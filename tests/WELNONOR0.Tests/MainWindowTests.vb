@@ -124,8 +124,12 @@ Public Class MainWindowTests
                    Ui.Raise(window.MainTabControl, "OnDeselecting", leaving)
                    Assert.False(leaving.Cancel)
                    Assert.Null(window.ProductsGrid.DataSource)
+                   Dim colours As Main.AppSettings = window.GetCurrentSelection()
+                   colours.SourcePath = CStr(Color.Red.ToArgb())
+                   window.SetCurrentSelection(colours)
                    Ui.Raise(window.MainTabControl, "OnSelecting", New TabControlCancelEventArgs(window.InfoTab, 4, False, TabControlAction.Selecting))
                    Assert.Same(window.InfoTab, window.CurrentTab)
+                   Assert.Equal(Color.Red.ToArgb(), window.InfoPanel.StartColor.ToArgb())
                    Assert.False(window.LogoInfoButton.Enabled)
                End Sub)
     End Sub

@@ -529,6 +529,7 @@ Public Class MultiSale
 
     Private Sub Txt_Units_Sale_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles Txt_Units_Sale.Validating, Txt_Price_Sale.Validating
         Dim txt_Temp As TextBox = CType(sender, TextBox)
+        If Not txt_Temp.Enabled Then Exit Sub 'Mono validates every box on closing, the disabled ones too
 
         Try
             Dim val As Integer = txt_Temp.Text
@@ -565,7 +566,7 @@ Public Class MultiSale
             Dim txtTemp As TextBox = CType(sender, TextBox)
 
             'Check to see if product exists
-            If (txtTemp.Text <> String.Empty) Then
+            If (txtTemp.Text <> String.Empty And txtTemp.Enabled) Then
                 GetData.SelectCommand = StringResources.GetString(1040311480) & Replace(Me.Txt_ID_Sale.Text, "'", "''") & StringResources.GetString(1040316661)
                 PriceDT = GetData.GetData(PriceDT, False)
 

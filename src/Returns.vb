@@ -489,6 +489,7 @@ Public Class Returns
     ''' </summary>
     Private Sub PriceTextBox_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles PriceTextBox.Validating, UnitsTextBox.Validating
         Dim ctrthis As TextBox = CType(sender, TextBox)
+        If Not ctrthis.Enabled Then Exit Sub ' Mono validates every box on closing, the disabled ones too
         Try
 
             Dim getothr As Integer = CInt(ctrthis.Text)
@@ -514,7 +515,7 @@ Public Class Returns
             Dim validtable As New DataTable
             Dim ctrthis As TextBox = CType(sender, TextBox)
             ' An empty code passes; any other code must exist in Sales.
-            If ctrthis.Text <> String.Empty Then
+            If ctrthis.Text <> String.Empty And ctrthis.Enabled Then
                 valid.SelectCommand = "SELECT * FROM Sales WHERE Reference_Code = '" & Me.IdTextBox.Text.Replace("'", "''") & "'"
                 validtable = valid.GetData(validtable, False)
                 If validtable.Rows.Count < 1 Then

@@ -92,7 +92,7 @@ Partial Public Class Main
         ' Load company details into class
         Dim companyData As New SSDataCompact(CurrentStatusText, GetHeaderText())
         Dim companyTable As New DataTable
-        companyData.SelectCommand = "SELECT * FROM Settings"
+        companyData.SelectCommand = "SELECT * FROM Company"
         companyTable = companyData.GetData(companyTable, False)
 
         ' Each company field is read in its own Try. If the table has fewer than seven rows, only

@@ -1,9 +1,7 @@
 -- The program's database in its plainest working form: the tables and columns that the program
 -- names in plain text. sqlite3 makes AccessDatabase.sdf and BlankDB.sdf from it at build time.
-CREATE TABLE Company (CompanyName TEXT PRIMARY KEY);
-INSERT INTO Company VALUES ('My Company');
-
 -- One row a setting, read by position: Alerts, Backups, Logging, StartColor, EndColor, Security, SQLCleanup.
+-- The Settings window (Settings.vb) loads and saves them here; MainLoad reads them through Company.
 CREATE TABLE Settings (Name TEXT PRIMARY KEY, Value TEXT);
 INSERT INTO Settings VALUES ('Alerts', 'Disabled');
 INSERT INTO Settings VALUES ('Backups', 'Disabled');
@@ -12,6 +10,14 @@ INSERT INTO Settings VALUES ('StartColor', '');
 INSERT INTO Settings VALUES ('EndColor', '');
 INSERT INTO Settings VALUES ('Security', 'Disabled');
 INSERT INTO Settings VALUES ('SQLCleanup', 'Every Exit');
+
+-- The company's name, read by the reports (View_Stock_List, ReportQueries.GetBranch) and through Company.
+CREATE TABLE Company_Details (Company_Name TEXT);
+INSERT INTO Company_Details VALUES ('My Company');
+
+-- Read by MainLoad (Main.7.vb) twice: before the licence check its rows by position, column 1 the
+-- setting of the Settings row in the same place; on a registered copy Rows(0).Item("CompanyName").
+CREATE VIEW Company AS SELECT (SELECT Company_Name FROM Company_Details) AS CompanyName, Value FROM Settings ORDER BY rowid;
 
 CREATE TABLE Purge (ID TEXT PRIMARY KEY);
 
@@ -23,10 +29,9 @@ CREATE TABLE TempLog (id GUID PRIMARY KEY, DateTime DATETIME, Origin TEXT, Argum
 CREATE TABLE Cus_Srno (Cus_Srno TEXT PRIMARY KEY, Address TEXT, Comments TEXT, Login_Name TEXT);
 CREATE TABLE Srno (Cus_Srno TEXT, Branch_Code TEXT, Company_Code TEXT);
 
--- Reports (Sales_Report, View_Stock_List, View_Transactions): the company and branch names, the
--- products, the stock movements (Units: + in, - out) and the report print settings.
-CREATE TABLE Company_Details (Company_Name TEXT);
-INSERT INTO Company_Details VALUES ('My Company');
+-- Reports (Sales_Report, View_Stock_List, View_Transactions): the branch names (the company's is
+-- Company_Details above), the products, the stock movements (Units: + in, - out) and the report
+-- print settings.
 CREATE TABLE Branch (Store_ID INTEGER PRIMARY KEY, Company_Name TEXT);
 CREATE TABLE Product_Search (GroupCode TEXT PRIMARY KEY, Product_Name TEXT);
 CREATE TABLE PosTransMaster (Trans_ID INTEGER PRIMARY KEY, Trans_Date DATETIME, Trans_Type TEXT, GroupCode TEXT, Store_ID INTEGER, Units REAL);

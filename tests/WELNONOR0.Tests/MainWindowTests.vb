@@ -6,6 +6,18 @@ Public Class MainWindowTests
     <Fact>
     Public Sub StartEndsAtTheLicenceGateOnAnUnregisteredMachine()
         Ui.Run(Sub()
+                   ' An alert setting saved through the Settings window, in a copy of the database
+                   ' that the start then opens from its folder.
+                   Dim folder As String = IO.Path.GetDirectoryName(CStr(Ui.MainBehindGate().CachedState()))
+                   Using answers As New Answers(DialogResult.OK) With {.Work = Sub(w)
+                                                                                   Dim settings As Settings = CType(w, Settings)
+                                                                                   settings.Cmb_Alert.Text = "Enabled"
+                                                                                   settings.Btn_Save.PerformClick()
+                                                                               End Sub}
+                       WELNONOR._0.My.MyProject.Forms.Main.SettingsMenuItem.PerformClick()
+                   End Using
+                   WELNONOR._0.My.MyProject.Forms.Main = Nothing
+                   Environment.CurrentDirectory = folder
                    Dim window As Main = WELNONOR._0.My.MyProject.Forms.Main
                    Using answers As New Answers(DialogResult.No)
                        window.Show()
@@ -13,6 +25,7 @@ Public Class MainWindowTests
                        Assert.Equal({Ui.Message(306), Ui.Message(105)}, answers.Shown.Where(Function(t) t.Contains(".")).ToArray())
                    End Using
                    Assert.False(window.Visible)
+                   Assert.Equal("Enabled", window.GetCurrentSelection().Owner)
                End Sub)
     End Sub
 

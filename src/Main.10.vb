@@ -177,6 +177,7 @@ Partial Public Class Main
                 .Icon = Me.Icon
                 .ShowInTaskbar = False
                 .ShowDialog()
+                .Dispose()
             End With
 
         Else
@@ -230,10 +231,8 @@ Partial Public Class Main
         Dim settings As New AppSettings()
         settings = GetCurrentSelection()
 
-        ' The in-memory selection takes the new owner before Update runs. If Update reports
-        ' errors, it keeps the new value anyway.
+        ' The in-memory selection takes the new owner only once Update has stored it.
         settings.Owner = GetComboBox30().Text
-        SetCurrentSelection(settings)
 
         dataCompact.Update(settingsTable)
 
@@ -241,6 +240,7 @@ Partial Public Class Main
             LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
             Exit Sub
         End If
+        SetCurrentSelection(settings)
 
         GetSSPanel28().Enabled = False
         GetDataGridView38().Enabled = True
@@ -421,8 +421,8 @@ Partial Public Class Main
 
             ' The lookup table is loaded once and both filters are applied in memory. Each filter
             ' puts a cell value between the same two strings.
-            firstFilter = StringResources.GetString(1040317204) & selectedRow.Cells.Item(StringResources.GetString(1040317170)).Value & StringResources.GetString(1040316661)
-            secondFilter = StringResources.GetString(1040317204) & selectedRow.Cells.Item(StringResources.GetString(1040316946)).Value & StringResources.GetString(1040316661)
+            firstFilter = StringResources.GetString(1040317204) & Replace(selectedRow.Cells.Item(StringResources.GetString(1040317170)).Value & String.Empty, "'", "''") & StringResources.GetString(1040316661)
+            secondFilter = StringResources.GetString(1040317204) & Replace(selectedRow.Cells.Item(StringResources.GetString(1040316946)).Value & String.Empty, "'", "''") & StringResources.GetString(1040316661)
 
             firstRows = lookupTable.Select(firstFilter)
             secondRows = lookupTable.Select(secondFilter)
@@ -513,8 +513,8 @@ Partial Public Class Main
             dataCompact.SelectCommand = StringResources.GetString(1040317409)
             lookupTable = dataCompact.GetData(lookupTable, False)
 
-            firstFilter = StringResources.GetString(1040317204) & selectedRow.Cells.Item(StringResources.GetString(1040317170)).Value & StringResources.GetString(1040316661)
-            secondFilter = StringResources.GetString(1040317204) & selectedRow.Cells.Item(StringResources.GetString(1040316946)).Value & StringResources.GetString(1040316661)
+            firstFilter = StringResources.GetString(1040317204) & Replace(selectedRow.Cells.Item(StringResources.GetString(1040317170)).Value & String.Empty, "'", "''") & StringResources.GetString(1040316661)
+            secondFilter = StringResources.GetString(1040317204) & Replace(selectedRow.Cells.Item(StringResources.GetString(1040316946)).Value & String.Empty, "'", "''") & StringResources.GetString(1040316661)
 
             Dim firstRows As DataRow() = lookupTable.Select(firstFilter)
             secondRows = lookupTable.Select(secondFilter)

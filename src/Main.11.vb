@@ -32,7 +32,7 @@ Partial Public Class Main
         ds.SelectCommand = StringResources.GetString(1040317409)
 
         dt = ds.GetData(dt, False)
-        filter = StringResources.GetString(1040311528) & GetFifthComboBox().Text & StringResources.GetString(1040316661)
+        filter = StringResources.GetString(1040311528) & GetFifthComboBox().Text.Replace("'", "''") & StringResources.GetString(1040316661)
         Dim ItemVals() As DataRow = dt.Select(filter)
         Dim SumToReduce As Integer = 0
         Dim SumToAdd As Integer = 0
@@ -45,7 +45,7 @@ Partial Public Class Main
                 Dim rows() As DataRow
 
                 TransactionType = GetMode()
-                AccountsFilter = StringResources.GetString(1040311528) & GetFirstComboBox().Text & StringResources.GetString(1040316661)
+                AccountsFilter = StringResources.GetString(1040311528) & GetFirstComboBox().Text.Replace("'", "''") & StringResources.GetString(1040316661)
                 rows = dt.Select(AccountsFilter)
 
                 Select Case TransactionType
@@ -73,7 +73,7 @@ Partial Public Class Main
 
                             Try
                                 SetBusy(LicenseManager.ApplyStockAdjustment(NewRwTran, CInt(GetEleventhTextBox().Text), CStr(rows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, GetFirstComboBox().Text))
-                            Catch : End Try
+                            Catch : SetBusy(False) : End Try
 
                             If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
                                 LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
@@ -147,7 +147,7 @@ Partial Public Class Main
                                         End If
                                     End If
                                 Catch
-
+                                    Throw
                                 End Try
                                 If LastItemNumber <> .Item(StringResources.GetString(1040316946)) Or OldItem <> .Item(StringResources.GetString(1040317218)) Then
                                     If OldItem = .Item(StringResources.GetString(1040317218)) Then
@@ -222,7 +222,7 @@ Partial Public Class Main
                 Dim ItemValRows() As DataRow
                 Dim OperationType As String
                 OperationType = GetMode()
-                ItemFilter = StringResources.GetString(1040311528) & GetThirdComboBox().Text & StringResources.GetString(1040316661)
+                ItemFilter = StringResources.GetString(1040311528) & GetThirdComboBox().Text.Replace("'", "''") & StringResources.GetString(1040316661)
                 ItemValRows = dt.Select(ItemFilter)
 
                 Select Case OperationType
@@ -265,6 +265,7 @@ Partial Public Class Main
                             Try
                                 SetBusy(LicenseManager.ApplyStockAdjustment(NewRwTransaction, CInt(GetThirteenthTextBox().Text), CStr(ItemValRows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
                             Catch
+                                SetBusy(False)
                             End Try
 
                             If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
@@ -350,7 +351,7 @@ Partial Public Class Main
                                         End If
                                     End If
                                 Catch
-
+                                    Throw
                                 End Try
 
                                 If LastItemNumber <> .Item(StringResources.GetString(1040316946)) Or OldTransType <> .Item(StringResources.GetString(1040317218)) Then
@@ -423,7 +424,7 @@ Partial Public Class Main
 
                     Dim AccountsFilter, TransactionType As String
                     TransactionType = GetMode()
-                    AccountsFilter = StringResources.GetString(1040311528) & GetComboBox24().Text & StringResources.GetString(1040316661)
+                    AccountsFilter = StringResources.GetString(1040311528) & GetComboBox24().Text.Replace("'", "''") & StringResources.GetString(1040316661)
                     Dim rowsSold As DataRow()
 
                     rowsSold = dt.Select(AccountsFilter)
@@ -471,6 +472,7 @@ Partial Public Class Main
                                 Try
                                     SetBusy(LicenseManager.ApplyStockAdjustment(NewRwTransaction, CInt(GetTextBox20().Text), CStr(ItemVals(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
                                 Catch
+                                    SetBusy(False)
                                 End Try
                                 If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
                                     LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
@@ -483,6 +485,7 @@ Partial Public Class Main
                                 Try
                                     SetBusy(LicenseManager.ApplyStockAdjustment(NewRwTransaction, CInt(GetTextBox20().Text), CStr(rowsSold(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, GetComboBox24().Text))
                                 Catch
+                                    SetBusy(False)
                                 End Try
                                 If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
                                     LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
@@ -572,7 +575,7 @@ Partial Public Class Main
                                             End If
                                         End If
                                     Catch
-
+                                        Throw
                                     End Try
                                     If OldItem <> .Item(StringResources.GetString(1040317170)) Or OldTransType <> .Item(StringResources.GetString(1040317218)) Then
                                         If OldItem = String.Empty Then
@@ -591,6 +594,7 @@ Partial Public Class Main
                                             Try
                                                 SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetTextBox20().Text - SumToReduce), OldItem, StringResources.GetString(1040317261), ActiveTransaction, True, String.Empty))
                                             Catch
+                                                SetBusy(False)
                                             End Try
                                             If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
                                                 LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
@@ -605,6 +609,7 @@ Partial Public Class Main
                                         Try
                                             SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, SumToReduce, CStr(ItemVals(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
                                         Catch
+                                            SetBusy(False)
                                         End Try
                                         If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
                                             LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
@@ -620,6 +625,7 @@ Partial Public Class Main
                                             Try
                                                 SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetTextBox20().Text - SumToReduce), LastItemNumber, StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
                                             Catch
+                                                SetBusy(False)
                                             End Try
                                             If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
                                                 LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
@@ -634,6 +640,7 @@ Partial Public Class Main
                                         Try
                                             SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetTextBox20().Text), CStr(rowsSold(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, GetComboBox24().Text))
                                         Catch
+                                            SetBusy(False)
                                         End Try
                                         If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
                                             LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
@@ -648,6 +655,7 @@ Partial Public Class Main
                                         Try
                                             SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, SumToReduce, CStr(rowsSold(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, GetComboBox24().Text))
                                         Catch
+                                            SetBusy(False)
                                         End Try
                                         If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
                                             LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)

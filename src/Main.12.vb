@@ -39,6 +39,7 @@ Partial Public Class Main
             Windows.Forms.Application.DoEvents()
             engine = New SqlServerCe.SqlCeEngine(Connection.ConnectionString)
             oldFile = New IO.FileInfo(CStr(CachedState()))
+            ' The old size is read now, before compaction; the FileInfo keeps it.
             oldFile.Refresh()
             engine.Compact(Connection.ConnectionString)
             engine.Shrink()
@@ -54,7 +55,8 @@ Partial Public Class Main
             End If
             Feedback.ClearStatus(GetStatusLabel)
         Catch
-            ' Any failure in compaction clears the status as well.
+            ' Any failure in compaction clears the status as well, and releases the engine.
+            If engine IsNot Nothing Then engine.Dispose()
             LicenseManager.ShowXmlMessage(121, MsgBoxStyle.Exclamation)
             Feedback.ClearStatus(GetStatusLabel)
         End Try
@@ -88,27 +90,28 @@ Partial Public Class Main
 
     Private Sub ImportDatabaseFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExtraMenu.Click
         Try
-            Dim dialog As New OpenFileDialog
-            Dim result As System.Windows.Forms.DialogResult
-            With dialog
-                .Title = StringResources.GetString(1040310298)
-                .Multiselect = False
-                .Filter = StringResources.GetString(1040310306)
-                .CheckFileExists = True
-                result = .ShowDialog()
-                ' Cancelling the dialog leaves without any message.
-                If result = Windows.Forms.DialogResult.Cancel Then Exit Sub
-            End With
-            Try
-                ' File.Copy without overwrite throws when the target exists, so an existing file
-                ' is deleted first.
-                If System.IO.File.Exists(StringResources.GetString(1040315225)) Then System.IO.File.Delete(StringResources.GetString(1040315225))
-                System.IO.File.Copy(dialog.FileName, StringResources.GetString(1040315225))
-            Catch
-                If System.IO.File.Exists(StringResources.GetString(1040315189)) Then System.IO.File.Delete(StringResources.GetString(1040315189))
-                System.IO.File.Copy(dialog.FileName, StringResources.GetString(1040315189))
-            End Try
-            LicenseManager.ShowXmlMessage(206, MsgBoxStyle.Information)
+            Using dialog As New OpenFileDialog
+                Dim result As System.Windows.Forms.DialogResult
+                With dialog
+                    .Title = StringResources.GetString(1040310298)
+                    .Multiselect = False
+                    .Filter = StringResources.GetString(1040310306)
+                    .CheckFileExists = True
+                    result = .ShowDialog()
+                    ' Cancelling the dialog leaves without any message.
+                    If result = Windows.Forms.DialogResult.Cancel Then Exit Sub
+                End With
+                Try
+                    ' File.Copy without overwrite throws when the target exists, so an existing file
+                    ' is deleted first.
+                    If System.IO.File.Exists(StringResources.GetString(1040315225)) Then System.IO.File.Delete(StringResources.GetString(1040315225))
+                    System.IO.File.Copy(dialog.FileName, StringResources.GetString(1040315225))
+                Catch
+                    If System.IO.File.Exists(StringResources.GetString(1040315189)) Then System.IO.File.Delete(StringResources.GetString(1040315189))
+                    System.IO.File.Copy(dialog.FileName, StringResources.GetString(1040315189))
+                End Try
+                LicenseManager.ShowXmlMessage(206, MsgBoxStyle.Information)
+            End Using
         Catch
             LicenseManager.ShowXmlMessage(123, MsgBoxStyle.Exclamation)
         End Try

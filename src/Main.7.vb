@@ -453,6 +453,7 @@ Wakeup:
                         SetBusy(LicenseManager.ApplyStockAdjustment(newRow, CInt(GetTextBox98().Text), CStr(GetComboBox100().SelectedValue), "ADD", ActiveTransaction, False, GetComboBox100().Text))
 
                     Catch
+                        SetBusy(False)
                     End Try
 
                     ' No point updating without errors, this means update without something errorenous - Logs must always write

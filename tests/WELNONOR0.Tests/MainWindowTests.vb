@@ -172,4 +172,25 @@ Public Class MainWindowTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub CompactingShowsTheSizesBeforeAndAfter()
+        Ui.Run(Sub()
+                   Dim window As Main = Ui.MainBehindGate()
+                   ' Rows written and then dropped leave free pages that compaction gives back.
+                   Using connection As New System.Data.SqlServerCe.SqlCeConnection(window.Connection.ConnectionString)
+                       connection.Open()
+                       Using command As New System.Data.SqlServerCe.SqlCeCommand("CREATE TABLE Scratch (Data TEXT); WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 2000) INSERT INTO Scratch SELECT hex(randomblob(100)) FROM n; DROP TABLE Scratch", connection)
+                           command.ExecuteNonQuery()
+                       End Using
+                   End Using
+                   Dim before As Long = New IO.FileInfo(CStr(window.CachedState())).Length
+                   Using answers As New Answers(DialogResult.OK)
+                       window.ToolStripMenuItem1.PerformClick()
+                       Dim after As Long = New IO.FileInfo(CStr(window.CachedState())).Length
+                       Assert.True(after < before)
+                       Assert.Equal({StringResources.GetString(1040312189) & Environment.NewLine & StringResources.GetString(1040310424) & before & Environment.NewLine & StringResources.GetString(1040310455) & after}, answers.Shown.ToArray())
+                   End Using
+               End Sub)
+    End Sub
+
 End Class

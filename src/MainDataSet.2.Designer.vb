@@ -651,7 +651,7 @@ Partial Public NotInheritable Class MainDataSet
             Me._fourthColumn.MaxLength = 10
             Me._fifthColumn.MaxLength = 4000
             Me._sixthColumn.AllowDBNull = false
-            Me._sixthColumn.MaxLength = 50
+            Me._sixthColumn.MaxLength = 4000
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _

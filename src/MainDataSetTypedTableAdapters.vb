@@ -261,9 +261,10 @@ Public NotInheritable Class MainTableAdapter
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Sub InitConnection()
-        ' Created with no connection string set. Every command shares this object, so a
+        ' Created on the program's database. Every command shares this object, so a
         ' ConnectionString set on it later reaches all of them.
         Me._connection = New Global.System.Data.SqlServerCe.SqlCeConnection
+        Me._connection.ConnectionString = "Data Source = " & Global.WELNONOR._0.My.MySettings.Default.MyBillingConString
     End Sub
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _

@@ -175,6 +175,7 @@ Public NotInheritable Class MainTableAdapter2
 	<System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
 	Private Sub InitConnection()
 		Me._connection = New SqlCeConnection
+		Me._connection.ConnectionString = "Data Source = " & Global.WELNONOR._0.My.MySettings.Default.MyBillingConString
 	End Sub
 	
 	<System.Diagnostics.DebuggerNonUserCodeAttribute()>  _

@@ -150,6 +150,7 @@ Public NotInheritable Class RecordTableAdapter2
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Sub InitConnection()
         Me._connection = New Global.System.Data.SqlServerCe.SqlCeConnection()
+        Me._connection.ConnectionString = "Data Source = " & Global.WELNONOR._0.My.MySettings.Default.MyBillingConString
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _

@@ -99,7 +99,7 @@ Public Class MultiSale
             'Variables
             Dim SaleRow As DataGridViewRow = Me.DG_Sale.SelectedRows(0)
 
-            Me.Cmb_Branch_Sale.SelectedItem = SaleRow.Cells(StringResources.GetString(1040316946))
+            Me.Cmb_Branch_Sale.SelectedValue = SaleRow.Cells(StringResources.GetString(1040316946)).Value
             Me.Txt_ID_Sale.Text = SaleRow.Cells(StringResources.GetString(1040318208)).Value
             Me.Txt_Desc_Sale.Text = SaleRow.Cells(StringResources.GetString(1040317276)).Value
             Me.DT_Date_Sale.Value = CDate(SaleRow.Cells(StringResources.GetString(1040317282)).Value)
@@ -294,7 +294,7 @@ Public Class MultiSale
             'Variables
             Dim SaleRow As DataGridViewRow = Me.DG_Sale.SelectedRows(0)
 
-            Me.Cmb_Branch_Sale.SelectedItem = SaleRow.Cells(StringResources.GetString(1040316946))
+            Me.Cmb_Branch_Sale.SelectedValue = SaleRow.Cells(StringResources.GetString(1040316946)).Value
             Me.Txt_ID_Sale.Text = SaleRow.Cells(StringResources.GetString(1040318208)).Value
             Me.Txt_Desc_Sale.Text = SaleRow.Cells(StringResources.GetString(1040317276)).Value
             Me.DT_Date_Sale.Value = CDate(SaleRow.Cells(StringResources.GetString(1040317282)).Value)
@@ -426,6 +426,9 @@ Public Class MultiSale
             End If
 
         Catch ex As Exception
+            Me.MultiState = False
+            e.Status = UpdateStatus.SkipAllRemainingRows
+            Exit Sub
         End Try
 
         'Check User Permissions

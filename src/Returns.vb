@@ -376,9 +376,9 @@ Public Class Returns
         itmid = CInt(DR("Units_Sales"))
         rowstatus = CStr(DR("Item_ID"))
         Try
-            ' A false result leaves Retvalue false, and RecordButton_Click checks it after Update
-            ' to roll back the whole save. The last assignment below wins, so this row's status is
-            ' to skip every remaining row.
+            ' A false result or a throw leaves Retvalue false, and RecordButton_Click checks it
+            ' after Update to roll back the whole save. The last assignment below wins, so this
+            ' row's status is to skip every remaining row.
             Retvalue = LicenseManager.ApplyStockAdjustment(DR, itmid, rowstatus, "Return", _General.ActiveTransaction, True, String.Empty)
             If Not Retvalue Then
                 e.Status = System.Data.UpdateStatus.ErrorsOccurred
@@ -386,6 +386,9 @@ Public Class Returns
                 Exit Sub
             End If
         Catch exp As Exception
+            Retvalue = False
+            e.Status = System.Data.UpdateStatus.SkipAllRemainingRows
+            Exit Sub
         End Try
         Dim COM_Table As DataTable
         Dim COM_Multi As SSDataCompact

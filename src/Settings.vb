@@ -173,7 +173,7 @@ Public Class Settings
         'Starting colour for the Data Form
         Try
             'Preferentance
-            CD.ShowDialog()
+            If CD.ShowDialog() <> DialogResult.OK Then Exit Sub
             '============
             Me.SsPanel1.StartColor = CD.Color
             SsPanel1.Refresh()
@@ -193,7 +193,7 @@ Public Class Settings
         'Ending colour for the Data Form
         Try
             'Preferentance
-            CD.ShowDialog()
+            If CD.ShowDialog() <> DialogResult.OK Then Exit Sub
             '============
             Me.SsPanel1.EndColor = CD.Color
             SsPanel1.Refresh()
@@ -273,7 +273,7 @@ Public Class Settings
                 End If
             End If
             'Preferences
-            If UCase(My.Forms.Main.SelectedItem.UserLevel) <> "SUPERVISOR" And My.Forms.Main.SelectedItem.UserLevel <> String.Empty Then
+            If UCase(My.Forms.Main.SelectedItem.UserLevel) <> "SUPERVISOR" And My.Forms.Main.SelectedItem.UserLevel <> String.Empty And cnnA.Filter <> DT.Rows.Item(5).Item("Value") Then
                 LicenseManager.ShowXmlMessage(311, MsgBoxStyle.Exclamation)
                 'Preferences
                 DT.Rows.Item(5).Item("Value") = "Enabled"

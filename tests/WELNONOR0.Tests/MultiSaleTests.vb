@@ -63,6 +63,26 @@ Public Class MultiSaleTests
     End Sub
 
     <Fact>
+    Public Sub EditAndDoubleClickSelectTheLinesBranch()
+        Dim branches() As Object = Nothing
+        Assert.Empty(Open(Sub(w)
+                              Dim list As New DataTable ' the branches as Load binds them (its SQL is hidden)
+                              list.Columns.Add("Id") : list.Columns.Add("Name")
+                              list.Rows.Add("B0", "North") : list.Rows.Add("B1", "South")
+                              w.Cmb_Branch_Sale.DataSource = list
+                              w.Cmb_Branch_Sale.DisplayMember = "Name" : w.Cmb_Branch_Sale.ValueMember = "Id"
+                              AddLine(w)
+                              w.Btn_Edit.PerformClick()
+                              Dim edited As Object = w.Cmb_Branch_Sale.SelectedValue
+                              w.Cmb_Branch_Sale.SelectedIndex = 0
+                              Ui.Raise(w.DG_Sale, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
+                              branches = {edited, w.Cmb_Branch_Sale.SelectedValue}
+                              w.Txt_ID_Sale.Text = ""
+                          End Sub))
+        Assert.Equal({"B1", "B1"}, branches)
+    End Sub
+
+    <Fact>
     Public Sub EditRefusesWithoutALine()
         Assert.Equal({Ui.Message(308)}, Open(Sub(w) w.Btn_Edit.PerformClick()))
     End Sub

@@ -15,7 +15,7 @@ Public Class SettingsSearchTermsTests
                    main.SetCurrentSelection(loaded)
                    Using a As New Answers(DialogResult.OK) With {.Work = Sub(w)
                                                                              Dim window As Settings = TryCast(w, Settings)
-                                                                             If window Is Nothing Then Exit Sub ' the colour dialog
+                                                                             If window Is Nothing Then w.DialogResult = DialogResult.OK : Exit Sub ' the colour dialog, its colour taken
                                                                              window.Cmb_Alert.Text = "Enabled"
                                                                              Ui.ClickLink(window.LL_Start)
                                                                              window.Btn_Save.PerformClick()
@@ -30,6 +30,46 @@ Public Class SettingsSearchTermsTests
                    Dim stored As DataTable = New TordeVio.SSDataCompact(CStr(main.CachedState())) With {.SelectCommand = "SELECT * FROM Settings"}.GetData(New DataTable, False)
                    Assert.Equal("Enabled", stored.Select("Name = 'Alerts'")(0)("Value"))
                    Assert.Equal(black, stored.Select("Name = 'StartColor'")(0)("Value"))
+               End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData(True)>
+    <InlineData(False)>
+    Public Sub SettingsKeepsTheColoursWhenAColourDialogIsCancelled(ByVal start As Boolean)
+        Ui.Run(Sub()
+                   Dim main As Main = Ui.MainBehindGate()
+                   Dim colours() As Integer = Nothing
+                   Using a As New Answers(DialogResult.OK) With {.Work = Sub(w)
+                                                                             Dim window As Settings = TryCast(w, Settings)
+                                                                             If window Is Nothing Then Exit Sub ' the colour dialog, closed: Cancel
+                                                                             Ui.ClickLink(If(start, window.LL_Start, window.LL_End))
+                                                                             colours = {window.SsPanel1.StartColor.ToArgb(), window.SsPanel1.EndColor.ToArgb()}
+                                                                             window.Btn_Save.PerformClick()
+                                                                         End Sub}
+                       main.SettingsMenuItem.PerformClick()
+                   End Using
+                   Assert.Equal({Color.Silver.ToArgb(), Color.WhiteSmoke.ToArgb()}, colours) ' the panel's own, as no colour is stored
+                   Dim stored As DataTable = New TordeVio.SSDataCompact(CStr(main.CachedState())) With {.SelectCommand = "SELECT * FROM Settings WHERE Name LIKE '%Color'"}.GetData(New DataTable, False)
+                   Assert.Equal({"", ""}, stored.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Value"))))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SettingsSavedByANonSupervisorLeavesAnUnchangedSecurityAsItIs()
+        Ui.Run(Sub()
+                   Dim main As Main = Ui.MainBehindGate()
+                   Dim loaded As Main.AppSettings = main.GetCurrentSelection()
+                   loaded.Title = "Disabled" : loaded.Filter = "Disabled" ' the Logging and Security rows, as MainLoad reads them
+                   main.SetCurrentSelection(loaded)
+                   main.SetSelectedItem(New LicenseManager.UserPermissions With {.UserLevel = "Clerk"})
+                   Using a As New Answers(DialogResult.OK) With {.Work = Sub(w) CType(w, Settings).Btn_Save.PerformClick()}
+                       main.SettingsMenuItem.PerformClick()
+                       Assert.Equal({"Settings"}, a.Shown) ' no refusal
+                   End Using
+                   Assert.Equal("Disabled", main.GetCurrentSelection().Filter)
+                   Dim stored As DataTable = New TordeVio.SSDataCompact(CStr(main.CachedState())) With {.SelectCommand = "SELECT * FROM Settings WHERE Name = 'Security'"}.GetData(New DataTable, False)
+                   Assert.Equal("Disabled", stored.Rows(0)("Value"))
                End Sub)
     End Sub
 

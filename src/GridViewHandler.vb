@@ -44,10 +44,10 @@ Partial Friend NotInheritable Class TabHelper
         Dim combos As New List(Of ComboBox), products As New List(Of ComboBox)
         With My.Forms.Main
             If page.Name = StringResources.GetString(1040305607) Then
-                combos.Add(.GetComboBox100())
+                combos.Add(.BranchComboBox)
             ElseIf page.Name = StringResources.GetString(1040305697) Then
-                combos.AddRange(New ComboBox() {.GetFirstComboBox(), .GetThirdComboBox(), .GetFifthComboBox(), .GetComboBox24()})
-                products.AddRange(New ComboBox() {.GetSecondComboBox(), .GetFourthComboBox(), .GetComboBox1()})
+                combos.AddRange(New ComboBox() {.BranchPurchaseComboBox, .BranchSaleComboBox, .OriginTranComboBox, .DestTranComboBox})
+                products.AddRange(New ComboBox() {.NamePurchaseComboBox, .NameSaleComboBox, .NameTranComboBox})
             End If
         End With
         BindChoices(combos, StringResources.GetString(1040305855), StringResources.GetString(1040316930))

@@ -172,10 +172,10 @@ Partial Friend Module LicenseManager
     ''' </summary>
     Friend Sub UpdateNavigationLinks(ByVal screen As String)
         With My.Forms.Main
-            .GetLinkLabel86().Enabled = .PageNavigator.First_Page_Link
-            .GetLinkLabel88().Enabled = .PageNavigator.Previous_Page_Link
-            .GetLinkLabel90().Enabled = .PageNavigator.Next_Page_Link
-            .GetLinkLabel92().Enabled = .PageNavigator.Last_Page_Link
+            .FirstLink.Enabled = .PageNavigator.First_Page_Link
+            .PreviousLink.Enabled = .PageNavigator.Previous_Page_Link
+            .NextLink.Enabled = .PageNavigator.Next_Page_Link
+            .LastLink.Enabled = .PageNavigator.Last_Page_Link
         End With
     End Sub
 

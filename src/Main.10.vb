@@ -15,7 +15,7 @@ Partial Public Class Main
 
         ' Both required boxes must be filled. Leaving here keeps the current mode and panels as
         ' they are.
-        If GetSeventhTextBox().Text = String.Empty Or GetSixthTextBox().Text = String.Empty Then
+        If IdBranchTextBox.Text = String.Empty Or NameBranchTextBox.Text = String.Empty Then
             LicenseManager.ShowXmlMessage(328, MsgBoxStyle.Information)
             Exit Sub
         End If
@@ -29,9 +29,9 @@ Partial Public Class Main
                     Dim newRow As DataRow
                     newRow = DataTable.NewRow
                     newRow.Item(StringResources.GetString(1040318219)) = System.Guid.NewGuid
-                    newRow.Item(StringResources.GetString(1040316930)) = GetSeventhTextBox().Text
-                    newRow.Item(StringResources.GetString(1040315198)) = GetSixthTextBox().Text
-                    newRow.Item(StringResources.GetString(1040316991)) = GetFifthTextBox().Text
+                    newRow.Item(StringResources.GetString(1040316930)) = IdBranchTextBox.Text
+                    newRow.Item(StringResources.GetString(1040315198)) = NameBranchTextBox.Text
+                    newRow.Item(StringResources.GetString(1040316991)) = LocationBranchTextBox.Text
 
                     ' The row is added to the table before Update, so it stays in memory even when
                     ' Update reports errors, until the Requery below reloads the table.
@@ -39,14 +39,14 @@ Partial Public Class Main
 
                     ' Errors are checked before Update too, so errors already recorded on the
                     ' shared data object stop the save.
-                    If GetDataCompact().Errors.HasErrors Then
+                    If DataStore.Errors.HasErrors Then
                         LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
                         Exit Select
                     End If
 
-                    GetDataCompact().Update(DataTable)
+                    DataStore.Update(DataTable)
 
-                    If GetDataCompact().Errors.HasErrors Then
+                    If DataStore.Errors.HasErrors Then
                         LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
                         Exit Select
                     End If
@@ -62,7 +62,7 @@ Partial Public Class Main
 
                     ' Only the first matching row is edited. With no selected row, SelectedRows(0)
                     ' throws and the catch below shows message 106.
-                    rowNumbers = GetDataCompact().FindSingle(DataTable, StringResources.GetString(1040316930), StringResources.GetString(1040316930), CType(GetRecordGrid().SelectedRows(0).Cells(StringResources.GetString(1040316930)).Value, String)).RowNumbers
+                    rowNumbers = DataStore.FindSingle(DataTable, StringResources.GetString(1040316930), StringResources.GetString(1040316930), CType(BranchesGrid.SelectedRows(0).Cells(StringResources.GetString(1040316930)).Value, String)).RowNumbers
 
                     Dim editedRow As DataRow
                     editedRow = DataTable.Rows.Item(rowNumbers(0))
@@ -70,18 +70,18 @@ Partial Public Class Main
                     ' Editing writes a new Guid into the same column that an insert fills, so that
                     ' value changes on every save of the row.
                     editedRow.Item(StringResources.GetString(1040318219)) = System.Guid.NewGuid
-                    editedRow.Item(StringResources.GetString(1040316930)) = GetSeventhTextBox().Text
-                    editedRow.Item(StringResources.GetString(1040315198)) = GetSixthTextBox().Text
-                    editedRow.Item(StringResources.GetString(1040316991)) = GetFifthTextBox().Text
+                    editedRow.Item(StringResources.GetString(1040316930)) = IdBranchTextBox.Text
+                    editedRow.Item(StringResources.GetString(1040315198)) = NameBranchTextBox.Text
+                    editedRow.Item(StringResources.GetString(1040316991)) = LocationBranchTextBox.Text
 
-                    If GetDataCompact().Errors.HasErrors Then
+                    If DataStore.Errors.HasErrors Then
                         LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
                         Exit Select
                     End If
 
-                    GetDataCompact().Update(DataTable)
+                    DataStore.Update(DataTable)
 
-                    If GetDataCompact().Errors.HasErrors Then
+                    If DataStore.Errors.HasErrors Then
                         LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
                         Exit Select
                     End If
@@ -94,15 +94,15 @@ Partial Public Class Main
 
         ' This runs after both cases and also after an error, because Exit Select only leaves the
         ' Select. The view is rebound because Requery returns the table that the grid should show.
-        DataTable = GetDataCompact().Requery(DataTable)
+        DataTable = DataStore.Requery(DataTable)
         RecordView.Table = DataTable
-        GetSeventhTextBox().Enabled = True
-        GetSixthTextBox().Enabled = True
+        IdBranchTextBox.Enabled = True
+        NameBranchTextBox.Enabled = True
         ' Buttons and the grid are re-enabled and the edit panel locked, whatever the save
         ' outcome.
-        GetSsPanel82().Enabled = True
-        GetFirstPanel().Enabled = False
-        GetRecordGrid().Enabled = True
+        TaskPanel.Enabled = True
+        BranchesPanel.Enabled = False
+        BranchesGrid.Enabled = True
 
         LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040305809))
 
@@ -119,7 +119,7 @@ Partial Public Class Main
 
         ' This needs a selected row. There is no try here, so SelectedRows(0) throws when none is
         ' selected.
-        Dim selectedRow As DataGridViewRow = GetDataGridView38().SelectedRows(0)
+        Dim selectedRow As DataGridViewRow = AlertsGrid.SelectedRows(0)
 
         Dim dataCompact As New TordeVio.SSDataCompact(CType(CachedState(), String), GetHeaderText())
         Dim limitValues As TordeVio.SSResultLimitValues
@@ -196,7 +196,7 @@ Partial Public Class Main
         Try
             ' Columns.Remove throws when the column is absent. The catch turns later calls, made
             ' after the column is gone, into no-ops.
-            GetDataGridView38().Columns.Remove(StringResources.GetString(1040318219))
+            AlertsGrid.Columns.Remove(StringResources.GetString(1040318219))
         Catch ex As Exception
 
         End Try
@@ -208,9 +208,9 @@ Partial Public Class Main
 #Region "Cancela operação edição linha"
     Private Sub EnableRecordEditing(ByVal e As Object, ByVal [as] As EventArgs) Handles CancelAlertButton.Click
 
-        GetSSPanel28().Enabled = False
-        GetDataGridView38().Enabled = True
-        GetSsPanel82().Enabled = True
+        AlertPanel.Enabled = False
+        AlertsGrid.Enabled = True
+        TaskPanel.Enabled = True
 
     End Sub
 
@@ -226,13 +226,13 @@ Partial Public Class Main
         settingsTable = dataCompact.GetData(settingsTable, False)
         ' The settings query must return at least one row, or Rows(0) throws. Nothing here catches
         ' that.
-        settingsTable.Rows(0).Item(StringResources.GetString(1040317329)) = GetComboBox30().Text
+        settingsTable.Rows(0).Item(StringResources.GetString(1040317329)) = AlertComboBox.Text
 
         Dim settings As New AppSettings()
         settings = GetCurrentSelection()
 
         ' The in-memory selection takes the new owner only once Update has stored it.
-        settings.Owner = GetComboBox30().Text
+        settings.Owner = AlertComboBox.Text
 
         dataCompact.Update(settingsTable)
 
@@ -242,9 +242,9 @@ Partial Public Class Main
         End If
         SetCurrentSelection(settings)
 
-        GetSSPanel28().Enabled = False
-        GetDataGridView38().Enabled = True
-        GetSsPanel82().Enabled = True
+        AlertPanel.Enabled = False
+        AlertsGrid.Enabled = True
+        TaskPanel.Enabled = True
 
     End Sub
 
@@ -253,8 +253,8 @@ Partial Public Class Main
 #Region "Botão cancelar novo registro"
     Private Sub CancelAdd(ByVal e As Object, ByVal [as] As EventArgs) Handles CancelInfoButton.Click
 
-        GetLeftPanel().Enabled = False
-        GetLinkLabel96().Enabled = True
+        InfoPanel.Enabled = False
+        EditLink.Enabled = True
 
         SetMode(String.Empty)
 
@@ -274,35 +274,35 @@ Partial Public Class Main
         ' The table is treated as a single record in row 0. When it is empty, a blank row is added
         ' first and then filled.
         If targetTable.Rows.Count <> 0 Then
-            targetTable.Rows.Item(0).Item(StringResources.GetString(1040315198)) = GetAmountTextBox().Text
-            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317349)) = GetCodeTextBox().Text
-            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317367)) = GetDescriptionTextBox().Text
-            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317389)) = GetNameTextBox().Text
-            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317379)) = GetEighthTextBox().Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040315198)) = NameInfoTextBox.Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317349)) = TelephoneInfoTextBox.Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317367)) = AddressInfoTextBox.Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317389)) = FaxInfoTextBox.Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317379)) = EmailTextBox.Text
 
         Else
             newRow = DataTable.NewRow
             DataTable.Rows.Add(newRow)
-            targetTable.Rows.Item(0).Item(StringResources.GetString(1040315198)) = GetAmountTextBox().Text
-            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317349)) = GetCodeTextBox().Text
-            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317367)) = GetDescriptionTextBox().Text
-            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317389)) = GetNameTextBox().Text
-            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317379)) = GetEighthTextBox().Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040315198)) = NameInfoTextBox.Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317349)) = TelephoneInfoTextBox.Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317367)) = AddressInfoTextBox.Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317389)) = FaxInfoTextBox.Text
+            targetTable.Rows.Item(0).Item(StringResources.GetString(1040317379)) = EmailTextBox.Text
         End If
 
-        GetDataCompact().Update(DataTable)
+        DataStore.Update(DataTable)
 
-        If GetDataCompact().Errors.HasErrors = True Then
+        If DataStore.Errors.HasErrors = True Then
             LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
             Exit Sub
         End If
 
         ' The requery and reset run only when Update succeeds. On errors, the mode and panels stay
         ' as they were.
-        DataTable = GetDataCompact().Requery(DataTable)
+        DataTable = DataStore.Requery(DataTable)
 
-        GetLeftPanel().Enabled = False
-        GetLinkLabel96().Enabled = True
+        InfoPanel.Enabled = False
+        EditLink.Enabled = True
 
         SetMode(String.Empty)
 
@@ -389,27 +389,27 @@ Partial Public Class Main
 
             ' Controls are locked and edit mode is set before the selection is read. That is why
             ' the catch below has to undo each of these steps.
-            GetMainGrid().Enabled = False
-            GetFirstTabControl().Enabled = True
+            TransactionGrid.Enabled = False
+            TransactionTabControl.Enabled = True
             SetMode(StringResources.GetString(1040303396))
 
-            GetLinkLabel92().Enabled = False
-            GetLinkLabel86().Enabled = False
-            GetLinkLabel88().Enabled = False
-            GetLinkLabel90().Enabled = False
-            GetSsPanel82().Enabled = False
+            LastLink.Enabled = False
+            FirstLink.Enabled = False
+            PreviousLink.Enabled = False
+            NextLink.Enabled = False
+            TaskPanel.Enabled = False
 
             ' SelectedRows(0) throws when no row is selected. Message 308 is shown and the grid,
             ' tabs, links and mode are put back.
             Try
-                selectedRow = GetMainGrid().SelectedRows(0)
+                selectedRow = TransactionGrid.SelectedRows(0)
             Catch
                 LicenseManager.ShowXmlMessage(308, MsgBoxStyle.Exclamation)
-                GetMainGrid().Enabled = True
-                GetFirstTabControl().Enabled = False
+                TransactionGrid.Enabled = True
+                TransactionTabControl.Enabled = False
                 LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040317399))
                 SetMode(String.Empty)
-                GetSsPanel82().Enabled = True
+                TaskPanel.Enabled = True
                 Exit Sub
             End Try
 
@@ -433,22 +433,22 @@ Partial Public Class Main
 
                 Case StringResources.GetString(1040317261)
 
-                    GetFirstTabControl().SelectedTab = GetFirstTabPage()
+                    TransactionTabControl.SelectedTab = PurchaseTab
                     ' secondRows(0) throws when the lookup finds no match, and the outer catch
                     ' restores the screen.
-                    GetFirstComboBox().Text = secondRows(0).Item(StringResources.GetString(1040315198))
-                    GetTenthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
-                    GetNinthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
-                    GetFirstDateTimePicker().Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
-                    GetEleventhTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
-                    GetSecondComboBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
+                    BranchPurchaseComboBox.Text = secondRows(0).Item(StringResources.GetString(1040315198))
+                    IdPurchaseTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
+                    DescPurchaseTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
+                    PurchaseDatePicker.Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
+                    UnitsPurchaseTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
+                    NamePurchaseComboBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
 
                 Case StringResources.GetString(1040311448)
 
-                    GetFirstTabControl().SelectedTab = GetSecondTabPage()
-                    GetThirdComboBox().Text = secondRows(0).Item(StringResources.GetString(1040315198))
-                    GetSecondTabCodeTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
-                    GetTwelfthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
+                    TransactionTabControl.SelectedTab = SaleTab
+                    BranchSaleComboBox.Text = secondRows(0).Item(StringResources.GetString(1040315198))
+                    IdSaleTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
+                    DescSaleTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
                     ' The price cells get their own try so that a bad value shows message 342 and
                     ' restores the screen. Fields filled above keep their values.
                     Try
@@ -456,38 +456,38 @@ Partial Public Class Main
                         SaleValueLabel.Text = selectedRow.Cells.Item(StringResources.GetString(1040311467)).Value
                     Catch
                         LicenseManager.ShowXmlMessage(342, MsgBoxStyle.Exclamation)
-                        GetSsPanel82().Enabled = True
-                        GetFirstTabControl().Enabled = False
-                        GetMainGrid().Enabled = True
+                        TaskPanel.Enabled = True
+                        TransactionTabControl.Enabled = False
+                        TransactionGrid.Enabled = True
                         LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040303063))
                         SetMode(String.Empty)
-                        GetSsPanel82().Enabled = True
+                        TaskPanel.Enabled = True
                         Exit Sub
                     End Try
-                    GetSecondDateTimePicker().Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
-                    GetThirteenthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
-                    GetFourthComboBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
+                    SaleDatePicker.Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
+                    UnitsSaleTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
+                    NameSaleComboBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
 
                 Case StringResources.GetString(1040308546)
 
-                    GetFirstTabControl().SelectedTab = GetFifthTabPage()
-                    GetFifthComboBox().Text = firstRows(0).Item(StringResources.GetString(1040315198))
-                    GetComboBox24().Text = secondRows(0).Item(StringResources.GetString(1040315198))
-                    GetTextBox22().Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
-                    GetTextBox18().Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
-                    GetDateTimePicker52().Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
-                    GetTextBox20().Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
-                    GetComboBox1().Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
+                    TransactionTabControl.SelectedTab = TransferTab
+                    OriginTranComboBox.Text = firstRows(0).Item(StringResources.GetString(1040315198))
+                    DestTranComboBox.Text = secondRows(0).Item(StringResources.GetString(1040315198))
+                    IdTranTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
+                    DescTranTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
+                    TransferDatePicker.Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
+                    UnitsTranTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
+                    NameTranComboBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
 
             End Select
 
         Catch
             LicenseManager.ShowXmlMessage(109, MsgBoxStyle.Exclamation)
-            GetMainGrid().Enabled = True
-            GetFirstTabControl().Enabled = False
+            TransactionGrid.Enabled = True
+            TransactionTabControl.Enabled = False
             LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040317399))
             SetMode(String.Empty)
-            GetSsPanel82().Enabled = True
+            TaskPanel.Enabled = True
         End Try
 
     End Sub
@@ -506,7 +506,7 @@ Partial Public Class Main
             Dim lookupTable As DataTable
             Dim firstFilter, secondFilter As String
             Dim secondRows As DataRow()
-            Dim selectedRow As DataGridViewRow = GetMainGrid().SelectedRows(0)
+            Dim selectedRow As DataGridViewRow = TransactionGrid.SelectedRows(0)
 
             dataCompact = New TordeVio.SSDataCompact(CType(CachedState(), String), GetHeaderText())
             lookupTable = New DataTable()
@@ -526,39 +526,39 @@ Partial Public Class Main
 
                 Case StringResources.GetString(1040317261)
 
-                    GetFirstTabControl().SelectedTab = GetFirstTabPage()
-                    GetFirstComboBox().Text = secondRows(0).Item(StringResources.GetString(1040315198))
-                    GetTenthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
-                    GetNinthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
-                    GetFirstDateTimePicker().Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
-                    GetEleventhTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
-                    GetSecondComboBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
+                    TransactionTabControl.SelectedTab = PurchaseTab
+                    BranchPurchaseComboBox.Text = secondRows(0).Item(StringResources.GetString(1040315198))
+                    IdPurchaseTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
+                    DescPurchaseTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
+                    PurchaseDatePicker.Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
+                    UnitsPurchaseTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
+                    NamePurchaseComboBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
 
                 Case StringResources.GetString(1040311448)
 
-                    GetFirstTabControl().SelectedTab = GetSecondTabPage()
-                    GetThirdComboBox().Text = secondRows(0).Item(StringResources.GetString(1040315198))
-                    GetSecondTabCodeTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
-                    GetTwelfthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
-                    GetSecondDateTimePicker().Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
-                    GetThirteenthTextBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
-                    GetFourthComboBox().Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
+                    TransactionTabControl.SelectedTab = SaleTab
+                    BranchSaleComboBox.Text = secondRows(0).Item(StringResources.GetString(1040315198))
+                    IdSaleTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
+                    DescSaleTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
+                    SaleDatePicker.Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
+                    UnitsSaleTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
+                    NameSaleComboBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
 
                 Case StringResources.GetString(1040308546)
 
-                    GetFirstTabControl().SelectedTab = GetFifthTabPage()
-                    GetFifthComboBox().Text = firstRows(0).Item(StringResources.GetString(1040315198))
-                    GetComboBox24().Text = secondRows(0).Item(StringResources.GetString(1040315198))
-                    GetTextBox22().Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
-                    GetTextBox18().Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
-                    GetDateTimePicker52().Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
-                    GetTextBox20().Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
-                    GetComboBox1().Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
+                    TransactionTabControl.SelectedTab = TransferTab
+                    OriginTranComboBox.Text = firstRows(0).Item(StringResources.GetString(1040315198))
+                    DestTranComboBox.Text = secondRows(0).Item(StringResources.GetString(1040315198))
+                    IdTranTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040318208)).Value
+                    DescTranTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040317276)).Value
+                    TransferDatePicker.Value = selectedRow.Cells.Item(StringResources.GetString(1040317282)).Value
+                    UnitsTranTextBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040317305)).Value
+                    NameTranComboBox.Text = selectedRow.Cells.Item(StringResources.GetString(1040311437)).Value
 
             End Select
 
             ' The shown tab is stored so LoadSelectedRecord can choose which permission to check.
-            ActiveTab = GetFirstTabControl().SelectedTab
+            ActiveTab = TransactionTabControl.SelectedTab
 
             imageTable = New DataTable()
             ' Concatenating String.Empty gives a String from the cell's Object value.
@@ -573,14 +573,14 @@ Partial Public Class Main
                 ' picture box unchanged.
                 imageStream = New MemoryStream()
 
-                GetDataCompact().ReadBLOB(imageTable.Rows(0), StringResources.GetString(1040318303), imageStream)
+                DataStore.ReadBLOB(imageTable.Rows(0), StringResources.GetString(1040318303), imageStream)
 
                 ' A read error or an empty stream falls back to an image file whose path starts
                 ' with the footer text.
-                If (GetDataCompact().Errors.HasErrors = False And imageStream.Length <> 0) Then
-                    GetRecordPictureBox().Image = Image.FromStream(imageStream)
+                If (DataStore.Errors.HasErrors = False And imageStream.Length <> 0) Then
+                    CompanyPictureBox.Image = Image.FromStream(imageStream)
                 Else
-                    GetRecordPictureBox().ImageLocation = GetFooterText() & StringResources.GetString(1040315323)
+                    CompanyPictureBox.ImageLocation = GetFooterText() & StringResources.GetString(1040315323)
                 End If
 
             Catch

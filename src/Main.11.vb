@@ -11,15 +11,15 @@ Partial Public Class Main
         Dim TheButton As Button = CType(e, Button)
 
         If GetCurrentSelection().Filter = StringResources.GetString(1040318345) Then
-            If GetFirstTabControl().SelectedTab.Name = StringResources.GetString(1040309944) And SelectedItem().CanAdd = False Then
+            If TransactionTabControl.SelectedTab.Name = StringResources.GetString(1040309944) And SelectedItem().CanAdd = False Then
                 LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                 GoTo RefreshView
             End If
-            If GetFirstTabControl().SelectedTab.Name = StringResources.GetString(1040303072) And SelectedItem().CanEdit = False Then
+            If TransactionTabControl.SelectedTab.Name = StringResources.GetString(1040303072) And SelectedItem().CanEdit = False Then
                 LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                 GoTo RefreshView
             End If
-            If GetFirstTabControl().SelectedTab.Name = StringResources.GetString(1040308532) And SelectedItem().CanDelete = False Then
+            If TransactionTabControl.SelectedTab.Name = StringResources.GetString(1040308532) And SelectedItem().CanDelete = False Then
                 LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                 GoTo RefreshView
             End If
@@ -32,20 +32,20 @@ Partial Public Class Main
         ds.SelectCommand = StringResources.GetString(1040317409)
 
         dt = ds.GetData(dt, False)
-        filter = StringResources.GetString(1040311528) & GetFifthComboBox().Text.Replace("'", "''") & StringResources.GetString(1040316661)
+        filter = StringResources.GetString(1040311528) & OriginTranComboBox.Text.Replace("'", "''") & StringResources.GetString(1040316661)
         Dim ItemVals() As DataRow = dt.Select(filter)
         Dim SumToReduce As Integer = 0
         Dim SumToAdd As Integer = 0
         Select Case TheButton.Name
             Case StringResources.GetString(1040308453)
-                If GetTenthTextBox().Text = String.Empty Or GetEleventhTextBox().Text = String.Empty Then _
+                If IdPurchaseTextBox.Text = String.Empty Or UnitsPurchaseTextBox.Text = String.Empty Then _
                     LicenseManager.ShowXmlMessage(328, MsgBoxStyle.Exclamation) : Exit Sub
 
                 Dim AccountsFilter, TransactionType As String
                 Dim rows() As DataRow
 
                 TransactionType = GetMode()
-                AccountsFilter = StringResources.GetString(1040311528) & GetFirstComboBox().Text.Replace("'", "''") & StringResources.GetString(1040316661)
+                AccountsFilter = StringResources.GetString(1040311528) & BranchPurchaseComboBox.Text.Replace("'", "''") & StringResources.GetString(1040316661)
                 rows = dt.Select(AccountsFilter)
 
                 Select Case TransactionType
@@ -55,38 +55,38 @@ Partial Public Class Main
                             Dim NewRwTran As DataRow
                             NewRwTran = DataTable.NewRow
                             NewRwTran.Item(StringResources.GetString(1040318219)) = Guid.NewGuid
-                            NewRwTran.Item(StringResources.GetString(1040317282)) = GetTransactionDatePicker().Value.Date
-                            NewRwTran.Item(StringResources.GetString(1040318208)) = GetTenthTextBox().Text
-                            NewRwTran.Item(StringResources.GetString(1040311437)) = GetSecondComboBox().Text
-                            NewRwTran.Item(StringResources.GetString(1040317276)) = GetNinthTextBox().Text
+                            NewRwTran.Item(StringResources.GetString(1040317282)) = PurchaseDatePicker.Value.Date
+                            NewRwTran.Item(StringResources.GetString(1040318208)) = IdPurchaseTextBox.Text
+                            NewRwTran.Item(StringResources.GetString(1040311437)) = NamePurchaseComboBox.Text
+                            NewRwTran.Item(StringResources.GetString(1040317276)) = DescPurchaseTextBox.Text
                             NewRwTran.Item(StringResources.GetString(1040317218)) = StringResources.GetString(1040317261)
-                            NewRwTran.Item(StringResources.GetString(1040317305)) = GetEleventhTextBox().Text
+                            NewRwTran.Item(StringResources.GetString(1040317305)) = UnitsPurchaseTextBox.Text
                             NewRwTran.Item(StringResources.GetString(1040316946)) = rows(0)(StringResources.GetString(1040316930))
                             DataTable.Rows.Add(NewRwTran)
                             Connection.Open()
                             ActiveTransaction = Connection.BeginTransaction()
-                            GetMainAdapter().Transaction = ActiveTransaction
-                            GetMainAdapter().SetTransaction(Connection)
+                            DataStore.Transaction = ActiveTransaction
+                            DataStore.SetTransaction(Connection)
                             InTransaction = True
-                            GetMainAdapter().Update(DataTable)
-                            If GetMainAdapter().Errors.HasErrors Then Throw New DataException()
+                            DataStore.Update(DataTable)
+                            If DataStore.Errors.HasErrors Then Throw New DataException()
 
                             Try
-                                SetBusy(LicenseManager.ApplyStockAdjustment(NewRwTran, CInt(GetEleventhTextBox().Text), CStr(rows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, GetFirstComboBox().Text))
+                                SetBusy(LicenseManager.ApplyStockAdjustment(NewRwTran, CInt(UnitsPurchaseTextBox.Text), CStr(rows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, BranchPurchaseComboBox.Text))
                             Catch : SetBusy(False) : End Try
 
-                            If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                            If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                 LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                 ActiveTransaction.Rollback()
                                 Connection.Close()
-                                GetMainAdapter().ReleaseTransaction()
+                                DataStore.ReleaseTransaction()
                                 InTransaction = False
                                 Exit Select
                             End If
                             ActiveTransaction.Commit()
 
                             Connection.Close()
-                            GetMainAdapter().ReleaseTransaction()
+                            DataStore.ReleaseTransaction()
                             InTransaction = False
                         Catch ex As Exception
 
@@ -94,7 +94,7 @@ Partial Public Class Main
                                 LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
                                 ActiveTransaction.Rollback()
                                 Connection.Close()
-                                GetMainAdapter().ReleaseTransaction()
+                                DataStore.ReleaseTransaction()
                                 InTransaction = False
                             Catch : End Try
 
@@ -104,7 +104,7 @@ Partial Public Class Main
                         Try
                             Dim CurrentRowNUmbersRepair As Collections.Generic.List(Of Integer)
 
-                            CurrentRowNUmbersRepair = GetMainAdapter().FindSingle(DataTable, StringResources.GetString(1040318219), StringResources.GetString(1040318219), GetMainGrid().SelectedRows(0).Cells(StringResources.GetString(1040318219)).Value.ToString).RowNumbers
+                            CurrentRowNUmbersRepair = DataStore.FindSingle(DataTable, StringResources.GetString(1040318219), StringResources.GetString(1040318219), TransactionGrid.SelectedRows(0).Cells(StringResources.GetString(1040318219)).Value.ToString).RowNumbers
 
                             Dim CurrentRow As DataRow = DataTable.Rows(CurrentRowNUmbersRepair(0))
                             With CurrentRow
@@ -112,15 +112,15 @@ Partial Public Class Main
                                 Dim OldTotal As Integer = 0
                                 Dim OldItemID As String = String.Empty
                                 .Item(StringResources.GetString(1040318219)) = Guid.NewGuid
-                                .Item(StringResources.GetString(1040317282)) = GetTransactionDatePicker().Value.Date
-                                .Item(StringResources.GetString(1040318208)) = GetTenthTextBox().Text
-                                .Item(StringResources.GetString(1040311437)) = GetSecondComboBox().Text
-                                .Item(StringResources.GetString(1040317276)) = GetNinthTextBox().Text
+                                .Item(StringResources.GetString(1040317282)) = PurchaseDatePicker.Value.Date
+                                .Item(StringResources.GetString(1040318208)) = IdPurchaseTextBox.Text
+                                .Item(StringResources.GetString(1040311437)) = NamePurchaseComboBox.Text
+                                .Item(StringResources.GetString(1040317276)) = DescPurchaseTextBox.Text
                                 OldItem = .Item(StringResources.GetString(1040317218))
                                 .Item(StringResources.GetString(1040317218)) = StringResources.GetString(1040317261)
-                                SumToReduce = GetEleventhTextBox().Text - .Item(StringResources.GetString(1040317305))
+                                SumToReduce = UnitsPurchaseTextBox.Text - .Item(StringResources.GetString(1040317305))
                                 OldTotal = .Item(StringResources.GetString(1040317305))
-                                .Item(StringResources.GetString(1040317305)) = GetEleventhTextBox().Text
+                                .Item(StringResources.GetString(1040317305)) = UnitsPurchaseTextBox.Text
 
                                 LastItemNumber = .Item(StringResources.GetString(1040316946))
                                 .Item(StringResources.GetString(1040316946)) = rows(0)(StringResources.GetString(1040316930))
@@ -132,10 +132,10 @@ Partial Public Class Main
                                 .Item(StringResources.GetString(1040317170)) = String.Empty
                                 Connection.Open()
                                 ActiveTransaction = Connection.BeginTransaction()
-                                GetMainAdapter().Transaction = ActiveTransaction
-                                GetMainAdapter().SetTransaction(Connection)
+                                DataStore.Transaction = ActiveTransaction
+                                DataStore.SetTransaction(Connection)
                                 InTransaction = True
-                                GetMainAdapter().Update(DataTable)
+                                DataStore.Update(DataTable)
                                 Try
 
                                     If OldItem <> .Item(StringResources.GetString(1040317218)) Then
@@ -151,52 +151,52 @@ Partial Public Class Main
                                 End Try
                                 If LastItemNumber <> .Item(StringResources.GetString(1040316946)) Or OldItem <> .Item(StringResources.GetString(1040317218)) Then
                                     If OldItem = .Item(StringResources.GetString(1040317218)) Then
-                                        SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetEleventhTextBox().Text - SumToReduce), LastItemNumber, StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
-                                        If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                                        SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(UnitsPurchaseTextBox.Text - SumToReduce), LastItemNumber, StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
+                                        If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                             LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                             ActiveTransaction.Rollback()
                                             Connection.Close()
-                                            GetMainAdapter().ReleaseTransaction()
+                                            DataStore.ReleaseTransaction()
                                             InTransaction = False
                                             Exit Select
                                         End If
 
                                     End If
-                                    SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetEleventhTextBox().Text), CStr(rows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, GetFirstComboBox().Text))
+                                    SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(UnitsPurchaseTextBox.Text), CStr(rows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, BranchPurchaseComboBox.Text))
 
-                                    If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                                    If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                         LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                         ActiveTransaction.Rollback()
                                         Connection.Close()
-                                        GetMainAdapter().ReleaseTransaction()
+                                        DataStore.ReleaseTransaction()
                                         InTransaction = False
                                         Exit Select
                                     End If
 
                                 Else
-                                    SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, SumToReduce, CStr(rows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, GetFirstComboBox().Text))
-                                    If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                                    SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, SumToReduce, CStr(rows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, BranchPurchaseComboBox.Text))
+                                    If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                         LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                         ActiveTransaction.Rollback()
                                         Connection.Close()
-                                        GetMainAdapter().ReleaseTransaction()
+                                        DataStore.ReleaseTransaction()
                                         InTransaction = False
                                         Exit Select
                                     End If
 
                                 End If
 
-                                If GetMainAdapter().Errors.HasErrors And IsBusy() Then
+                                If DataStore.Errors.HasErrors And IsBusy() Then
                                     LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                     ActiveTransaction.Rollback()
                                     Connection.Close()
-                                    GetMainAdapter().ReleaseTransaction()
+                                    DataStore.ReleaseTransaction()
                                     InTransaction = False
                                     Exit Select
                                 End If
                                 ActiveTransaction.Commit()
                                 Connection.Close()
-                                GetMainAdapter().ReleaseTransaction()
+                                DataStore.ReleaseTransaction()
                                 InTransaction = False
                             End With
 
@@ -206,7 +206,7 @@ Partial Public Class Main
                                 ActiveTransaction.Rollback()
 
                                 Connection.Close()
-                                GetMainAdapter().ReleaseTransaction()
+                                DataStore.ReleaseTransaction()
                                 InTransaction = False
                             Catch : End Try
                         End Try
@@ -216,13 +216,13 @@ Partial Public Class Main
             Case StringResources.GetString(1040305241)
                 If SalePriceBox().Text = String.Empty Then _
                     LicenseManager.ShowXmlMessage(332, MsgBoxStyle.Exclamation) : Exit Sub
-                If GetLossAccountTextBox().Text = String.Empty Or GetThirteenthTextBox().Text = String.Empty Then _
+                If IdSaleTextBox.Text = String.Empty Or UnitsSaleTextBox.Text = String.Empty Then _
                     LicenseManager.ShowXmlMessage(328, MsgBoxStyle.Exclamation) : Exit Sub
                 Dim ItemFilter As String
                 Dim ItemValRows() As DataRow
                 Dim OperationType As String
                 OperationType = GetMode()
-                ItemFilter = StringResources.GetString(1040311528) & GetThirdComboBox().Text.Replace("'", "''") & StringResources.GetString(1040316661)
+                ItemFilter = StringResources.GetString(1040311528) & BranchSaleComboBox.Text.Replace("'", "''") & StringResources.GetString(1040316661)
                 ItemValRows = dt.Select(ItemFilter)
 
                 Select Case OperationType
@@ -232,22 +232,22 @@ Partial Public Class Main
                             NewRwTransaction = DataTable.NewRow
 
                             NewRwTransaction.Item(StringResources.GetString(1040318219)) = Guid.NewGuid
-                            NewRwTransaction.Item(StringResources.GetString(1040317282)) = GetLossDatePicker().Value.Date
-                            NewRwTransaction.Item(StringResources.GetString(1040318208)) = GetLossAccountTextBox().Text
-                            NewRwTransaction.Item(StringResources.GetString(1040311437)) = GetFourthComboBox().Text
-                            NewRwTransaction.Item(StringResources.GetString(1040317276)) = GetTwelfthTextBox().Text
+                            NewRwTransaction.Item(StringResources.GetString(1040317282)) = SaleDatePicker.Value.Date
+                            NewRwTransaction.Item(StringResources.GetString(1040318208)) = IdSaleTextBox.Text
+                            NewRwTransaction.Item(StringResources.GetString(1040311437)) = NameSaleComboBox.Text
+                            NewRwTransaction.Item(StringResources.GetString(1040317276)) = DescSaleTextBox.Text
                             NewRwTransaction.Item(StringResources.GetString(1040317218)) = StringResources.GetString(1040311448)
-                            NewRwTransaction.Item(StringResources.GetString(1040317305)) = GetThirteenthTextBox().Text
+                            NewRwTransaction.Item(StringResources.GetString(1040317305)) = UnitsSaleTextBox.Text
                             NewRwTransaction.Item(StringResources.GetString(1040318283)) = SalePriceBox().Text
-                            NewRwTransaction.Item(StringResources.GetString(1040311467)) = Decimal.Multiply(CDec(SalePriceBox().Text), CDec(GetThirteenthTextBox().Text))
+                            NewRwTransaction.Item(StringResources.GetString(1040311467)) = Decimal.Multiply(CDec(SalePriceBox().Text), CDec(UnitsSaleTextBox.Text))
                             NewRwTransaction.Item(StringResources.GetString(1040316946)) = ItemValRows(0)(StringResources.GetString(1040316930))
 
                             Dim ds2 As New SSDataCompact(CStr(CachedState()), GetHeaderText())
                             Dim dt2 As New DataTable
-                            ds2.SelectCommand = StringResources.GetString(1040311549) & GetLossAccountTextBox().Text.Replace("'", "''") & StringResources.GetString(1040316653) & ItemValRows(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)
+                            ds2.SelectCommand = StringResources.GetString(1040311549) & IdSaleTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) & ItemValRows(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)
                             dt2 = ds2.GetData(dt2, False)
                             If dt2.Rows.Count = 0 Then LicenseManager.ShowXmlMessage(338, MsgBoxStyle.Exclamation) : Exit Sub
-                            If CInt(GetThirteenthTextBox().Text) > CInt(dt2.Rows(0).Item(StringResources.GetString(1040317305))) Then
+                            If CInt(UnitsSaleTextBox.Text) > CInt(dt2.Rows(0).Item(StringResources.GetString(1040317305))) Then
                                 MsgBox(StringResources.GetString(1040311339) & Environment.NewLine & StringResources.GetString(1040311416) & dt2.Rows(0).Item(StringResources.GetString(1040317305)) & StringResources.GetString(1040311685), MsgBoxStyle.Exclamation, Application.ProductName)
                                 Exit Sub
                             End If
@@ -256,37 +256,37 @@ Partial Public Class Main
 
                             Connection.Open()
                             ActiveTransaction = Connection.BeginTransaction()
-                            GetMainAdapter().Transaction = ActiveTransaction
-                            GetMainAdapter().SetTransaction(Connection)
+                            DataStore.Transaction = ActiveTransaction
+                            DataStore.SetTransaction(Connection)
                             InTransaction = True
-                            GetMainAdapter().Update(DataTable)
-                            If GetMainAdapter().Errors.HasErrors Then Throw New DataException()
+                            DataStore.Update(DataTable)
+                            If DataStore.Errors.HasErrors Then Throw New DataException()
 
                             Try
-                                SetBusy(LicenseManager.ApplyStockAdjustment(NewRwTransaction, CInt(GetThirteenthTextBox().Text), CStr(ItemValRows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
+                                SetBusy(LicenseManager.ApplyStockAdjustment(NewRwTransaction, CInt(UnitsSaleTextBox.Text), CStr(ItemValRows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
                             Catch
                                 SetBusy(False)
                             End Try
 
-                            If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                            If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                 LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                 ActiveTransaction.Rollback()
                                 Connection.Close()
-                                GetMainAdapter().ReleaseTransaction()
+                                DataStore.ReleaseTransaction()
                                 InTransaction = False
                                 Exit Select
                             End If
 
                             ActiveTransaction.Commit()
                             Connection.Close()
-                            GetMainAdapter().ReleaseTransaction()
+                            DataStore.ReleaseTransaction()
                             InTransaction = False
                         Catch ex As Exception
                             LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
                             Try
                                 ActiveTransaction.Rollback()
                                 Connection.Close()
-                                GetMainAdapter().ReleaseTransaction()
+                                DataStore.ReleaseTransaction()
                                 InTransaction = False
                             Catch : End Try
 
@@ -295,7 +295,7 @@ Partial Public Class Main
                         Try
                             Dim CurrentRowNUmbersRepair As Collections.Generic.List(Of Integer)
 
-                            CurrentRowNUmbersRepair = GetMainAdapter().FindSingle(DataTable, StringResources.GetString(1040318219), StringResources.GetString(1040318219), GetMainGrid().SelectedRows(0).Cells(StringResources.GetString(1040318219)).Value.ToString).RowNumbers
+                            CurrentRowNUmbersRepair = DataStore.FindSingle(DataTable, StringResources.GetString(1040318219), StringResources.GetString(1040318219), TransactionGrid.SelectedRows(0).Cells(StringResources.GetString(1040318219)).Value.ToString).RowNumbers
                             Dim CurrentRow As DataRow = DataTable.Rows(CurrentRowNUmbersRepair(0))
                             With CurrentRow
                                 Dim OldTransType As String = String.Empty
@@ -303,17 +303,17 @@ Partial Public Class Main
                                 Dim OldItemID As String = String.Empty
 
                                 .Item(StringResources.GetString(1040318219)) = Guid.NewGuid
-                                .Item(StringResources.GetString(1040317282)) = GetLossDatePicker().Value.Date
-                                .Item(StringResources.GetString(1040318208)) = GetLossAccountTextBox().Text
-                                .Item(StringResources.GetString(1040311437)) = GetFourthComboBox().Text
-                                .Item(StringResources.GetString(1040317276)) = GetTwelfthTextBox().Text
+                                .Item(StringResources.GetString(1040317282)) = SaleDatePicker.Value.Date
+                                .Item(StringResources.GetString(1040318208)) = IdSaleTextBox.Text
+                                .Item(StringResources.GetString(1040311437)) = NameSaleComboBox.Text
+                                .Item(StringResources.GetString(1040317276)) = DescSaleTextBox.Text
                                 OldTransType = .Item(StringResources.GetString(1040317218))
                                 .Item(StringResources.GetString(1040317218)) = StringResources.GetString(1040311448)
-                                SumToReduce = GetThirteenthTextBox().Text - .Item(StringResources.GetString(1040317305))
+                                SumToReduce = UnitsSaleTextBox.Text - .Item(StringResources.GetString(1040317305))
                                 OldTotal = .Item(StringResources.GetString(1040317305))
-                                .Item(StringResources.GetString(1040317305)) = GetThirteenthTextBox().Text
+                                .Item(StringResources.GetString(1040317305)) = UnitsSaleTextBox.Text
                                 .Item(StringResources.GetString(1040318283)) = SalePriceBox().Text
-                                .Item(StringResources.GetString(1040311467)) = Decimal.Multiply(CDec(SalePriceBox().Text), CDec(GetThirteenthTextBox().Text))
+                                .Item(StringResources.GetString(1040311467)) = Decimal.Multiply(CDec(SalePriceBox().Text), CDec(UnitsSaleTextBox.Text))
                                 LastItemNumber = .Item(StringResources.GetString(1040316946))
                                 .Item(StringResources.GetString(1040316946)) = ItemValRows(0)(StringResources.GetString(1040316930))
                                 Try
@@ -326,7 +326,7 @@ Partial Public Class Main
                                 If SumToReduce > 0 Then
                                     Dim ds2 As New SSDataCompact(CStr(CachedState()), GetHeaderText())
                                     Dim dt2 As New DataTable
-                                    ds2.SelectCommand = StringResources.GetString(1040311549) & GetLossAccountTextBox().Text.Replace("'", "''") & StringResources.GetString(1040316653) & ItemValRows(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)
+                                    ds2.SelectCommand = StringResources.GetString(1040311549) & IdSaleTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) & ItemValRows(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)
                                     dt2 = ds2.GetData(dt2, False)
                                     If dt2.Rows.Count = 0 Then LicenseManager.ShowXmlMessage(338, MsgBoxStyle.Exclamation) : DataTable.Rows(CurrentRowNUmbersRepair(0)).RejectChanges() : Exit Sub
                                     If SumToReduce > CInt(dt2.Rows(0).Item(StringResources.GetString(1040317305))) Then
@@ -337,10 +337,10 @@ Partial Public Class Main
                                 End If
                                 Connection.Open()
                                 ActiveTransaction = Connection.BeginTransaction()
-                                GetMainAdapter().Transaction = ActiveTransaction
-                                GetMainAdapter().SetTransaction(Connection)
+                                DataStore.Transaction = ActiveTransaction
+                                DataStore.SetTransaction(Connection)
                                 InTransaction = True
-                                GetMainAdapter().Update(DataTable)
+                                DataStore.Update(DataTable)
                                 Try
                                     If OldTransType <> .Item(StringResources.GetString(1040317218)) Then
                                         If OldTransType = StringResources.GetString(1040317261) Then
@@ -355,50 +355,50 @@ Partial Public Class Main
                                 End Try
 
                                 If LastItemNumber <> .Item(StringResources.GetString(1040316946)) Or OldTransType <> .Item(StringResources.GetString(1040317218)) Then
-                                    SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetThirteenthTextBox().Text), CStr(ItemValRows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
+                                    SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(UnitsSaleTextBox.Text), CStr(ItemValRows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
 
-                                    If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                                    If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                         LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                         ActiveTransaction.Rollback()
                                         Connection.Close()
-                                        GetMainAdapter().ReleaseTransaction()
+                                        DataStore.ReleaseTransaction()
                                         InTransaction = False
                                         Exit Select
                                     End If
                                     If OldTransType = .Item(StringResources.GetString(1040317218)) Then
-                                        SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetThirteenthTextBox().Text - SumToReduce), LastItemNumber, StringResources.GetString(1040317261), ActiveTransaction, True, String.Empty))
-                                        If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                                        SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(UnitsSaleTextBox.Text - SumToReduce), LastItemNumber, StringResources.GetString(1040317261), ActiveTransaction, True, String.Empty))
+                                        If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                             LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                             ActiveTransaction.Rollback()
                                             Connection.Close()
-                                            GetMainAdapter().ReleaseTransaction()
+                                            DataStore.ReleaseTransaction()
                                             InTransaction = False
                                             Exit Select
                                         End If
                                     End If
                                 Else
                                     SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, SumToReduce, CStr(ItemValRows(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
-                                    If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                                    If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                         LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                         ActiveTransaction.Rollback()
                                         Connection.Close()
-                                        GetMainAdapter().ReleaseTransaction()
+                                        DataStore.ReleaseTransaction()
                                         InTransaction = False
                                         Exit Select
                                     End If
 
                                 End If
-                                If GetMainAdapter().Errors.HasErrors And IsBusy() Then
+                                If DataStore.Errors.HasErrors And IsBusy() Then
                                     LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                     ActiveTransaction.Rollback()
                                     Connection.Close()
-                                    GetMainAdapter().ReleaseTransaction()
+                                    DataStore.ReleaseTransaction()
                                     InTransaction = False
                                     Exit Select
                                 End If
                                 ActiveTransaction.Commit()
                                 Connection.Close()
-                                GetMainAdapter().ReleaseTransaction()
+                                DataStore.ReleaseTransaction()
                                 InTransaction = False
                             End With
 
@@ -408,7 +408,7 @@ Partial Public Class Main
                                 ActiveTransaction.Rollback()
 
                                 Connection.Close()
-                                GetMainAdapter().ReleaseTransaction()
+                                DataStore.ReleaseTransaction()
                                 InTransaction = False
                             Catch : End Try
 
@@ -416,15 +416,15 @@ Partial Public Class Main
                 End Select
 
             Case StringResources.GetString(1040309149)
-                If GetFifthComboBox().Text = GetComboBox24().Text Then
+                If OriginTranComboBox.Text = DestTranComboBox.Text Then
                     LicenseManager.ShowXmlMessage(326, MsgBoxStyle.Exclamation)
                 Else
-                    If GetTextBox22().Text = String.Empty Or GetTextBox20().Text = String.Empty Then _
+                    If IdTranTextBox.Text = String.Empty Or UnitsTranTextBox.Text = String.Empty Then _
                       LicenseManager.ShowXmlMessage(328, MsgBoxStyle.Exclamation) : Exit Sub
 
                     Dim AccountsFilter, TransactionType As String
                     TransactionType = GetMode()
-                    AccountsFilter = StringResources.GetString(1040311528) & GetComboBox24().Text.Replace("'", "''") & StringResources.GetString(1040316661)
+                    AccountsFilter = StringResources.GetString(1040311528) & DestTranComboBox.Text.Replace("'", "''") & StringResources.GetString(1040316661)
                     Dim rowsSold As DataRow()
 
                     rowsSold = dt.Select(AccountsFilter)
@@ -436,76 +436,76 @@ Partial Public Class Main
                                 NewRwTransaction = DataTable.NewRow
 
                                 NewRwTransaction.Item(StringResources.GetString(1040318219)) = Guid.NewGuid
-                                NewRwTransaction.Item(StringResources.GetString(1040317282)) = GetDateTimePicker52().Value.Date
-                                NewRwTransaction.Item(StringResources.GetString(1040318208)) = GetTextBox22().Text
-                                NewRwTransaction.Item(StringResources.GetString(1040311437)) = GetComboBox1().Text
-                                NewRwTransaction.Item(StringResources.GetString(1040317276)) = GetTextBox18().Text
+                                NewRwTransaction.Item(StringResources.GetString(1040317282)) = TransferDatePicker.Value.Date
+                                NewRwTransaction.Item(StringResources.GetString(1040318208)) = IdTranTextBox.Text
+                                NewRwTransaction.Item(StringResources.GetString(1040311437)) = NameTranComboBox.Text
+                                NewRwTransaction.Item(StringResources.GetString(1040317276)) = DescTranTextBox.Text
                                 NewRwTransaction.Item(StringResources.GetString(1040317218)) = StringResources.GetString(1040308546)
-                                NewRwTransaction.Item(StringResources.GetString(1040317305)) = GetTextBox20().Text
+                                NewRwTransaction.Item(StringResources.GetString(1040317305)) = UnitsTranTextBox.Text
                                 NewRwTransaction.Item(StringResources.GetString(1040316946)) = rowsSold(0)(StringResources.GetString(1040316930))
                                 NewRwTransaction.Item(StringResources.GetString(1040317170)) = ItemVals(0)(StringResources.GetString(1040316930))
 
                                 Dim ds2 As New SSDataCompact(CStr(CachedState()), GetHeaderText())
                                 Dim dt2 As New DataTable
-                                ds2.SelectCommand = StringResources.GetString(1040311549) & GetTextBox22().Text.Replace("'", "''") & StringResources.GetString(1040316653) _
+                                ds2.SelectCommand = StringResources.GetString(1040311549) & IdTranTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) _
                                                     & ItemVals(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)
                                 dt2 = ds2.GetData(dt2, False)
                                 If dt2.Rows.Count = 0 Then
                                     LicenseManager.ShowXmlMessage(338, MsgBoxStyle.Exclamation)
                                     Exit Sub
                                 End If
-                                If CInt(GetTextBox20().Text) > CInt(dt2.Rows(0).Item(StringResources.GetString(1040317305))) Then
+                                If CInt(UnitsTranTextBox.Text) > CInt(dt2.Rows(0).Item(StringResources.GetString(1040317305))) Then
                                     MsgBox(StringResources.GetString(1040311339) & Environment.NewLine & StringResources.GetString(1040311416) & dt2.Rows(0).Item(StringResources.GetString(1040317305)) & StringResources.GetString(1040311685), MsgBoxStyle.Exclamation, Application.ProductName)
                                     Exit Sub
                                 End If
                                 DataTable.Rows.Add(NewRwTransaction)
-                                If GetMainAdapter().Errors.HasErrors Then LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation) : Exit Select
+                                If DataStore.Errors.HasErrors Then LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation) : Exit Select
 
                                 Connection.Open()
                                 ActiveTransaction = Connection.BeginTransaction()
-                                GetMainAdapter().Transaction = ActiveTransaction
-                                GetMainAdapter().SetTransaction(Connection)
+                                DataStore.Transaction = ActiveTransaction
+                                DataStore.SetTransaction(Connection)
                                 InTransaction = True
 
-                                GetMainAdapter().Update(DataTable)
+                                DataStore.Update(DataTable)
 
                                 Try
-                                    SetBusy(LicenseManager.ApplyStockAdjustment(NewRwTransaction, CInt(GetTextBox20().Text), CStr(ItemVals(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
+                                    SetBusy(LicenseManager.ApplyStockAdjustment(NewRwTransaction, CInt(UnitsTranTextBox.Text), CStr(ItemVals(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
                                 Catch
                                     SetBusy(False)
                                 End Try
-                                If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                                If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                     LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                     ActiveTransaction.Rollback()
                                     Connection.Close()
-                                    GetMainAdapter().ReleaseTransaction()
+                                    DataStore.ReleaseTransaction()
                                     InTransaction = False
                                     Exit Select
                                 End If
                                 Try
-                                    SetBusy(LicenseManager.ApplyStockAdjustment(NewRwTransaction, CInt(GetTextBox20().Text), CStr(rowsSold(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, GetComboBox24().Text))
+                                    SetBusy(LicenseManager.ApplyStockAdjustment(NewRwTransaction, CInt(UnitsTranTextBox.Text), CStr(rowsSold(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, DestTranComboBox.Text))
                                 Catch
                                     SetBusy(False)
                                 End Try
-                                If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                                If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                     LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                     ActiveTransaction.Rollback()
                                     Connection.Close()
-                                    GetMainAdapter().ReleaseTransaction()
+                                    DataStore.ReleaseTransaction()
                                     InTransaction = False
                                     Exit Select
                                 End If
 
                                 ActiveTransaction.Commit()
                                 Connection.Close()
-                                GetMainAdapter().ReleaseTransaction()
+                                DataStore.ReleaseTransaction()
                                 InTransaction = False
                             Catch ex As Exception
                                 LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
                                 Try
                                     ActiveTransaction.Rollback()
                                     Connection.Close()
-                                    GetMainAdapter().ReleaseTransaction()
+                                    DataStore.ReleaseTransaction()
                                     InTransaction = False
                                 Catch : End Try
 
@@ -515,22 +515,22 @@ Partial Public Class Main
                             Try
                                 Dim CurrentRowNUmbersRepair As Collections.Generic.List(Of Integer)
 
-                                CurrentRowNUmbersRepair = GetMainAdapter().FindSingle(DataTable, StringResources.GetString(1040318219), StringResources.GetString(1040318219), GetMainGrid().SelectedRows(0).Cells(StringResources.GetString(1040318219)).Value.ToString).RowNumbers
+                                CurrentRowNUmbersRepair = DataStore.FindSingle(DataTable, StringResources.GetString(1040318219), StringResources.GetString(1040318219), TransactionGrid.SelectedRows(0).Cells(StringResources.GetString(1040318219)).Value.ToString).RowNumbers
                                 Dim OldItem As String = String.Empty
                                 Dim OldTransType As String = String.Empty
                                 Dim OldTotal As Integer = 0
                                 Dim CurrentRow As DataRow = DataTable.Rows(CurrentRowNUmbersRepair(0))
                                 With CurrentRow
                                     .Item(StringResources.GetString(1040318219)) = Guid.NewGuid
-                                    .Item(StringResources.GetString(1040317282)) = GetDateTimePicker52().Value.Date
-                                    .Item(StringResources.GetString(1040318208)) = GetTextBox22().Text
-                                    .Item(StringResources.GetString(1040311437)) = GetComboBox1().Text
-                                    .Item(StringResources.GetString(1040317276)) = GetTextBox18().Text
+                                    .Item(StringResources.GetString(1040317282)) = TransferDatePicker.Value.Date
+                                    .Item(StringResources.GetString(1040318208)) = IdTranTextBox.Text
+                                    .Item(StringResources.GetString(1040311437)) = NameTranComboBox.Text
+                                    .Item(StringResources.GetString(1040317276)) = DescTranTextBox.Text
                                     OldTransType = .Item(StringResources.GetString(1040317218))
                                     .Item(StringResources.GetString(1040317218)) = StringResources.GetString(1040308546)
                                     OldTotal = .Item(StringResources.GetString(1040317305))
-                                    SumToReduce = GetTextBox20().Text - .Item(StringResources.GetString(1040317305))
-                                    .Item(StringResources.GetString(1040317305)) = GetTextBox20().Text
+                                    SumToReduce = UnitsTranTextBox.Text - .Item(StringResources.GetString(1040317305))
+                                    .Item(StringResources.GetString(1040317305)) = UnitsTranTextBox.Text
                                     LastItemNumber = .Item(StringResources.GetString(1040316946))
                                     Try
                                         OldItem = .Item(StringResources.GetString(1040317170))
@@ -543,7 +543,7 @@ Partial Public Class Main
                                     If SumToReduce > 0 Then
                                         Dim ds2 As New SSDataCompact(CStr(CachedState()), GetHeaderText())
                                         Dim dt2 As New DataTable
-                                        ds2.SelectCommand = StringResources.GetString(1040311549) & GetTextBox22().Text.Replace("'", "''") & StringResources.GetString(1040316653) _
+                                        ds2.SelectCommand = StringResources.GetString(1040311549) & IdTranTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) _
                                                             & ItemVals(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)
                                         dt2 = ds2.GetData(dt2, False)
                                         If dt2.Rows.Count = 0 Then
@@ -561,11 +561,11 @@ Partial Public Class Main
 
                                     Connection.Open()
                                     ActiveTransaction = Connection.BeginTransaction()
-                                    GetMainAdapter().Transaction = ActiveTransaction
-                                    GetMainAdapter().SetTransaction(Connection)
+                                    DataStore.Transaction = ActiveTransaction
+                                    DataStore.SetTransaction(Connection)
                                     InTransaction = True
 
-                                    GetMainAdapter().Update(DataTable)
+                                    DataStore.Update(DataTable)
                                     Try
                                         If OldTransType <> .Item(StringResources.GetString(1040317218)) Then
                                             If OldTransType = StringResources.GetString(1040317261) Then
@@ -581,26 +581,26 @@ Partial Public Class Main
                                         If OldItem = String.Empty Then
                                             OldItem = ItemVals(0)(StringResources.GetString(1040316930))
                                         End If
-                                        SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetTextBox20().Text), CStr(ItemVals(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
-                                        If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                                        SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(UnitsTranTextBox.Text), CStr(ItemVals(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
+                                        If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                             LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                             ActiveTransaction.Rollback()
                                             Connection.Close()
-                                            GetMainAdapter().ReleaseTransaction()
+                                            DataStore.ReleaseTransaction()
                                             InTransaction = False
                                             Exit Select
                                         End If
                                         If OldTransType = .Item(StringResources.GetString(1040317218)) Then
                                             Try
-                                                SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetTextBox20().Text - SumToReduce), OldItem, StringResources.GetString(1040317261), ActiveTransaction, True, String.Empty))
+                                                SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(UnitsTranTextBox.Text - SumToReduce), OldItem, StringResources.GetString(1040317261), ActiveTransaction, True, String.Empty))
                                             Catch
                                                 SetBusy(False)
                                             End Try
-                                            If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                                            If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                                 LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                                 ActiveTransaction.Rollback()
                                                 Connection.Close()
-                                                GetMainAdapter().ReleaseTransaction()
+                                                DataStore.ReleaseTransaction()
                                                 InTransaction = False
                                                 Exit Select
                                             End If
@@ -611,11 +611,11 @@ Partial Public Class Main
                                         Catch
                                             SetBusy(False)
                                         End Try
-                                        If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                                        If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                             LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                             ActiveTransaction.Rollback()
                                             Connection.Close()
-                                            GetMainAdapter().ReleaseTransaction()
+                                            DataStore.ReleaseTransaction()
                                             InTransaction = False
                                             Exit Select
                                         End If
@@ -623,45 +623,45 @@ Partial Public Class Main
                                     If LastItemNumber <> .Item(StringResources.GetString(1040316946)) Or OldTransType <> .Item(StringResources.GetString(1040317218)) Then
                                         If OldTransType = .Item(StringResources.GetString(1040317218)) Then
                                             Try
-                                                SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetTextBox20().Text - SumToReduce), LastItemNumber, StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
+                                                SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(UnitsTranTextBox.Text - SumToReduce), LastItemNumber, StringResources.GetString(1040311448), ActiveTransaction, True, String.Empty))
                                             Catch
                                                 SetBusy(False)
                                             End Try
-                                            If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                                            If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                                 LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                                 ActiveTransaction.Rollback()
                                                 Connection.Close()
-                                                GetMainAdapter().ReleaseTransaction()
+                                                DataStore.ReleaseTransaction()
                                                 InTransaction = False
                                                 Exit Select
                                             End If
                                         End If
 
                                         Try
-                                            SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(GetTextBox20().Text), CStr(rowsSold(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, GetComboBox24().Text))
+                                            SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, CInt(UnitsTranTextBox.Text), CStr(rowsSold(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, DestTranComboBox.Text))
                                         Catch
                                             SetBusy(False)
                                         End Try
-                                        If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                                        If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                             LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                             ActiveTransaction.Rollback()
                                             Connection.Close()
-                                            GetMainAdapter().ReleaseTransaction()
+                                            DataStore.ReleaseTransaction()
                                             InTransaction = False
                                             Exit Select
                                         End If
 
                                     Else
                                         Try
-                                            SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, SumToReduce, CStr(rowsSold(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, GetComboBox24().Text))
+                                            SetBusy(LicenseManager.ApplyStockAdjustment(CurrentRow, SumToReduce, CStr(rowsSold(0)(StringResources.GetString(1040316930))), StringResources.GetString(1040317261), ActiveTransaction, True, DestTranComboBox.Text))
                                         Catch
                                             SetBusy(False)
                                         End Try
-                                        If GetMainAdapter().Errors.HasErrors Or IsBusy() = False Then
+                                        If DataStore.Errors.HasErrors Or IsBusy() = False Then
                                             LicenseManager.ShowXmlMessage(317, MsgBoxStyle.Exclamation)
                                             ActiveTransaction.Rollback()
                                             Connection.Close()
-                                            GetMainAdapter().ReleaseTransaction()
+                                            DataStore.ReleaseTransaction()
                                             InTransaction = False
                                             Exit Select
                                         End If
@@ -669,7 +669,7 @@ Partial Public Class Main
                                     End If
                                     ActiveTransaction.Commit()
                                     Connection.Close()
-                                    GetMainAdapter().ReleaseTransaction()
+                                    DataStore.ReleaseTransaction()
                                     InTransaction = False
                                 End With
 
@@ -678,7 +678,7 @@ Partial Public Class Main
                                 Try
                                     ActiveTransaction.Rollback()
                                     Connection.Close()
-                                    GetMainAdapter().ReleaseTransaction()
+                                    DataStore.ReleaseTransaction()
                                     InTransaction = False
                                 Catch : End Try
 
@@ -688,12 +688,12 @@ Partial Public Class Main
         End Select
 
 RefreshView:
-        DataTable = GetMainAdapter().Requery(DataTable)
+        DataTable = DataStore.Requery(DataTable)
 
         RecordView.Table = DataTable
-        CType(GetSsPanel82(), Control).Enabled = True
-        GetFirstTabControl().Enabled = False
-        GetMainGrid().Enabled = True
+        CType(TaskPanel, Control).Enabled = True
+        TransactionTabControl.Enabled = False
+        TransactionGrid.Enabled = True
         LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040305697))
         SetMode(String.Empty)
         InTransaction = False

@@ -34,7 +34,7 @@ Partial Public Class Main
         Dim oldFile As IO.FileInfo
         Dim engine As SqlServerCe.SqlCeEngine
         Try
-            Feedback.ShowStatus(StringResources.GetString(1040312080), GetStatusLabel)
+            Feedback.ShowStatus(StringResources.GetString(1040312080), MainStatusLabel)
             ' Lets the status label repaint before the compaction blocks the UI thread.
             Windows.Forms.Application.DoEvents()
             engine = New SqlServerCe.SqlCeEngine(Connection.ConnectionString)
@@ -53,12 +53,12 @@ Partial Public Class Main
             Else
                 MsgBox(StringResources.GetString(1040312189) & Environment.NewLine & StringResources.GetString(1040310424) & oldFile.Length & Environment.NewLine & StringResources.GetString(1040310455) & newFile.Length, MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
             End If
-            Feedback.ClearStatus(GetStatusLabel)
+            Feedback.ClearStatus(MainStatusLabel)
         Catch
             ' Any failure in compaction clears the status as well, and releases the engine.
             If engine IsNot Nothing Then engine.Dispose()
             LicenseManager.ShowXmlMessage(121, MsgBoxStyle.Exclamation)
-            Feedback.ClearStatus(GetStatusLabel)
+            Feedback.ClearStatus(MainStatusLabel)
         End Try
     End Sub
 

@@ -14,7 +14,7 @@ Partial Public Class Main
     ''' </summary>
     Sub New()
 
-        ActiveTab = GetFirstTabPage()
+        ActiveTab = PurchaseTab
         Connection = New SqlCeConnection()
         Session = New TabHelper
         DataStore = New SSDataCompact(CStr(CachedState()), GetHeaderText())

@@ -68,7 +68,7 @@ Partial Public Class Main
 
     ''' <summary>
     ''' Cuts the selection from the focused TextBox or ComboBox on the panel that belongs to the
-    ''' page in PreviousTab, then sets GetExitMenuItem from the clipboard contents. Any failure is
+    ''' page in PreviousTab, then sets PasteMenuItem from the clipboard contents. Any failure is
     ''' swallowed.
     ''' </summary>
     Private Sub CopySelectedText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutMenuItem.Click
@@ -83,14 +83,14 @@ Partial Public Class Main
                         ' CType throws when the focused control is not a TextBox, which hands over
                         ' to the ComboBox attempt. A panel with no focused control fails both and
                         ' exits.
-                        Dim box As TextBox = CType(GetBottomPanel.ActiveControl, TextBox)
+                        Dim box As TextBox = CType(DetailsPanel.ActiveControl, TextBox)
                         ' Copying before clearing keeps the text if the clipboard call throws. An
                         ' empty selection makes SetText throw, so nothing is cleared.
                         My.Computer.Clipboard.SetText(box.SelectedText)
                         box.SelectedText = String.Empty
                     Catch
                         Try
-                            Dim combo As ComboBox = CType(GetBottomPanel.ActiveControl, ComboBox)
+                            Dim combo As ComboBox = CType(DetailsPanel.ActiveControl, ComboBox)
                             My.Computer.Clipboard.SetText(combo.SelectedText)
                             combo.SelectedText = String.Empty
                         Catch
@@ -100,12 +100,12 @@ Partial Public Class Main
                     End Try
                 Case StringResources.GetString(1040306075)
                     Try
-                        Dim box As TextBox = CType(GetRightPanel.ActiveControl, TextBox)
+                        Dim box As TextBox = CType(UsersPanel.ActiveControl, TextBox)
                         My.Computer.Clipboard.SetText(box.SelectedText)
                         box.SelectedText = String.Empty
                     Catch
                         Try
-                            Dim combo As ComboBox = CType(GetRightPanel.ActiveControl, ComboBox)
+                            Dim combo As ComboBox = CType(UsersPanel.ActiveControl, ComboBox)
                             My.Computer.Clipboard.SetText(combo.SelectedText)
                             combo.SelectedText = String.Empty
                         Catch
@@ -114,12 +114,12 @@ Partial Public Class Main
                     End Try
                 Case StringResources.GetString(1040305809)
                     Try
-                        Dim box As TextBox = CType(GetFirstPanel.ActiveControl, TextBox)
+                        Dim box As TextBox = CType(BranchesPanel.ActiveControl, TextBox)
                         My.Computer.Clipboard.SetText(box.SelectedText)
                         box.SelectedText = String.Empty
                     Catch
                         Try
-                            Dim combo As ComboBox = CType(GetFirstPanel.ActiveControl, ComboBox)
+                            Dim combo As ComboBox = CType(BranchesPanel.ActiveControl, ComboBox)
                             My.Computer.Clipboard.SetText(combo.SelectedText)
                             combo.SelectedText = String.Empty
                         Catch
@@ -128,12 +128,12 @@ Partial Public Class Main
                     End Try
                 Case StringResources.GetString(1040306021)
                     Try
-                        Dim box As TextBox = CType(GetLeftPanel.ActiveControl, TextBox)
+                        Dim box As TextBox = CType(InfoPanel.ActiveControl, TextBox)
                         My.Computer.Clipboard.SetText(box.SelectedText)
                         box.SelectedText = String.Empty
                     Catch
                         Try
-                            Dim combo As ComboBox = CType(GetLeftPanel.ActiveControl, ComboBox)
+                            Dim combo As ComboBox = CType(InfoPanel.ActiveControl, ComboBox)
                             My.Computer.Clipboard.SetText(combo.SelectedText)
                             combo.SelectedText = String.Empty
                         Catch
@@ -146,12 +146,12 @@ Partial Public Class Main
                     Select Case ActiveTab.Name
                         Case StringResources.GetString(1040309944)
                             Try
-                                Dim box As TextBox = CType(GetThirdPanel.ActiveControl, TextBox)
+                                Dim box As TextBox = CType(PurchasePanel.ActiveControl, TextBox)
                                 My.Computer.Clipboard.SetText(box.SelectedText)
                                 box.SelectedText = String.Empty
                             Catch
                                 Try
-                                    Dim combo As ComboBox = CType(GetThirdPanel.ActiveControl, ComboBox)
+                                    Dim combo As ComboBox = CType(PurchasePanel.ActiveControl, ComboBox)
                                     My.Computer.Clipboard.SetText(combo.SelectedText)
                                     combo.SelectedText = String.Empty
                                 Catch
@@ -160,12 +160,12 @@ Partial Public Class Main
                             End Try
                         Case StringResources.GetString(1040303072)
                             Try
-                                Dim box As TextBox = CType(GetFourthPanel.ActiveControl, TextBox)
+                                Dim box As TextBox = CType(SalePanel.ActiveControl, TextBox)
                                 My.Computer.Clipboard.SetText(box.SelectedText)
                                 box.SelectedText = String.Empty
                             Catch
                                 Try
-                                    Dim combo As ComboBox = CType(GetFourthPanel.ActiveControl, ComboBox)
+                                    Dim combo As ComboBox = CType(SalePanel.ActiveControl, ComboBox)
                                     My.Computer.Clipboard.SetText(combo.SelectedText)
                                     combo.SelectedText = String.Empty
                                 Catch
@@ -174,12 +174,12 @@ Partial Public Class Main
                             End Try
                         Case StringResources.GetString(1040308532)
                             Try
-                                Dim box As TextBox = CType(GetFifthPanel.ActiveControl, TextBox)
+                                Dim box As TextBox = CType(TransferPanel.ActiveControl, TextBox)
                                 My.Computer.Clipboard.SetText(box.SelectedText)
                                 box.SelectedText = String.Empty
                             Catch
                                 Try
-                                    Dim combo As ComboBox = CType(GetFifthPanel.ActiveControl, ComboBox)
+                                    Dim combo As ComboBox = CType(TransferPanel.ActiveControl, ComboBox)
                                     My.Computer.Clipboard.SetText(combo.SelectedText)
                                     combo.SelectedText = String.Empty
                                 Catch
@@ -191,15 +191,15 @@ Partial Public Class Main
                     Dim activeName As String = String.Empty
                     Try
                         ' Reading Name throws when this panel has no focused control, which sends
-                        ' the cut to GetSSPanel66 instead.
-                        activeName = GetSSPanel42.ActiveControl.Name
+                        ' the cut to RestorePanel instead.
+                        activeName = BackupPanel.ActiveControl.Name
                         Try
-                            Dim box As TextBox = CType(GetSSPanel42.ActiveControl, TextBox)
+                            Dim box As TextBox = CType(BackupPanel.ActiveControl, TextBox)
                             My.Computer.Clipboard.SetText(box.SelectedText)
                             box.SelectedText = String.Empty
                         Catch
                             Try
-                                Dim combo As ComboBox = CType(GetSSPanel42.ActiveControl, ComboBox)
+                                Dim combo As ComboBox = CType(BackupPanel.ActiveControl, ComboBox)
                                 My.Computer.Clipboard.SetText(combo.SelectedText)
                                 combo.SelectedText = String.Empty
                             Catch
@@ -208,12 +208,12 @@ Partial Public Class Main
                         End Try
                     Catch ex As Exception
                         Try
-                            Dim box As TextBox = CType(GetSSPanel66.ActiveControl, TextBox)
+                            Dim box As TextBox = CType(RestorePanel.ActiveControl, TextBox)
                             My.Computer.Clipboard.SetText(box.SelectedText)
                             box.SelectedText = String.Empty
                         Catch
                             Try
-                                Dim combo As ComboBox = CType(GetSSPanel66.ActiveControl, ComboBox)
+                                Dim combo As ComboBox = CType(RestorePanel.ActiveControl, ComboBox)
                                 My.Computer.Clipboard.SetText(combo.SelectedText)
                                 combo.SelectedText = String.Empty
                             Catch
@@ -225,9 +225,9 @@ Partial Public Class Main
 
             ' Reached only when no branch left early, including when no case matched.
             If My.Computer.Clipboard.ContainsText() Then
-                GetExitMenuItem.Enabled = True
+                PasteMenuItem.Enabled = True
             Else
-                GetExitMenuItem.Enabled = False
+                PasteMenuItem.Enabled = False
             End If
         Catch
 

@@ -24,13 +24,13 @@ Partial Public Class Main
                         ' CType throws InvalidCastException when the focused control is not a
                         ' TextBox, which moves on to the ComboBox attempt. A Nothing ActiveControl
                         ' fails at SelectedText instead and takes the same path.
-                        tb = CType(GetBottomPanel().ActiveControl, TextBox)
+                        tb = CType(DetailsPanel.ActiveControl, TextBox)
                         ' SetText rejects an empty string, so copying with nothing selected ends
                         ' in the Return below and leaves the clipboard unchanged.
                         My.Computer.Clipboard.SetText(tb.SelectedText)
                     Catch
                         Try
-                            cb = CType(GetBottomPanel().ActiveControl, ComboBox)
+                            cb = CType(DetailsPanel.ActiveControl, ComboBox)
                             My.Computer.Clipboard.SetText(cb.SelectedText)
                         Catch
                             ' Returning here also skips the menu refresh at the end of the method.
@@ -41,11 +41,11 @@ Partial Public Class Main
                     Dim tb As TextBox
                     Dim cb As ComboBox
                     Try
-                        tb = CType(GetRightPanel().ActiveControl, TextBox)
+                        tb = CType(UsersPanel.ActiveControl, TextBox)
                         My.Computer.Clipboard.SetText(tb.SelectedText)
                     Catch
                         Try
-                            cb = CType(GetRightPanel().ActiveControl, ComboBox)
+                            cb = CType(UsersPanel.ActiveControl, ComboBox)
                             My.Computer.Clipboard.SetText(cb.SelectedText)
                         Catch
                             Return
@@ -55,11 +55,11 @@ Partial Public Class Main
                     Dim tb As TextBox
                     Dim cb As ComboBox
                     Try
-                        tb = CType(GetFirstPanel().ActiveControl, TextBox)
+                        tb = CType(BranchesPanel.ActiveControl, TextBox)
                         My.Computer.Clipboard.SetText(tb.SelectedText)
                     Catch
                         Try
-                            cb = CType(GetFirstPanel().ActiveControl, ComboBox)
+                            cb = CType(BranchesPanel.ActiveControl, ComboBox)
                             My.Computer.Clipboard.SetText(cb.SelectedText)
                         Catch
                             Return
@@ -69,11 +69,11 @@ Partial Public Class Main
                     Dim tb As TextBox
                     Dim cb As ComboBox
                     Try
-                        tb = CType(GetLeftPanel().ActiveControl, TextBox)
+                        tb = CType(InfoPanel.ActiveControl, TextBox)
                         My.Computer.Clipboard.SetText(tb.SelectedText)
                     Catch
                         Try
-                            cb = CType(GetLeftPanel().ActiveControl, ComboBox)
+                            cb = CType(InfoPanel.ActiveControl, ComboBox)
                             My.Computer.Clipboard.SetText(cb.SelectedText)
                         Catch
                             Return
@@ -87,11 +87,11 @@ Partial Public Class Main
                             Dim tb As TextBox
                             Dim cb As ComboBox
                             Try
-                                tb = CType(GetThirdPanel().ActiveControl, TextBox)
+                                tb = CType(PurchasePanel.ActiveControl, TextBox)
                                 My.Computer.Clipboard.SetText(tb.SelectedText)
                             Catch
                                 Try
-                                    cb = CType(GetThirdPanel().ActiveControl, ComboBox)
+                                    cb = CType(PurchasePanel.ActiveControl, ComboBox)
                                     My.Computer.Clipboard.SetText(cb.SelectedText)
                                 Catch
                                     Return
@@ -101,11 +101,11 @@ Partial Public Class Main
                             Dim tb As TextBox
                             Dim cb As ComboBox
                             Try
-                                tb = CType(GetFourthPanel().ActiveControl, TextBox)
+                                tb = CType(SalePanel.ActiveControl, TextBox)
                                 My.Computer.Clipboard.SetText(tb.SelectedText)
                             Catch
                                 Try
-                                    cb = CType(GetFourthPanel().ActiveControl, ComboBox)
+                                    cb = CType(SalePanel.ActiveControl, ComboBox)
                                     My.Computer.Clipboard.SetText(cb.SelectedText)
                                 Catch
                                     Return
@@ -115,11 +115,11 @@ Partial Public Class Main
                             Dim tb As TextBox
                             Dim cb As ComboBox
                             Try
-                                tb = CType(GetFifthPanel().ActiveControl, TextBox)
+                                tb = CType(TransferPanel.ActiveControl, TextBox)
                                 My.Computer.Clipboard.SetText(tb.SelectedText)
                             Catch
                                 Try
-                                    cb = CType(GetFifthPanel().ActiveControl, ComboBox)
+                                    cb = CType(TransferPanel.ActiveControl, ComboBox)
                                     My.Computer.Clipboard.SetText(cb.SelectedText)
                                 Catch
                                     Return
@@ -129,21 +129,21 @@ Partial Public Class Main
                 Case StringResources.GetString(1040304575)
                     Dim tbName As String = String.Empty
                     Try
-                        ' Reading Name throws when GetSSPanel42 has no active control, which sends
-                        ' the copy to GetSSPanel66 instead.
-                        tbName = GetSSPanel42().ActiveControl.Name
+                        ' Reading Name throws when BackupPanel has no active control, which sends
+                        ' the copy to RestorePanel instead.
+                        tbName = BackupPanel.ActiveControl.Name
                         Dim tb As TextBox
                         Dim cb As ComboBox
                         Try
-                            tb = CType(GetSSPanel42().ActiveControl, TextBox)
+                            tb = CType(BackupPanel.ActiveControl, TextBox)
                             My.Computer.Clipboard.SetText(tb.SelectedText)
                         Catch
                             Try
-                                cb = CType(GetSSPanel42().ActiveControl, ComboBox)
+                                cb = CType(BackupPanel.ActiveControl, ComboBox)
                                 My.Computer.Clipboard.SetText(cb.SelectedText)
                             Catch
-                                ' The inner handlers return, so a failure inside the GetSSPanel42
-                                ' attempt never reaches the GetSSPanel66 fallback.
+                                ' The inner handlers return, so a failure inside the BackupPanel
+                                ' attempt never reaches the RestorePanel fallback.
                                 Return
                             End Try
                         End Try
@@ -151,11 +151,11 @@ Partial Public Class Main
                         Dim tb As TextBox
                         Dim cb As ComboBox
                         Try
-                            tb = CType(GetSSPanel66().ActiveControl, TextBox)
+                            tb = CType(RestorePanel.ActiveControl, TextBox)
                             My.Computer.Clipboard.SetText(tb.SelectedText)
                         Catch
                             Try
-                                cb = CType(GetSSPanel66().ActiveControl, ComboBox)
+                                cb = CType(RestorePanel.ActiveControl, ComboBox)
                                 My.Computer.Clipboard.SetText(cb.SelectedText)
                             Catch
                                 Return
@@ -164,12 +164,12 @@ Partial Public Class Main
                     End Try
             End Select
 
-            ' GetExitMenuItem's Enabled follows whether the clipboard holds text, the same rule
+            ' PasteMenuItem's Enabled follows whether the clipboard holds text, the same rule
             ' UpdatePasteState applies on focus.
             If My.Computer.Clipboard.ContainsText Then
-                GetExitMenuItem().Enabled = True
+                PasteMenuItem.Enabled = True
             Else
-                GetExitMenuItem().Enabled = False
+                PasteMenuItem.Enabled = False
             End If
         Catch
             Return
@@ -187,13 +187,13 @@ Partial Public Class Main
                     Dim tb As TextBox
                     Dim cb As ComboBox
                     Try
-                        tb = CType(GetBottomPanel().ActiveControl, TextBox)
+                        tb = CType(DetailsPanel.ActiveControl, TextBox)
                         ' Assigning SelectedText replaces the current selection, or inserts at the
                         ' caret when nothing is selected.
                         tb.SelectedText = My.Computer.Clipboard.GetText
                     Catch
                         Try
-                            cb = CType(GetBottomPanel().ActiveControl, ComboBox)
+                            cb = CType(DetailsPanel.ActiveControl, ComboBox)
                             cb.SelectedText = My.Computer.Clipboard.GetText
                         Catch
                             Return
@@ -203,11 +203,11 @@ Partial Public Class Main
                     Dim tb As TextBox
                     Dim cb As ComboBox
                     Try
-                        tb = CType(GetRightPanel().ActiveControl, TextBox)
+                        tb = CType(UsersPanel.ActiveControl, TextBox)
                         tb.SelectedText = My.Computer.Clipboard.GetText
                     Catch
                         Try
-                            cb = CType(GetRightPanel().ActiveControl, ComboBox)
+                            cb = CType(UsersPanel.ActiveControl, ComboBox)
                             cb.SelectedText = My.Computer.Clipboard.GetText
                         Catch
                             Return
@@ -217,11 +217,11 @@ Partial Public Class Main
                     Dim tb As TextBox
                     Dim cb As ComboBox
                     Try
-                        tb = CType(GetFirstPanel().ActiveControl, TextBox)
+                        tb = CType(BranchesPanel.ActiveControl, TextBox)
                         tb.SelectedText = My.Computer.Clipboard.GetText
                     Catch
                         Try
-                            cb = CType(GetFirstPanel().ActiveControl, ComboBox)
+                            cb = CType(BranchesPanel.ActiveControl, ComboBox)
                             cb.SelectedText = My.Computer.Clipboard.GetText
                         Catch
                             Return
@@ -231,11 +231,11 @@ Partial Public Class Main
                     Dim tb As TextBox
                     Dim cb As ComboBox
                     Try
-                        tb = CType(GetLeftPanel().ActiveControl, TextBox)
+                        tb = CType(InfoPanel.ActiveControl, TextBox)
                         tb.SelectedText = My.Computer.Clipboard.GetText
                     Catch
                         Try
-                            cb = CType(GetLeftPanel().ActiveControl, ComboBox)
+                            cb = CType(InfoPanel.ActiveControl, ComboBox)
                             cb.SelectedText = My.Computer.Clipboard.GetText
                         Catch
                             Return
@@ -248,11 +248,11 @@ Partial Public Class Main
                             Dim tb As TextBox
                             Dim cb As ComboBox
                             Try
-                                tb = CType(GetThirdPanel().ActiveControl, TextBox)
+                                tb = CType(PurchasePanel.ActiveControl, TextBox)
                                 tb.SelectedText = My.Computer.Clipboard.GetText
                             Catch
                                 Try
-                                    cb = CType(GetThirdPanel().ActiveControl, ComboBox)
+                                    cb = CType(PurchasePanel.ActiveControl, ComboBox)
                                     cb.SelectedText = My.Computer.Clipboard.GetText
                                 Catch
                                     Return
@@ -262,11 +262,11 @@ Partial Public Class Main
                             Dim tb As TextBox
                             Dim cb As ComboBox
                             Try
-                                tb = CType(GetFourthPanel().ActiveControl, TextBox)
+                                tb = CType(SalePanel.ActiveControl, TextBox)
                                 tb.SelectedText = My.Computer.Clipboard.GetText
                             Catch
                                 Try
-                                    cb = CType(GetFourthPanel().ActiveControl, ComboBox)
+                                    cb = CType(SalePanel.ActiveControl, ComboBox)
                                     cb.SelectedText = My.Computer.Clipboard.GetText
                                 Catch
                                     Return
@@ -276,11 +276,11 @@ Partial Public Class Main
                             Dim tb As TextBox
                             Dim cb As ComboBox
                             Try
-                                tb = CType(GetFifthPanel().ActiveControl, TextBox)
+                                tb = CType(TransferPanel.ActiveControl, TextBox)
                                 tb.SelectedText = My.Computer.Clipboard.GetText
                             Catch
                                 Try
-                                    cb = CType(GetFifthPanel().ActiveControl, ComboBox)
+                                    cb = CType(TransferPanel.ActiveControl, ComboBox)
                                     cb.SelectedText = My.Computer.Clipboard.GetText
                                 Catch
                                     Return
@@ -290,17 +290,17 @@ Partial Public Class Main
                 Case StringResources.GetString(1040304575)
                     Dim tbName As String = String.Empty
                     Try
-                        ' Only serves to throw when GetSSPanel42 has no active control, so the
-                        ' paste goes to GetSSPanel66.
-                        tbName = GetSSPanel42().ActiveControl.Name
+                        ' Only serves to throw when BackupPanel has no active control, so the
+                        ' paste goes to RestorePanel.
+                        tbName = BackupPanel.ActiveControl.Name
                         Dim tb As TextBox
                         Dim cb As ComboBox
                         Try
-                            tb = CType(GetSSPanel42().ActiveControl, TextBox)
+                            tb = CType(BackupPanel.ActiveControl, TextBox)
                             tb.SelectedText = My.Computer.Clipboard.GetText
                         Catch
                             Try
-                                cb = CType(GetSSPanel42().ActiveControl, ComboBox)
+                                cb = CType(BackupPanel.ActiveControl, ComboBox)
                                 cb.SelectedText = My.Computer.Clipboard.GetText
                             Catch
                                 Return
@@ -310,11 +310,11 @@ Partial Public Class Main
                         Dim tb As TextBox
                         Dim cb As ComboBox
                         Try
-                            tb = CType(GetSSPanel66().ActiveControl, TextBox)
+                            tb = CType(RestorePanel.ActiveControl, TextBox)
                             tb.SelectedText = My.Computer.Clipboard.GetText
                         Catch
                             Try
-                                cb = CType(GetSSPanel66().ActiveControl, ComboBox)
+                                cb = CType(RestorePanel.ActiveControl, ComboBox)
                                 cb.SelectedText = My.Computer.Clipboard.GetText
                             Catch
                                 Return
@@ -329,11 +329,11 @@ Partial Public Class Main
     End Sub
 
     Private Sub EnableOnLinkClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        CType(GetBottomPanel(), Control).Enabled = True
+        CType(DetailsPanel, Control).Enabled = True
     End Sub
 
     Private Sub DisableOnLinkExit(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(GetBottomPanel(), Control).Enabled = False
+        CType(DetailsPanel, Control).Enabled = False
     End Sub
 #End Region
 
@@ -381,14 +381,14 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' Keeps GetExitMenuItem in step with the clipboard, which other programs may have changed
+    ''' Keeps PasteMenuItem in step with the clipboard, which other programs may have changed
     ''' while this window lacked focus.
     ''' </summary>
     Private Sub UpdatePasteState(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         If My.Computer.Clipboard.ContainsText Then
-            GetExitMenuItem().Enabled = True
+            PasteMenuItem.Enabled = True
         Else
-            GetExitMenuItem().Enabled = False
+            PasteMenuItem.Enabled = False
         End If
     End Sub
 

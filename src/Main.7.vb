@@ -66,7 +66,7 @@ Partial Public Class Main
         CurrentStatusText = "AccessDatabase.sdf"
         SearchText = "BlankDB.sdf"
         SortText = Application.StartupPath & "\Templates"
-        GetJobSheetImage().ImageLocation = GetFooterText() & "\SSBackground.jpg"
+        LogoPictureBox.ImageLocation = GetFooterText() & "\SSBackground.jpg"
 
         ' Check access database
         If File.Exists(CurrentStatusText) = False Then
@@ -87,7 +87,7 @@ Partial Public Class Main
         Connection.ConnectionString = "Data Source = " & CachedState & StringResources.GetString(1040315349) & GetHeaderText()
 
         Dim compactData As New SSDataCompact(CStr(CachedState), SearchText)
-        StoreValue(compactData)
+        DataStore = compactData
 
         ' Load company details into class
         Dim companyData As New SSDataCompact(CurrentStatusText, GetHeaderText())
@@ -128,7 +128,7 @@ Partial Public Class Main
         End Try
 
         Dim daysCount As Integer = 0
-        GetToolStripMenuItem78().Enabled = True
+        RegisterMenuItem.Enabled = True
         LicenseMenu.Enabled = True
         Dim status As String = LicenseManager.CheckLicenseStatus()
 
@@ -168,7 +168,7 @@ Partial Public Class Main
         ' registration disable the license menus. The backup reminder leaves them enabled.
         Select Case status
             Case StringResources.GetString(1040315143)
-                GetToolStripMenuItem78().Enabled = False
+                RegisterMenuItem.Enabled = False
                 LicenseMenu.Enabled = False
             Case "STOP"
                 ' Exit Sub stops the rest of Load from running against a form that is closing.
@@ -185,7 +185,7 @@ Partial Public Class Main
                     ' Register reads IsSearching. Startup goes on only if it is True once the
                     ' registration dialog has closed.
                     If Register = True Then
-                        GetToolStripMenuItem78().Enabled = False
+                        RegisterMenuItem.Enabled = False
                         LicenseMenu.Enabled = False
                     Else
                         LicenseManager.ShowXmlMessage(105, MsgBoxStyle.Critical)
@@ -213,7 +213,7 @@ Partial Public Class Main
                 lastAccessed = record.Payload
                 Feedback.ShowMessage("Your database is (" & CStr(CDate(lastAccessed)) & StringResources.GetString(1040317911) & Environment.NewLine & "It is recommended to backup every" & Environment.NewLine & "(" & daysCount & ") days.", String.Empty)
 
-                GetToolStripMenuItem78().Enabled = True
+                RegisterMenuItem.Enabled = True
                 LicenseMenu.Enabled = True
             Case Else
                 Me.Close()
@@ -223,16 +223,13 @@ Partial Public Class Main
 
         ' Code to handle version update
         Dim updateFeedback As New SSFeedback
-        Dim statusLabel As ToolStripStatusLabel
 
         ' Any failure here is ignored and startup goes on: no network, a timeout, an HTTP error or
         ' a non-numeric reply. The status label is cleared below in every case.
         Try
 
             updateFeedback.ClearStatusMessage = "Checking for updates, please wait..."
-            statusLabel = GetStatusLabel()
-            updateFeedback.ShowStatus("Checking for updates, please wait...", statusLabel)
-            StoreValue(statusLabel)
+            updateFeedback.ShowStatus("Checking for updates, please wait...", MainStatusLabel)
             ' DoEvents lets the status text paint before the web request, which blocks the UI
             ' thread for up to the 10000 ms (10 s) timeout.
             System.Windows.Forms.Application.DoEvents()
@@ -274,9 +271,7 @@ Partial Public Class Main
         Catch
         End Try
 
-        statusLabel = GetStatusLabel()
-        updateFeedback.ClearStatus(statusLabel)
-        StoreValue(statusLabel)
+        updateFeedback.ClearStatus(MainStatusLabel)
         System.Windows.Forms.Application.DoEvents()
 
 ' A failed login offers a retry that jumps back here. The number of retries has no limit.
@@ -325,11 +320,11 @@ Wakeup:
         End If
 
         ' Load/Setup combo boxes
-        Session.SetupComboBoxes(GetDefaultTabPage())
-        CurrentTab = GetDefaultTabPage()
+        Session.SetupComboBoxes(ProductsTab)
+        CurrentTab = ProductsTab
         ' Every child is cast to ComboBox. Other controls throw and are skipped by the empty
         ' Catch, so only combo boxes get the two items. InActive is index 0 and Active is index 1.
-        For Each child As Control In GetLayoutPanel().Controls
+        For Each child As Control In UsersLayoutPanel.Controls
 
             Try
                 Dim statusCombo As ComboBox = CType(child, ComboBox)
@@ -352,13 +347,13 @@ Wakeup:
             ' An error log is written only when the current settings' Author matches this resource
             ' string.
             If GetCurrentSelection().Author = StringResources.GetString(1040318345) Then
-                LicenseManager.WriteErrorLog(GetDataCompact(), ex)
+                LicenseManager.WriteErrorLog(DataStore, ex)
             End If
             Application.Exit()
         End Try
 
         If IsSearching = True Then
-            GetToolStripMenuItem78().Enabled = False
+            RegisterMenuItem.Enabled = False
             LicenseMenu.Enabled = False
         End If
 
@@ -370,7 +365,7 @@ Wakeup:
         Catch ex As Exception
             LicenseManager.ShowXmlMessage(103, MsgBoxStyle.Information)
             If GetCurrentSelection().Author = StringResources.GetString(1040318345) Then
-                LicenseManager.WriteErrorLog(GetDataCompact(), ex)
+                LicenseManager.WriteErrorLog(DataStore, ex)
             End If
             Application.Exit()
         End Try
@@ -400,10 +395,10 @@ Wakeup:
         Dim mode As String = GetMode()
 
         ' Or evaluates all four boxes. Any empty one stops the save before the data is touched.
-        If GetFourthTextBox().Text = String.Empty Or _
-            GetThirdTextBox().Text = String.Empty Or _
-            GetTextBox98().Text = String.Empty Or _
-            GetFirstTextBox().Text = String.Empty Then
+        If ProductIdTextBox.Text = String.Empty Or _
+            ProductNameTextBox.Text = String.Empty Or _
+            UnitTextBox.Text = String.Empty Or _
+            ReorderTextBox.Text = String.Empty Then
 
             LicenseManager.ShowXmlMessage(328, MsgBoxStyle.Information)
             Exit Sub
@@ -421,22 +416,22 @@ Wakeup:
                     newRow = DataTable.NewRow()
                     ' Each inserted row gets a new GUID key.
                     newRow(StringResources.GetString(1040318219)) = System.Guid.NewGuid()
-                    newRow(StringResources.GetString(1040318208)) = GetFourthTextBox().Text
-                    newRow(StringResources.GetString(1040315198)) = GetThirdTextBox().Text
-                    newRow(StringResources.GetString(1040318225)) = GetSecondTextBox().Text
-                    newRow(StringResources.GetString(1040318271)) = GetFirstTextBox().Text
+                    newRow(StringResources.GetString(1040318208)) = ProductIdTextBox.Text
+                    newRow(StringResources.GetString(1040315198)) = ProductNameTextBox.Text
+                    newRow(StringResources.GetString(1040318225)) = DescriptionTextBox.Text
+                    newRow(StringResources.GetString(1040318271)) = ReorderTextBox.Text
                     newRow(StringResources.GetString(1040318283)) = PriceBox.Text
 
 
                     ' Save Image
-                    GetDataCompact().SaveBLOB(newRow, StringResources.GetString(1040318303), GetJobSheetImage().ImageLocation)
+                    DataStore.SaveBLOB(newRow, StringResources.GetString(1040318303), LogoPictureBox.ImageLocation)
                     ' The image path is cleared once its contents are stored in the row, so the
                     ' next save does not store it again.
-                    GetJobSheetImage().ImageLocation = String.Empty
+                    LogoPictureBox.ImageLocation = String.Empty
                     DataTable.Rows.Add(newRow)
 
                     ' Check for errors before opening connections
-                    If GetDataCompact().Errors.HasErrors Then
+                    If DataStore.Errors.HasErrors Then
                         LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
                         Exit Select
                     End If
@@ -445,26 +440,26 @@ Wakeup:
                     ' transaction.
                     Connection.Open()
                     ActiveTransaction = Connection.BeginTransaction()
-                    GetDataCompact().Transaction = ActiveTransaction
-                    GetDataCompact().SetTransaction(Connection)
+                    DataStore.Transaction = ActiveTransaction
+                    DataStore.SetTransaction(Connection)
                     InTransaction = True
                     Try
                         ' Write any log entries
-                        SetBusy(LicenseManager.ApplyStockAdjustment(newRow, CInt(GetTextBox98().Text), CStr(GetComboBox100().SelectedValue), "ADD", ActiveTransaction, False, GetComboBox100().Text))
+                        SetBusy(LicenseManager.ApplyStockAdjustment(newRow, CInt(UnitTextBox.Text), CStr(BranchComboBox.SelectedValue), "ADD", ActiveTransaction, False, BranchComboBox.Text))
 
                     Catch
                         SetBusy(False)
                     End Try
 
                     ' No point updating without errors, this means update without something errorenous - Logs must always write
-                    If GetDataCompact().Errors.HasErrors Or IsBusy = False Then
+                    If DataStore.Errors.HasErrors Or IsBusy = False Then
                         LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
 
                         ' Roll back transaction
                         Try
                             ActiveTransaction.Rollback()
                             Connection.Close()
-                            GetDataCompact().ReleaseTransaction()
+                            DataStore.ReleaseTransaction()
                         Catch
                         End Try
 
@@ -472,10 +467,10 @@ Wakeup:
                         InTransaction = False
                         Exit Select
                     End If
-                    GetDataCompact().Update(DataTable)
+                    DataStore.Update(DataTable)
                     ActiveTransaction.Commit()
                     Connection.Close()
-                    GetDataCompact().ReleaseTransaction()
+                    DataStore.ReleaseTransaction()
                     InTransaction = False
 
                     ' Cancel on error
@@ -487,7 +482,7 @@ Wakeup:
                     Try
                         ActiveTransaction.Rollback()
                         Connection.Close()
-                        GetDataCompact().ReleaseTransaction()
+                        DataStore.ReleaseTransaction()
                     Catch
                     End Try
 
@@ -500,50 +495,50 @@ Wakeup:
                 Try
 
                     ' Find userguid
-                    Dim rowNumbers As System.Collections.Generic.List(Of Integer) = GetDataCompact().FindSingle(DataTable, StringResources.GetString(1040318208), StringResources.GetString(1040318208), CType(GetResultsGrid().SelectedRows(0).Cells(StringResources.GetString(1040318208)).Value, String)).RowNumbers
+                    Dim rowNumbers As System.Collections.Generic.List(Of Integer) = DataStore.FindSingle(DataTable, StringResources.GetString(1040318208), StringResources.GetString(1040318208), CType(ProductsGrid.SelectedRows(0).Cells(StringResources.GetString(1040318208)).Value, String)).RowNumbers
                     Dim editRow As System.Data.DataRow
 
                     ' Set Row
                     editRow = DataTable.Rows(rowNumbers(0))
 
                     ' Set values
-                    editRow(StringResources.GetString(1040318208)) = GetFourthTextBox().Text
-                    editRow(StringResources.GetString(1040315198)) = GetThirdTextBox().Text
-                    editRow(StringResources.GetString(1040318225)) = GetSecondTextBox().Text
-                    editRow(StringResources.GetString(1040318271)) = GetFirstTextBox().Text
+                    editRow(StringResources.GetString(1040318208)) = ProductIdTextBox.Text
+                    editRow(StringResources.GetString(1040315198)) = ProductNameTextBox.Text
+                    editRow(StringResources.GetString(1040318225)) = DescriptionTextBox.Text
+                    editRow(StringResources.GetString(1040318271)) = ReorderTextBox.Text
                     editRow(StringResources.GetString(1040318283)) = PriceBox.Text
 
 
                     ' With no new image path, the row keeps the image it already had.
-                    If GetJobSheetImage().ImageLocation <> String.Empty Then
-                        GetDataCompact().SaveBLOB(editRow, StringResources.GetString(1040318303), GetJobSheetImage().ImageLocation)
-                        GetJobSheetImage().ImageLocation = String.Empty
+                    If LogoPictureBox.ImageLocation <> String.Empty Then
+                        DataStore.SaveBLOB(editRow, StringResources.GetString(1040318303), LogoPictureBox.ImageLocation)
+                        LogoPictureBox.ImageLocation = String.Empty
                     End If
 
                     Connection.Open()
                     ActiveTransaction = Connection.BeginTransaction()
-                    GetDataCompact().Transaction = ActiveTransaction
-                    GetDataCompact().SetTransaction(Connection)
+                    DataStore.Transaction = ActiveTransaction
+                    DataStore.SetTransaction(Connection)
                     InTransaction = True
 
-                    SetBusy(LicenseManager.ApplyStockAdjustment(editRow, CInt(GetTextBox98().Text), CStr(GetComboBox100().SelectedValue), "EDIT", ActiveTransaction, False, GetComboBox100().Text))
+                    SetBusy(LicenseManager.ApplyStockAdjustment(editRow, CInt(UnitTextBox.Text), CStr(BranchComboBox.SelectedValue), "EDIT", ActiveTransaction, False, BranchComboBox.Text))
                     ' No point updating without errors, this means update without something errorenous - Logs must always write
-                    If GetDataCompact().Errors.HasErrors Or IsBusy = False Then
+                    If DataStore.Errors.HasErrors Or IsBusy = False Then
                         LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
 
                         ' Roll back transaction
                         ActiveTransaction.Rollback()
                         Connection.Close()
-                        GetDataCompact().ReleaseTransaction()
+                        DataStore.ReleaseTransaction()
                         InTransaction = False
 
                         Exit Select
                     End If
 
-                    GetDataCompact().Update(DataTable)
+                    DataStore.Update(DataTable)
                     ' Update can still report errors. In that case the log write is rolled back
                     ' with it.
-                    If GetDataCompact().Errors.HasErrors = True And IsBusy = True Then
+                    If DataStore.Errors.HasErrors = True And IsBusy = True Then
 
                         LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
 
@@ -551,7 +546,7 @@ Wakeup:
                         Try
                             ActiveTransaction.Rollback()
                             Connection.Close()
-                            GetDataCompact().ReleaseTransaction()
+                            DataStore.ReleaseTransaction()
                             InTransaction = False
                         Catch
                         End Try
@@ -560,7 +555,7 @@ Wakeup:
                     End If
                     ActiveTransaction.Commit()
                     Connection.Close()
-                    GetDataCompact().ReleaseTransaction()
+                    DataStore.ReleaseTransaction()
                     InTransaction = False
 
                     ' Cancel on error
@@ -572,7 +567,7 @@ Wakeup:
                     Try
                         ActiveTransaction.Rollback()
                         Connection.Close()
-                        GetDataCompact().ReleaseTransaction()
+                        DataStore.ReleaseTransaction()
                         InTransaction = False
                     Catch
                     End Try
@@ -581,66 +576,54 @@ Wakeup:
 
         End Select
         ' Requery dataset
-        DataTable = GetDataCompact().Requery(DataTable)
+        DataTable = DataStore.Requery(DataTable)
         RecordView.Table = DataTable
-        GetFourthTextBox().Enabled = True : GetThirdTextBox().Enabled = True : GetSsPanel82().Enabled = True
-        GetBottomPanel().Enabled = False : GetResultsGrid().Enabled = True : GetComboBox100().Enabled = False
+        ProductIdTextBox.Enabled = True : ProductNameTextBox.Enabled = True : TaskPanel.Enabled = True
+        DetailsPanel.Enabled = False : ProductsGrid.Enabled = True : BranchComboBox.Enabled = False
         LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040305607))
         SetMode(String.Empty)
-        GetJobSheetImage().Enabled = False
+        LogoPictureBox.Enabled = False
     End Sub
 
     ' Load the first page
     Private Sub GoToFirstPage(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles FirstLink.LinkClicked
 
-        Dim dataCompact As SSDataCompact = GetDataCompact()
-        Dim page As DataTable = PageNavigator.FirstPage(dataCompact)
-        StoreValue(dataCompact)
-        DataTable = page
+        DataTable = PageNavigator.FirstPage(DataStore)
         ' DataTable is replaced before this check. On a paging error, RecordView keeps showing the
         ' previous table.
         If PageNavigator.Errors.HasErrors = False Then
             RecordView.Table = DataTable
-            LicenseManager.UpdateNavigationLinks(GetMainTabControl().SelectedTab.Name)
+            LicenseManager.UpdateNavigationLinks(MainTabControl.SelectedTab.Name)
         End If
 
     End Sub
     ' Load the next page
     Private Sub GoToNextPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles NextLink.LinkClicked
 
-        Dim dataCompact As SSDataCompact = GetDataCompact()
-        Dim page As DataTable = PageNavigator.NextPage(dataCompact)
-        StoreValue(dataCompact)
-        DataTable = page
+        DataTable = PageNavigator.NextPage(DataStore)
         If PageNavigator.Errors.HasErrors = False Then
             RecordView.Table = DataTable
-            LicenseManager.UpdateNavigationLinks(GetMainTabControl().SelectedTab.Name)
+            LicenseManager.UpdateNavigationLinks(MainTabControl.SelectedTab.Name)
         End If
 
     End Sub
     ' Load the previous page
     Private Sub GoToPreviousPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles PreviousLink.LinkClicked
 
-        Dim dataCompact As SSDataCompact = GetDataCompact()
-        Dim page As DataTable = PageNavigator.PreviousPage(dataCompact)
-        StoreValue(dataCompact)
-        DataTable = page
+        DataTable = PageNavigator.PreviousPage(DataStore)
         If PageNavigator.Errors.HasErrors = False Then
             RecordView.Table = DataTable
-            LicenseManager.UpdateNavigationLinks(GetMainTabControl().SelectedTab.Name)
+            LicenseManager.UpdateNavigationLinks(MainTabControl.SelectedTab.Name)
         End If
 
     End Sub
     ' Load the last page
     Private Sub GoToLastPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles LastLink.LinkClicked
 
-        Dim dataCompact As SSDataCompact = GetDataCompact()
-        Dim page As DataTable = PageNavigator.LastPage(dataCompact)
-        StoreValue(dataCompact)
-        DataTable = page
+        DataTable = PageNavigator.LastPage(DataStore)
         If PageNavigator.Errors.HasErrors = False Then
             RecordView.Table = DataTable
-            LicenseManager.UpdateNavigationLinks(GetMainTabControl().SelectedTab.Name)
+            LicenseManager.UpdateNavigationLinks(MainTabControl.SelectedTab.Name)
         End If
 
     End Sub

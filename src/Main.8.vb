@@ -26,39 +26,39 @@ Partial Public Class Main
 
             ' From here on, every exit path must reverse these enable states and the mode, as both
             ' catch blocks do.
-            CType(GetBottomPanel(), Control).Enabled = True
-            CType(GetSsPanel82(), Control).Enabled = False
+            CType(DetailsPanel, Control).Enabled = True
+            CType(TaskPanel, Control).Enabled = False
             SetMode(StringResources.GetString(1040303396))
-            GetItemPicture().Enabled = True : GetLinkLabel92().Enabled = False : GetLinkLabel86().Enabled = False : GetLinkLabel88().Enabled = False : GetLinkLabel90().Enabled = False
-            GetResultsGrid().Enabled = False : GetComboBox100().Enabled = True
+            LogoPictureBox.Enabled = True : LastLink.Enabled = False : FirstLink.Enabled = False : PreviousLink.Enabled = False : NextLink.Enabled = False
+            ProductsGrid.Enabled = False : BranchComboBox.Enabled = True
 
             'grab the selected row instead of grabbing data cell value
             Dim selectedRow As New DataGridViewRow
             Try
                 ' SelectedRows(0) throws when no row is selected. The panels were already switched
                 ' above, so the catch has to undo each of those changes.
-                selectedRow = GetResultsGrid().SelectedRows(0)
+                selectedRow = ProductsGrid.SelectedRows(0)
             Catch
                 LicenseManager.ShowXmlMessage(308, MsgBoxStyle.Information)
-                CType(GetBottomPanel(), Control).Enabled = False
-                CType(GetSsPanel82(), Control).Enabled = True
-                GetResultsGrid().Enabled = True
+                CType(DetailsPanel, Control).Enabled = False
+                CType(TaskPanel, Control).Enabled = True
+                ProductsGrid.Enabled = True
                 SetMode(String.Empty)
-                GetItemPicture().Enabled = False
+                LogoPictureBox.Enabled = False
                 LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040305607))
                 Exit Sub
             End Try
             ' For a value that is not unique, the two text boxes stay disabled until CancelEdit
             ' enables them again.
-            Dim isUnique As Boolean = LicenseManager.IsUniqueEntry(StringResources.GetString(1040316553), StringResources.GetString(1040318208), GetResultsGrid().SelectedRows(0).Cells(StringResources.GetString(1040318208)).Value)
+            Dim isUnique As Boolean = LicenseManager.IsUniqueEntry(StringResources.GetString(1040316553), StringResources.GetString(1040318208), ProductsGrid.SelectedRows(0).Cells(StringResources.GetString(1040318208)).Value)
             If isUnique = False Then
                 LicenseManager.ShowXmlMessage(335, MsgBoxStyle.Information)
-                GetFourthTextBox().Enabled = False : GetThirdTextBox().Enabled = False
+                ProductIdTextBox.Enabled = False : ProductNameTextBox.Enabled = False
             Else
-                GetFourthTextBox().Enabled = True : GetThirdTextBox().Enabled = True
+                ProductIdTextBox.Enabled = True : ProductNameTextBox.Enabled = True
             End If
 
-            With CType(GetBottomPanel(), Control).Controls
+            With CType(DetailsPanel, Control).Controls
                 .Item(StringResources.GetString(1040307196)).Text = selectedRow.Cells(StringResources.GetString(1040318208)).Value
                 .Item(StringResources.GetString(1040307151)).Text = selectedRow.Cells(StringResources.GetString(1040315198)).Value
                 .Item(StringResources.GetString(1040306898)).Text = selectedRow.Cells(StringResources.GetString(1040318225)).Value
@@ -73,19 +73,19 @@ Partial Public Class Main
             End With
 
             'display picture
-            Dim rowNumbers As List(Of Integer) = GetDataCompact().FindSingle(DataTable, StringResources.GetString(1040318208), StringResources.GetString(1040318208), selectedRow.Cells(StringResources.GetString(1040318208)).Value).RowNumbers
+            Dim rowNumbers As List(Of Integer) = DataStore.FindSingle(DataTable, StringResources.GetString(1040318208), StringResources.GetString(1040318208), selectedRow.Cells(StringResources.GetString(1040318208)).Value).RowNumbers
             Dim imageStream As New MemoryStream
             ' rowNumbers(0) throws when FindSingle finds no match, and the outer catch then
             ' restores the browsing state.
-            GetDataCompact().ReadBLOB(DataTable.Rows(rowNumbers(0)), StringResources.GetString(1040318303), imageStream)
+            DataStore.ReadBLOB(DataTable.Rows(rowNumbers(0)), StringResources.GetString(1040318303), imageStream)
             ' And is not short-circuit, so both tests always run. An empty stream means no stored
             ' picture, and the default image file is shown.
-            If GetDataCompact().Errors.HasErrors = False And Not imageStream.Length = 0 Then
+            If DataStore.Errors.HasErrors = False And Not imageStream.Length = 0 Then
                 ' ImageLocation is cleared before the stored image is assigned, so a path from the
                 ' default picture or from BrowseImage no longer applies.
-                GetItemPicture().ImageLocation = "" : GetItemPicture().Image = Image.FromStream(imageStream)
+                LogoPictureBox.ImageLocation = "" : LogoPictureBox.Image = Image.FromStream(imageStream)
             Else
-                GetItemPicture().ImageLocation = GetFooterText() & StringResources.GetString(1040315323)
+                LogoPictureBox.ImageLocation = GetFooterText() & StringResources.GetString(1040315323)
             End If
 
             Dim dataCompact As New SSDataCompact(CStr(CachedState()), GetHeaderText())
@@ -94,23 +94,23 @@ Partial Public Class Main
                 ' Single quotes in the typed text and the combo value are doubled, so it's becomes
                 ' it''s and the apostrophe stays inside the SQL string literal instead of ending
                 ' it.
-                dataCompact.SelectCommand = StringResources.GetString(1040316579) & Replace(GetFourthTextBox().Text, "'", "''") & StringResources.GetString(1040316653) _
-                                    & Replace(Convert.ToString(GetComboBox100().SelectedValue), "'", "''") & StringResources.GetString(1040316661)
+                dataCompact.SelectCommand = StringResources.GetString(1040316579) & Replace(ProductIdTextBox.Text, "'", "''") & StringResources.GetString(1040316653) _
+                                    & Replace(Convert.ToString(BranchComboBox.SelectedValue), "'", "''") & StringResources.GetString(1040316661)
                 priceTable = dataCompact.GetData(priceTable, False)
                 ' With no matching price, Rows(0) throws and the box is cleared. LoadLookupText
                 ' shows 0 in the same case.
-                GetTextBox98().Text = priceTable.Rows(0)(StringResources.GetString(1040316429))
+                UnitTextBox.Text = priceTable.Rows(0)(StringResources.GetString(1040316429))
             Catch
-                GetTextBox98().Text = String.Empty
+                UnitTextBox.Text = String.Empty
             End Try
             dataCompact = Nothing
             priceTable.Dispose()
         Catch
             LicenseManager.ShowXmlMessage(109, MsgBoxStyle.Exclamation)
-            CType(GetBottomPanel(), Control).Enabled = False
-            CType(GetSsPanel82(), Control).Enabled = True
-            GetResultsGrid().Enabled = True
-            GetItemPicture().Enabled = False
+            CType(DetailsPanel, Control).Enabled = False
+            CType(TaskPanel, Control).Enabled = True
+            ProductsGrid.Enabled = True
+            LogoPictureBox.Enabled = False
             SetMode(String.Empty)
             LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040305607))
         End Try
@@ -120,13 +120,13 @@ Partial Public Class Main
     ''' browsing state.
     ''' </summary>
     Private Sub CancelEdit(ByVal sender As Object, ByVal e As EventArgs) Handles CancelButton.Click
-        GetFourthTextBox().Enabled = True : GetThirdTextBox().Enabled = True
+        ProductIdTextBox.Enabled = True : ProductNameTextBox.Enabled = True
 
-        CType(GetBottomPanel(), Control).Enabled = False
+        CType(DetailsPanel, Control).Enabled = False
         SetMode(String.Empty)
-        GetItemPicture().Enabled = False
-        CType(GetSsPanel82(), Control).Enabled = True
-        GetResultsGrid().Enabled = True
+        LogoPictureBox.Enabled = False
+        CType(TaskPanel, Control).Enabled = True
+        ProductsGrid.Enabled = True
         LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040305607))
     End Sub
 
@@ -198,8 +198,8 @@ Partial Public Class Main
         Try
             ' Remove throws when a column is absent, and the empty catch ignores it. If the first
             ' Remove throws, the second is skipped.
-            GetResultsGrid().Columns.Remove(StringResources.GetString(1040318303))
-            GetResultsGrid().Columns.Remove(StringResources.GetString(1040318219))
+            ProductsGrid.Columns.Remove(StringResources.GetString(1040318303))
+            ProductsGrid.Columns.Remove(StringResources.GetString(1040318219))
         Catch ex As Exception
 
         End Try
@@ -208,10 +208,10 @@ Partial Public Class Main
         ' unchanged without a message.
         Try
             Dim selectedRow As New DataGridViewRow
-            selectedRow = GetResultsGrid().SelectedRows(0)
+            selectedRow = ProductsGrid.SelectedRows(0)
 
             'Refresh the DGV info box
-            With CType(GetBottomPanel(), Control).Controls
+            With CType(DetailsPanel, Control).Controls
                 .Item(StringResources.GetString(1040307196)).Text = selectedRow.Cells(StringResources.GetString(1040318208)).Value
                 .Item(StringResources.GetString(1040307151)).Text = selectedRow.Cells(StringResources.GetString(1040315198)).Value
                 .Item(StringResources.GetString(1040306898)).Text = selectedRow.Cells(StringResources.GetString(1040318225)).Value
@@ -220,13 +220,13 @@ Partial Public Class Main
             End With
 
             'Refresh the pic
-            Dim rowNumbers As List(Of Integer) = GetDataCompact().FindSingle(DataTable, StringResources.GetString(1040318208), StringResources.GetString(1040318208), selectedRow.Cells(StringResources.GetString(1040318208)).Value).RowNumbers
+            Dim rowNumbers As List(Of Integer) = DataStore.FindSingle(DataTable, StringResources.GetString(1040318208), StringResources.GetString(1040318208), selectedRow.Cells(StringResources.GetString(1040318208)).Value).RowNumbers
             Dim imageStream As New MemoryStream
-            GetDataCompact().ReadBLOB(DataTable.Rows(rowNumbers(0)), StringResources.GetString(1040318303), imageStream)
-            If GetDataCompact().Errors.HasErrors = False And Not imageStream.Length = 0 Then
-                GetItemPicture().Image = Image.FromStream(imageStream)
+            DataStore.ReadBLOB(DataTable.Rows(rowNumbers(0)), StringResources.GetString(1040318303), imageStream)
+            If DataStore.Errors.HasErrors = False And Not imageStream.Length = 0 Then
+                LogoPictureBox.Image = Image.FromStream(imageStream)
             Else
-                GetItemPicture().ImageLocation = GetFooterText() & StringResources.GetString(1040315323)
+                LogoPictureBox.ImageLocation = GetFooterText() & StringResources.GetString(1040315323)
             End If
         Catch
 
@@ -242,26 +242,26 @@ Partial Public Class Main
         result = openDialog.ShowDialog
         ' Only OK loads the chosen file into the picture box. The file is not stored in the
         ' database here.
-        If result = DialogResult.OK Then GetItemPicture().ImageLocation = openDialog.FileName
+        If result = DialogResult.OK Then LogoPictureBox.ImageLocation = openDialog.FileName
     End Sub
     Private Sub LoadLookupText(ByVal sender As Object, ByVal e As EventArgs) Handles BranchComboBox.SelectedIndexChanged
         Dim dataCompact As New SSDataCompact(CStr(CachedState()), GetHeaderText())
         Dim priceTable As New DataTable
         Try
-            dataCompact.SelectCommand = StringResources.GetString(1040316579) & Replace(GetFourthTextBox().Text, "'", "''") & StringResources.GetString(1040316653) _
-                                & Replace(Convert.ToString(GetComboBox100().SelectedValue), "'", "''") & StringResources.GetString(1040316661)
+            dataCompact.SelectCommand = StringResources.GetString(1040316579) & Replace(ProductIdTextBox.Text, "'", "''") & StringResources.GetString(1040316653) _
+                                & Replace(Convert.ToString(BranchComboBox.SelectedValue), "'", "''") & StringResources.GetString(1040316661)
             priceTable = dataCompact.GetData(priceTable, False)
-            GetTextBox98().Text = priceTable.Rows(0)(StringResources.GetString(1040316429))
+            UnitTextBox.Text = priceTable.Rows(0)(StringResources.GetString(1040316429))
         Catch
             ' A failed query or no matching row shows 0 rather than keeping the previous item's
             ' price.
-            GetTextBox98().Text = CStr(0)
+            UnitTextBox.Text = CStr(0)
         End Try
         dataCompact = Nothing : priceTable.Dispose()
     End Sub
 
     Private Sub BeginEdit(ByVal sender As Object, ByVal e As EventArgs) Handles CancelUserAccessButton.Click
-        CType(GetRightPanel(), Control).Enabled = False : GetDataGridView80().Enabled = True : CType(GetSsPanel82(), Control).Enabled = True
+        CType(UsersPanel, Control).Enabled = False : UsersGrid.Enabled = True : CType(TaskPanel, Control).Enabled = True
         SetMode(String.Empty)
         LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040306075))
     End Sub
@@ -270,7 +270,7 @@ Partial Public Class Main
 
         Try
             'Validations
-            If GetQuantityTextBox().Text = String.Empty Or GetPriceTextBox().Text = String.Empty Or GetReferenceTextBox().Text = String.Empty Then
+            If FullNameTextBox.Text = String.Empty Or UserNameTextBox.Text = String.Empty Or PasswordTextBox.Text = String.Empty Then
                 LicenseManager.ShowXmlMessage(328, MsgBoxStyle.Information) : Exit Sub
             End If
 
@@ -278,41 +278,41 @@ Partial Public Class Main
             Select Case GetMode()
                 Case StringResources.GetString(1040303391)
                     ' Nothing is written unless the reference and notes boxes match exactly.
-                    If Not GetReferenceTextBox().Text = GetNotesTextBox().Text Then : LicenseManager.ShowXmlMessage(312, MsgBoxStyle.Exclamation) : Exit Sub : End If
+                    If Not PasswordTextBox.Text = Password2TextBox.Text Then : LicenseManager.ShowXmlMessage(312, MsgBoxStyle.Exclamation) : Exit Sub : End If
 
                     record = DataTable.NewRow
-                    record(StringResources.GetString(1040316860)) = GetPriceTextBox().Text
-                    record(StringResources.GetString(1040316479)) = GetReferenceTextBox().Text
-                    If GetPriceTextBox().Text = StringResources.GetString(1040316879) Then : record(StringResources.GetString(1040316879)) = StringResources.GetString(1040318363) : Else : record(StringResources.GetString(1040316879)) = StringResources.GetString(1040318382) : End If
-                    record(StringResources.GetString(1040316867)) = GetQuantityTextBox().Text
+                    record(StringResources.GetString(1040316860)) = UserNameTextBox.Text
+                    record(StringResources.GetString(1040316479)) = PasswordTextBox.Text
+                    If UserNameTextBox.Text = StringResources.GetString(1040316879) Then : record(StringResources.GetString(1040316879)) = StringResources.GetString(1040318363) : Else : record(StringResources.GetString(1040316879)) = StringResources.GetString(1040318382) : End If
+                    record(StringResources.GetString(1040316867)) = FullNameTextBox.Text
 
-                    record(StringResources.GetString(1040303165)) = GetCategoryField().Text : record(StringResources.GetString(1040303199)) = GetTypeCombo().Text : record(StringResources.GetString(1040303205)) = GetStatusCombo().Text : record(StringResources.GetString(1040303495)) = GetRegionCombo().Text
-                    record(StringResources.GetString(1040303530)) = GetCurrencyCombo().Text : record(StringResources.GetString(1040316883)) = GetUnitCombo().Text : record(StringResources.GetString(1040316901)) = GetSourceCombo().Text
-                    record(StringResources.GetString(1040316916)) = GetTargetCombo().Text : record(StringResources.GetString(1040316678)) = GetPeriodCombo().Text : record(StringResources.GetString(1040316701)) = GetYearCombo().Text
-                    record(StringResources.GetString(1040316479)) = GetReferenceTextBox().Text
+                    record(StringResources.GetString(1040303165)) = PurchaseComboBox.Text : record(StringResources.GetString(1040303199)) = SalesComboBox.Text : record(StringResources.GetString(1040303205)) = TransfersComboBox.Text : record(StringResources.GetString(1040303495)) = ExportComboBox.Text
+                    record(StringResources.GetString(1040303530)) = ImportComboBox.Text : record(StringResources.GetString(1040316883)) = BackupComboBox.Text : record(StringResources.GetString(1040316901)) = RestoreComboBox.Text
+                    record(StringResources.GetString(1040316916)) = DeleteComboBox.Text : record(StringResources.GetString(1040316678)) = AddComboBox.Text : record(StringResources.GetString(1040316701)) = EditComboBox.Text
+                    record(StringResources.GetString(1040316479)) = PasswordTextBox.Text
 
                     ' The row is added to the in-memory table before Update. On failure the
                     ' message is shown, and the requery below reloads the table.
-                    DataTable.Rows.Add(record) : GetDataCompact().Update(DataTable)
-                    If GetDataCompact().Errors.HasErrors = True Then : LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation) : End If
+                    DataTable.Rows.Add(record) : DataStore.Update(DataTable)
+                    If DataStore.Errors.HasErrors = True Then : LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation) : End If
 
                 Case StringResources.GetString(1040303396)
-                    If Not GetReferenceTextBox().Text = GetNotesTextBox().Text Then : LicenseManager.ShowXmlMessage(312, MsgBoxStyle.Exclamation) : Exit Sub : End If
+                    If Not PasswordTextBox.Text = Password2TextBox.Text Then : LicenseManager.ShowXmlMessage(312, MsgBoxStyle.Exclamation) : Exit Sub : End If
 
                     Try
                         ' The row is found by the key value of the grid's selected row. No
                         ' selection or no match throws, and that is caught just below.
-                        rowNumbers = GetDataCompact().FindSingle(DataTable, StringResources.GetString(1040316860), StringResources.GetString(1040316860), GetDataGridView80().SelectedRows(0).Cells(StringResources.GetString(1040316860)).Value).RowNumbers
+                        rowNumbers = DataStore.FindSingle(DataTable, StringResources.GetString(1040316860), StringResources.GetString(1040316860), UsersGrid.SelectedRows(0).Cells(StringResources.GetString(1040316860)).Value).RowNumbers
                         record = DataTable.Rows(rowNumbers(0))
-                        record(StringResources.GetString(1040316860)) = GetPriceTextBox().Text
-                        record(StringResources.GetString(1040303165)) = GetCategoryField().Text : record(StringResources.GetString(1040303199)) = GetTypeCombo().Text
-                        record(StringResources.GetString(1040303205)) = GetStatusCombo().Text : record(StringResources.GetString(1040303495)) = GetRegionCombo().Text : record(StringResources.GetString(1040303530)) = GetCurrencyCombo().Text
-                        record(StringResources.GetString(1040316883)) = GetUnitCombo().Text : record(StringResources.GetString(1040316901)) = GetSourceCombo().Text : record(StringResources.GetString(1040316916)) = GetTargetCombo().Text
-                        record(StringResources.GetString(1040316678)) = GetPeriodCombo().Text : record(StringResources.GetString(1040316701)) = GetYearCombo().Text
-                        record(StringResources.GetString(1040316479)) = GetReferenceTextBox().Text
+                        record(StringResources.GetString(1040316860)) = UserNameTextBox.Text
+                        record(StringResources.GetString(1040303165)) = PurchaseComboBox.Text : record(StringResources.GetString(1040303199)) = SalesComboBox.Text
+                        record(StringResources.GetString(1040303205)) = TransfersComboBox.Text : record(StringResources.GetString(1040303495)) = ExportComboBox.Text : record(StringResources.GetString(1040303530)) = ImportComboBox.Text
+                        record(StringResources.GetString(1040316883)) = BackupComboBox.Text : record(StringResources.GetString(1040316901)) = RestoreComboBox.Text : record(StringResources.GetString(1040316916)) = DeleteComboBox.Text
+                        record(StringResources.GetString(1040316678)) = AddComboBox.Text : record(StringResources.GetString(1040316701)) = EditComboBox.Text
+                        record(StringResources.GetString(1040316479)) = PasswordTextBox.Text
 
-                        GetDataCompact().Update(DataTable)
-                        If GetDataCompact().Errors.HasErrors = True Then : LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation) : End If
+                        DataStore.Update(DataTable)
+                        If DataStore.Errors.HasErrors = True Then : LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation) : End If
                     Catch ex As Exception
                         LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
                     End Try
@@ -329,13 +329,13 @@ Partial Public Class Main
         Dim user As LicenseManager.UserPermissions = SelectedItem()
         ' UCase makes only the user's side upper case, so the resource text must itself be upper
         ' case to match. Exit Sub after Application.Restart keeps the requery below from running.
-        If Not user.UserName = GetPriceTextBox().Text And Not UCase(SelectedItem().UserName) = StringResources.GetString(1040316689) And GetCurrentSelection().Filter = StringResources.GetString(1040318345) Then
+        If Not user.UserName = UserNameTextBox.Text And Not UCase(SelectedItem().UserName) = StringResources.GetString(1040316689) And GetCurrentSelection().Filter = StringResources.GetString(1040318345) Then
             LicenseManager.ShowXmlMessage(205, MsgBoxStyle.Information) : Application.Restart() : Exit Sub
         End If
 
         ' RecordView must be pointed at the reloaded table, or the grid keeps showing the old one.
-        DataTable = GetDataCompact().Requery(DataTable) : RecordView.Table = DataTable
-        CType(GetRightPanel(), Control).Enabled = False : GetDataGridView80().Enabled = True : CType(GetSsPanel82(), Control).Enabled = True
+        DataTable = DataStore.Requery(DataTable) : RecordView.Table = DataTable
+        CType(UsersPanel, Control).Enabled = False : UsersGrid.Enabled = True : CType(TaskPanel, Control).Enabled = True
         LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040306075))
     End Sub
 

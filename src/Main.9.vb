@@ -31,12 +31,12 @@ Partial Public Class Main
         ' state instead of leaving the screen half locked.
         selectedRow = New DataGridViewRow()
         Try
-            selectedRow = GetDataGridView80().SelectedRows(0)
+            selectedRow = UsersGrid.SelectedRows(0)
         Catch ex As Exception
             LicenseManager.ShowXmlMessage(308, MsgBoxStyle.Exclamation)
-            GetRightPanel().Enabled = False
-            GetSsPanel82().Enabled = True
-            GetDataGridView80().Enabled = True
+            UsersPanel.Enabled = False
+            TaskPanel.Enabled = True
+            UsersGrid.Enabled = True
             LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040316724))
             SetMode(String.Empty)
             Exit Sub
@@ -51,44 +51,44 @@ Partial Public Class Main
         Try
             ' The record is looked up again in DataTable by the grid cell value; rowNumbers(0)
             ' throws when nothing matches, which lands in the outer catch and unlocks the screen.
-            Dim findResult As SSFind = ScanDataFunc.FindSingle(DataTable, StringResources.GetString(1040316860), StringResources.GetString(1040316860), CStr(GetDataGridView80().SelectedRows(0).Cells(StringResources.GetString(1040316778)).Value))
+            Dim findResult As SSFind = DataStore.FindSingle(DataTable, StringResources.GetString(1040316860), StringResources.GetString(1040316860), CStr(UsersGrid.SelectedRows(0).Cells(StringResources.GetString(1040316778)).Value))
             rowNumbers = findResult.RowNumbers
             recordRow = DataTable.Rows(rowNumbers(0))
 
-            GetPriceTextBox().Text = CStr(selectedRow.Cells(StringResources.GetString(1040316860)).Value)
-            GetReferenceTextBox().Text = CStr(recordRow(StringResources.GetString(1040316479)))
-            GetNotesTextBox().Text = CStr(recordRow(StringResources.GetString(1040316479)))
-            GetQuantityTextBox().Text = CStr(selectedRow.Cells(StringResources.GetString(1040316867)).Value)
-            GetCategoryField().Text = CStr(selectedRow.Cells(StringResources.GetString(1040303165)).Value)
-            GetTypeCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040303199)).Value)
-            GetStatusCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040303205)).Value)
-            GetRegionCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040303495)).Value)
-            GetCurrencyCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040303530)).Value)
-            GetUnitCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040316883)).Value)
-            GetSourceCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040316901)).Value)
-            GetTargetCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040316916)).Value)
-            GetPeriodCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040316678)).Value)
-            GetYearCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040316701)).Value)
+            UserNameTextBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040316860)).Value)
+            PasswordTextBox.Text = CStr(recordRow(StringResources.GetString(1040316479)))
+            Password2TextBox.Text = CStr(recordRow(StringResources.GetString(1040316479)))
+            FullNameTextBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040316867)).Value)
+            PurchaseComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040303165)).Value)
+            SalesComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040303199)).Value)
+            TransfersComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040303205)).Value)
+            ExportComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040303495)).Value)
+            ImportComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040303530)).Value)
+            BackupComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040316883)).Value)
+            RestoreComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040316901)).Value)
+            DeleteComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040316916)).Value)
+            AddComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040316678)).Value)
+            EditComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040316701)).Value)
 
             ' From here the screen is in edit mode: a non-empty mode makes ResetPanels cancel tab
             ' switches, and the grid and links stay disabled until the mode is cleared.
-            GetComboBox100().Enabled = True
-            GetRightPanel().Enabled = True
-            GetSsPanel82().Enabled = False
+            BranchComboBox.Enabled = True
+            UsersPanel.Enabled = True
+            TaskPanel.Enabled = False
             SetMode(StringResources.GetString(1040303396))
 
-            GetLinkLabel92().Enabled = False
-            GetLinkLabel86().Enabled = False
-            GetLinkLabel88().Enabled = False
-            GetLinkLabel90().Enabled = False
-            GetDataGridView80().Enabled = False
+            LastLink.Enabled = False
+            FirstLink.Enabled = False
+            PreviousLink.Enabled = False
+            NextLink.Enabled = False
+            UsersGrid.Enabled = False
 
             ' Every user except the one matching the resource value, and every record whose owner
             ' cell matches that value, gets the combos locked.
-            If UCase(SelectedItem().UserName) <> StringResources.GetString(1040316689) Or UCase(GetDataGridView80().SelectedRows(0).Cells(StringResources.GetString(1040316763)).Value) = StringResources.GetString(1040316689) Then
+            If UCase(SelectedItem().UserName) <> StringResources.GetString(1040316689) Or UCase(UsersGrid.SelectedRows(0).Cells(StringResources.GetString(1040316763)).Value) = StringResources.GetString(1040316689) Then
                 ' CType throws for any control that is not a ComboBox, and the empty catch skips
                 ' it, so only combo boxes are disabled.
-                For Each disabledControl In GetLayoutPanel().Controls
+                For Each disabledControl In UsersLayoutPanel.Controls
                     Try
                         disabledCombo = CType(disabledControl, ComboBox)
                         disabledCombo.Enabled = False
@@ -98,25 +98,25 @@ Partial Public Class Main
 
                 ' Records owned by the special value may have their quantity changed but not their
                 ' price.
-                If UCase(GetDataGridView80().SelectedRows(0).Cells(StringResources.GetString(1040316763)).Value) = StringResources.GetString(1040316689) Then
-                    GetPriceTextBox().Enabled = False
-                    GetQuantityTextBox().Enabled = True
+                If UCase(UsersGrid.SelectedRows(0).Cells(StringResources.GetString(1040316763)).Value) = StringResources.GetString(1040316689) Then
+                    UserNameTextBox.Enabled = False
+                    FullNameTextBox.Enabled = True
                     Exit Sub
                 End If
 
                 If UCase(SelectedItem().UserName) = StringResources.GetString(1040316689) Then
-                    GetPriceTextBox().Enabled = True
-                    GetQuantityTextBox().Enabled = True
+                    UserNameTextBox.Enabled = True
+                    FullNameTextBox.Enabled = True
                     Exit Sub
                 End If
 
-                GetQuantityTextBox().Enabled = False
+                FullNameTextBox.Enabled = False
                 Exit Sub
             End If
 
             ' Only the user matching the resource value, on a record not owned by that value,
             ' reaches this point and gets every combo and both text boxes enabled.
-            For Each enabledControl In GetLayoutPanel().Controls
+            For Each enabledControl In UsersLayoutPanel.Controls
                 Try
                     enabledCombo = CType(enabledControl, ComboBox)
                     enabledCombo.Enabled = True
@@ -124,14 +124,14 @@ Partial Public Class Main
                 End Try
             Next
 
-            GetQuantityTextBox().Enabled = True
-            GetPriceTextBox().Enabled = True
+            FullNameTextBox.Enabled = True
+            UserNameTextBox.Enabled = True
 
         Catch ex As Exception
             LicenseManager.ShowXmlMessage(109, MsgBoxStyle.Exclamation)
-            GetRightPanel().Enabled = False
-            GetSsPanel82().Enabled = True
-            GetDataGridView80().Enabled = True
+            UsersPanel.Enabled = False
+            TaskPanel.Enabled = True
+            UsersGrid.Enabled = True
             LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040316724))
             SetMode(String.Empty)
         End Try
@@ -143,38 +143,38 @@ Partial Public Class Main
         ' Columns.Remove by name throws when the column is already gone; swallowing it lets this
         ' run on every selection change.
         Try
-            GetDataGridView80().Columns.Remove(StringResources.GetString(1040316479))
-            GetDataGridView80().Columns.Remove(StringResources.GetString(1040318219))
+            UsersGrid.Columns.Remove(StringResources.GetString(1040316479))
+            UsersGrid.Columns.Remove(StringResources.GetString(1040318219))
         Catch ex As Exception
         End Try
 
         selectedRow = New DataGridViewRow()
         Try
             ' With no selected row the fields keep their previous values.
-            selectedRow = GetDataGridView80().SelectedRows(0)
+            selectedRow = UsersGrid.SelectedRows(0)
         Catch ex As Exception
             Exit Sub
         End Try
 
         ' Any lookup or conversion failure leaves the fields partly filled, with no message.
         Try
-            Dim rowNumbers As List(Of Integer) = ScanDataFunc.FindSingle(DataTable, StringResources.GetString(1040316860), StringResources.GetString(1040316860), CStr(GetDataGridView80().SelectedRows(0).Cells(StringResources.GetString(1040316778)).Value)).RowNumbers
+            Dim rowNumbers As List(Of Integer) = DataStore.FindSingle(DataTable, StringResources.GetString(1040316860), StringResources.GetString(1040316860), CStr(UsersGrid.SelectedRows(0).Cells(StringResources.GetString(1040316778)).Value)).RowNumbers
             Dim recordRow As DataRow = DataTable.Rows(rowNumbers(0))
 
-            GetPriceTextBox().Text = CStr(selectedRow.Cells(StringResources.GetString(1040316860)).Value)
-            GetReferenceTextBox().Text = CStr(recordRow(StringResources.GetString(1040316479)))
-            GetNotesTextBox().Text = CStr(recordRow(StringResources.GetString(1040316479)))
-            GetQuantityTextBox().Text = CStr(selectedRow.Cells(StringResources.GetString(1040316867)).Value)
-            GetCategoryField().Text = CStr(selectedRow.Cells(StringResources.GetString(1040303165)).Value)
-            GetTypeCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040303199)).Value)
-            GetStatusCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040303205)).Value)
-            GetRegionCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040303495)).Value)
-            GetCurrencyCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040303530)).Value)
-            GetUnitCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040316883)).Value)
-            GetSourceCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040316901)).Value)
-            GetTargetCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040316916)).Value)
-            GetPeriodCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040316678)).Value)
-            GetYearCombo().Text = CStr(selectedRow.Cells(StringResources.GetString(1040316701)).Value)
+            UserNameTextBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040316860)).Value)
+            PasswordTextBox.Text = CStr(recordRow(StringResources.GetString(1040316479)))
+            Password2TextBox.Text = CStr(recordRow(StringResources.GetString(1040316479)))
+            FullNameTextBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040316867)).Value)
+            PurchaseComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040303165)).Value)
+            SalesComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040303199)).Value)
+            TransfersComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040303205)).Value)
+            ExportComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040303495)).Value)
+            ImportComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040303530)).Value)
+            BackupComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040316883)).Value)
+            RestoreComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040316901)).Value)
+            DeleteComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040316916)).Value)
+            AddComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040316678)).Value)
+            EditComboBox.Text = CStr(selectedRow.Cells(StringResources.GetString(1040316701)).Value)
         Catch ex As Exception
         End Try
     End Sub
@@ -193,14 +193,14 @@ Partial Public Class Main
             Exit Sub
         End If
 
-        GetLogoPictureBox().ImageLocation = GetFooterText() & StringResources.GetString(1040315323)
+        LogoPictureBox.ImageLocation = GetFooterText() & StringResources.GetString(1040315323)
         ' Unbinding every grid means each tab shows fresh data the next time it is loaded.
-        GetResultsGrid().DataSource = Nothing
-        GetDataGridView80().DataSource = Nothing
-        GetPrimaryGrid().DataSource = Nothing
-        GetDetailsGrid().DataSource = Nothing
-        GetMainGrid().DataSource = Nothing
-        GetDataGridView38().DataSource = Nothing
+        ProductsGrid.DataSource = Nothing
+        UsersGrid.DataSource = Nothing
+        LogGrid.DataSource = Nothing
+        BranchesGrid.DataSource = Nothing
+        TransactionGrid.DataSource = Nothing
+        AlertsGrid.DataSource = Nothing
     End Sub
 
     Private Sub OnTabChanged(ByVal sender As Object, ByVal e As TabControlCancelEventArgs) Handles MainTabControl.Selecting
@@ -209,7 +209,7 @@ Partial Public Class Main
 
         If e.TabPage.Name = StringResources.GetString(1040306021) Then
             ' On this one tab the button's state is the opposite of the menu item's.
-            If Not GetToolStripMenuItem78().Enabled Then
+            If Not RegisterMenuItem.Enabled Then
                 LogoInfoButton.Enabled = True
             Else
                 LogoInfoButton.Enabled = False
@@ -221,7 +221,7 @@ Partial Public Class Main
         ' Column 3 only shows a cell value in a message box; any other column looks up linked
         ' records.
         If e.ColumnIndex <> 3 Then
-            Dim selectedRow As DataGridViewRow = GetPrimaryGrid().SelectedRows(0)
+            Dim selectedRow As DataGridViewRow = LogGrid.SelectedRows(0)
             Dim parameter As SqlCeParameter
             Dim dataCompact As SSDataCompact
             Dim limitValues As SSResultLimitValues
@@ -281,7 +281,7 @@ Partial Public Class Main
                 LicenseManager.ShowXmlMessage(203, MsgBoxStyle.Information)
             End If
         Else
-            MsgBox(GetPrimaryGrid().SelectedRows(0).Cells(StringResources.GetString(1040317152)).Value, MsgBoxStyle.Information)
+            MsgBox(LogGrid.SelectedRows(0).Cells(StringResources.GetString(1040317152)).Value, MsgBoxStyle.Information)
         End If
     End Sub
 
@@ -290,7 +290,7 @@ Partial Public Class Main
             ' Rows(0) throws on an empty DataTable, so the column is removed only once data has
             ' loaded.
             Dim firstRow As DataRow = DataTable.Rows(0)
-            GetPrimaryGrid().Columns.Remove(StringResources.GetString(1040318219))
+            LogGrid.Columns.Remove(StringResources.GetString(1040318219))
         Catch ex As Exception
         End Try
     End Sub
@@ -308,24 +308,24 @@ Partial Public Class Main
             End If
 
             ' Edit mode is entered before the selection is read; both catch blocks undo it.
-            GetFirstPanel().Enabled = True
-            GetSsPanel82().Enabled = False
+            BranchesPanel.Enabled = True
+            TaskPanel.Enabled = False
             SetMode(StringResources.GetString(1040303396))
 
-            GetLinkLabel92().Enabled = False
-            GetLinkLabel86().Enabled = False
-            GetLinkLabel88().Enabled = False
-            GetLinkLabel90().Enabled = False
-            GetDetailsGrid().Enabled = False
+            LastLink.Enabled = False
+            FirstLink.Enabled = False
+            PreviousLink.Enabled = False
+            NextLink.Enabled = False
+            BranchesGrid.Enabled = False
 
             selectedRow = New DataGridViewRow()
             Try
-                selectedRow = GetDetailsGrid().SelectedRows(0)
+                selectedRow = BranchesGrid.SelectedRows(0)
             Catch ex As Exception
                 LicenseManager.ShowXmlMessage(308, MsgBoxStyle.Information)
-                GetFirstPanel().Enabled = False
-                GetSsPanel82().Enabled = True
-                GetDetailsGrid().Enabled = True
+                BranchesPanel.Enabled = False
+                TaskPanel.Enabled = True
+                BranchesGrid.Enabled = True
                 LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040305809))
                 SetMode(String.Empty)
                 Exit Sub
@@ -333,19 +333,19 @@ Partial Public Class Main
 
             ' If either check reports a duplicate, the sixth and seventh text boxes stay read-only
             ' for this edit.
-            isUniqueFirst = LicenseManager.IsUniqueEntry(StringResources.GetString(1040316553), StringResources.GetString(1040317170), CStr(GetDetailsGrid().SelectedRows(0).Cells(StringResources.GetString(1040316930)).Value))
-            isUniqueSecond = LicenseManager.IsUniqueEntry(StringResources.GetString(1040316553), StringResources.GetString(1040316946), CStr(GetDetailsGrid().SelectedRows(0).Cells(StringResources.GetString(1040316930)).Value))
+            isUniqueFirst = LicenseManager.IsUniqueEntry(StringResources.GetString(1040316553), StringResources.GetString(1040317170), CStr(BranchesGrid.SelectedRows(0).Cells(StringResources.GetString(1040316930)).Value))
+            isUniqueSecond = LicenseManager.IsUniqueEntry(StringResources.GetString(1040316553), StringResources.GetString(1040316946), CStr(BranchesGrid.SelectedRows(0).Cells(StringResources.GetString(1040316930)).Value))
 
             If Not isUniqueFirst Or Not isUniqueSecond Then
                 LicenseManager.ShowXmlMessage(335, MsgBoxStyle.Information)
-                GetSeventhTextBox().Enabled = False
-                GetSixthTextBox().Enabled = False
+                IdBranchTextBox.Enabled = False
+                NameBranchTextBox.Enabled = False
             Else
-                GetSeventhTextBox().Enabled = True
-                GetSixthTextBox().Enabled = True
+                IdBranchTextBox.Enabled = True
+                NameBranchTextBox.Enabled = True
             End If
 
-            With GetFirstPanel().Controls
+            With BranchesPanel.Controls
                 ' Controls.Item returns Nothing for an unknown name, and setting Text on it throws
                 ' into the outer catch, which ends edit mode.
                 .Item(StringResources.GetString(1040309544)).Text = CStr(selectedRow.Cells(StringResources.GetString(1040316930)).Value)
@@ -355,9 +355,9 @@ Partial Public Class Main
 
         Catch ex As Exception
             LicenseManager.ShowXmlMessage(109, MsgBoxStyle.Exclamation)
-            GetFirstPanel().Enabled = False
-            GetSsPanel82().Enabled = True
-            GetDetailsGrid().Enabled = True
+            BranchesPanel.Enabled = False
+            TaskPanel.Enabled = True
+            BranchesGrid.Enabled = True
             LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040305809))
             SetMode(String.Empty)
         End Try
@@ -367,22 +367,22 @@ Partial Public Class Main
         Try
             ' Throws once the column is already removed; ignored so later selections still fill
             ' the panel.
-            GetDetailsGrid().Columns.Remove(StringResources.GetString(1040318219))
+            BranchesGrid.Columns.Remove(StringResources.GetString(1040318219))
         Catch ex As Exception
         End Try
 
         Try
             Dim selectedRow As DataGridViewRow = New DataGridViewRow()
-            selectedRow = GetDetailsGrid().SelectedRows(0)
+            selectedRow = BranchesGrid.SelectedRows(0)
             Dim rowNumbers As List(Of Integer)
 
-            With GetFirstPanel().Controls
+            With BranchesPanel.Controls
                 .Item(StringResources.GetString(1040309544)).Text = CStr(selectedRow.Cells(StringResources.GetString(1040316930)).Value)
                 .Item(StringResources.GetString(1040309753)).Text = CStr(selectedRow.Cells(StringResources.GetString(1040315198)).Value)
                 .Item(StringResources.GetString(1040309366)).Text = CStr(selectedRow.Cells(StringResources.GetString(1040316991)).Value)
             End With
 
-            rowNumbers = ScanDataFunc.FindSingle(DataTable, StringResources.GetString(1040316930), StringResources.GetString(1040316930), CStr(selectedRow.Cells(StringResources.GetString(1040316930)).Value)).RowNumbers
+            rowNumbers = DataStore.FindSingle(DataTable, StringResources.GetString(1040316930), StringResources.GetString(1040316930), CStr(selectedRow.Cells(StringResources.GetString(1040316930)).Value)).RowNumbers
         Catch ex As Exception
         End Try
     End Sub
@@ -390,12 +390,12 @@ Partial Public Class Main
     Private Sub CancelEdit2(ByVal sender As Object, ByVal e As EventArgs) Handles CancelBranchButton.Click
         ' These text boxes are re-enabled because BeginEdit may have disabled them; clearing the
         ' mode lets tabs be switched again.
-        GetSeventhTextBox().Enabled = True
-        GetSixthTextBox().Enabled = True
-        GetFirstPanel().Enabled = False
+        IdBranchTextBox.Enabled = True
+        NameBranchTextBox.Enabled = True
+        BranchesPanel.Enabled = False
         SetMode(String.Empty)
-        GetSsPanel82().Enabled = True
-        GetDetailsGrid().Enabled = True
+        TaskPanel.Enabled = True
+        BranchesGrid.Enabled = True
         LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040305809))
     End Sub
 

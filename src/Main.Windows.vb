@@ -35,20 +35,20 @@ Partial Public Class Main
         Dim grid As DataGridView
         Select Case CurrentTab.Name
             Case StringResources.GetString(1040305607)
-                panel = GetBottomPanel() : grid = GetResultsGrid()
-                GetItemPicture().Enabled = True : GetItemPicture().ImageLocation = String.Empty : GetComboBox100().Enabled = True
+                panel = DetailsPanel : grid = ProductsGrid
+                LogoPictureBox.Enabled = True : LogoPictureBox.ImageLocation = String.Empty : BranchComboBox.Enabled = True
             Case StringResources.GetString(1040306075)
-                panel = GetRightPanel() : grid = GetDataGridView80()
+                panel = UsersPanel : grid = UsersGrid
             Case StringResources.GetString(1040305809)
-                panel = GetFirstPanel() : grid = GetDetailsGrid()
+                panel = BranchesPanel : grid = BranchesGrid
             Case StringResources.GetString(1040305697)
-                panel = GetFirstTabControl() : grid = GetMainGrid()
+                panel = TransactionTabControl : grid = TransactionGrid
             Case Else
                 Exit Sub
         End Select
         ClearBoxes(panel)
-        panel.Enabled = True : grid.Enabled = False : GetSsPanel82().Enabled = False
-        GetLinkLabel86().Enabled = False : GetLinkLabel88().Enabled = False : GetLinkLabel90().Enabled = False : GetLinkLabel92().Enabled = False
+        panel.Enabled = True : grid.Enabled = False : TaskPanel.Enabled = False
+        FirstLink.Enabled = False : PreviousLink.Enabled = False : NextLink.Enabled = False : LastLink.Enabled = False
         SetMode(StringResources.GetString(1040303391))
     End Sub
 
@@ -56,8 +56,8 @@ Partial Public Class Main
     ''' Opens the company's details for editing; Save or Cancel closes them again.
     ''' </summary>
     Private Sub EditCompanyInfo(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles EditLink.LinkClicked
-        GetLeftPanel().Enabled = True
-        GetLinkLabel96().Enabled = False
+        InfoPanel.Enabled = True
+        EditLink.Enabled = False
         SetMode(StringResources.GetString(1040303396))
     End Sub
 

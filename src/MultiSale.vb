@@ -399,9 +399,9 @@ Public Class MultiSale
 
         'Reload Form
         If My.Forms.Main.CurrentTab.Name = StringResources.GetString(1040305697) Then
-            My.Forms.Main.DataTable = My.Forms.Main.GetDataCompact().Requery(My.Forms.Main.DataTable)
+            My.Forms.Main.DataTable = My.Forms.Main.DataStore.Requery(My.Forms.Main.DataTable)
             My.Forms.Main.RecordView.Table = My.Forms.Main.DataTable
-            My.Forms.Main.GetMainGrid().DataSource = My.Forms.Main.RecordView
+            My.Forms.Main.TransactionGrid.DataSource = My.Forms.Main.RecordView
         End If
     End Sub
 
@@ -502,8 +502,8 @@ Public Class MultiSale
             'Image
             Try
                 Dim ms As New System.IO.MemoryStream
-                My.Forms.Main.GetDataCompact().ReadBLOB(Me.CategoryDT.Rows(0), StringResources.GetString(1040318303), ms)
-                If (My.Forms.Main.GetDataCompact().Errors.HasErrors = False And ms.Length <> 0) Then
+                My.Forms.Main.DataStore.ReadBLOB(Me.CategoryDT.Rows(0), StringResources.GetString(1040318303), ms)
+                If (My.Forms.Main.DataStore.Errors.HasErrors = False And ms.Length <> 0) Then
                     Me.PB_Company.Image = Image.FromStream(ms)
                 Else
                     Me.PB_Company.ImageLocation = My.Forms.Main.GetFooterText() & StringResources.GetString(1040315323)

@@ -357,9 +357,9 @@ Public Class Returns
         End Try
         ' This runs whether the save committed or rolled back.
         If _General.CurrentTab.Name = "SummaryForm" Then
-            _General.DataTable = _General.GetDataCompact().Requery(_General.DataTable)
+            _General.DataTable = _General.DataStore.Requery(_General.DataTable)
             _General.RecordView.Table = _General.DataTable
-            _General.GetMainGrid().DataSource = _General.RecordView
+            _General.TransactionGrid.DataSource = _General.RecordView
 
         End If
 
@@ -454,8 +454,8 @@ Public Class Returns
 
             Try
                 Dim imgsrtm As New IO.MemoryStream
-                _General.GetDataCompact().ReadBLOB(AdditonTable.Rows(0), "Item_Image", imgsrtm)
-                If Not _General.GetDataCompact().Errors.HasErrors And imgsrtm.Length <> 0 Then
+                _General.DataStore.ReadBLOB(AdditonTable.Rows(0), "Item_Image", imgsrtm)
+                If Not _General.DataStore.Errors.HasErrors And imgsrtm.Length <> 0 Then
                     Me.CompanyLogo.Image = Image.FromStream(imgsrtm)
                 Else
                     ' This is used when the image column is empty or the read reported errors.

@@ -290,29 +290,29 @@ Public Class Settings
         Try
             Dim CD As New ColorDialog
             If My.Forms.Main.GetCurrentSelection.SourcePath <> String.Empty Then
-                My.Forms.Main.GetSsPanel82.StartColor = Color.FromArgb(CType(My.Forms.Main.GetCurrentSelection.SourcePath, Integer))
-                My.Forms.Main.GetHeaderPanel.StartColor = Color.FromArgb(CType(My.Forms.Main.GetCurrentSelection.SourcePath, Integer))
+                My.Forms.Main.TaskPanel.StartColor = Color.FromArgb(CType(My.Forms.Main.GetCurrentSelection.SourcePath, Integer))
+                My.Forms.Main.TaskPanel.StartColor = Color.FromArgb(CType(My.Forms.Main.GetCurrentSelection.SourcePath, Integer))
             End If
         Catch
             ' On an unreadable start colour, both main panels fall back to WhiteSmoke.
-            My.Forms.Main.GetSsPanel82.StartColor = Color.WhiteSmoke
-            My.Forms.Main.GetHeaderPanel.StartColor = Color.WhiteSmoke
+            My.Forms.Main.TaskPanel.StartColor = Color.WhiteSmoke
+            My.Forms.Main.TaskPanel.StartColor = Color.WhiteSmoke
         End Try
 
         Try
             If My.Forms.Main.GetCurrentSelection.TargetPath <> String.Empty Then
-                My.Forms.Main.GetSsPanel82.EndColor = Color.FromArgb(CType(My.Forms.Main.GetCurrentSelection.TargetPath, Integer))
-                My.Forms.Main.GetHeaderPanel.EndColor = Color.FromArgb(CType(My.Forms.Main.GetCurrentSelection.TargetPath, Integer))
+                My.Forms.Main.TaskPanel.EndColor = Color.FromArgb(CType(My.Forms.Main.GetCurrentSelection.TargetPath, Integer))
+                My.Forms.Main.TaskPanel.EndColor = Color.FromArgb(CType(My.Forms.Main.GetCurrentSelection.TargetPath, Integer))
             End If
         Catch
-            My.Forms.Main.GetSsPanel82.EndColor = Color.Silver
-            My.Forms.Main.GetHeaderPanel.EndColor = Color.Silver
+            My.Forms.Main.TaskPanel.EndColor = Color.Silver
+            My.Forms.Main.TaskPanel.EndColor = Color.Silver
         End Try
 
         ' Written last, after all refused changes have been reverted in DT.
         DTC.Update(DT)
-        My.Forms.Main.GetSsPanel82.Refresh()
-        My.Forms.Main.GetHeaderPanel.Refresh()
+        My.Forms.Main.TaskPanel.Refresh()
+        My.Forms.Main.TaskPanel.Refresh()
 
         Me.Close()
     End Sub

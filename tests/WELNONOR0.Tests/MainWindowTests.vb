@@ -151,7 +151,7 @@ Public Class MainWindowTests
     Public Sub PagingLinksMoveThroughThePagesOfTheScreen()
         Ui.Run(Sub()
                    Dim window As Main = Ui.MainBehindGate()
-                   Dim data As TordeVio.SSDataCompact = window.GetDataCompact()
+                   Dim data As TordeVio.SSDataCompact = window.DataStore
                    data.SelectCommand = "SELECT * FROM Settings"
                    data.FetchLimit = New TordeVio.SSResultLimitValues With {.RecordSize = 3, .StartRow = 0, .SourceTable = "Settings"}
                    window.DataTable.TableName = "Settings"

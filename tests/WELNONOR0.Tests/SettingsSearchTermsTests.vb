@@ -26,7 +26,7 @@ Public Class SettingsSearchTermsTests
                    Dim black As String = CStr(Color.Black.ToArgb())
                    Assert.Equal("Enabled", main.GetCurrentSelection().Owner)
                    Assert.Equal(black, main.GetCurrentSelection().SourcePath)
-                   Assert.Equal(Color.Black.ToArgb(), main.GetSsPanel82().StartColor.ToArgb())
+                   Assert.Equal(Color.Black.ToArgb(), main.TaskPanel.StartColor.ToArgb())
                    Dim stored As DataTable = New TordeVio.SSDataCompact(CStr(main.CachedState())) With {.SelectCommand = "SELECT * FROM Settings"}.GetData(New DataTable, False)
                    Assert.Equal("Enabled", stored.Select("Name = 'Alerts'")(0)("Value"))
                    Assert.Equal(black, stored.Select("Name = 'StartColor'")(0)("Value"))

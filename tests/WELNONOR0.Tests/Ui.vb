@@ -63,7 +63,7 @@ Friend Module Ui
         SetField(window, "SearchText", "BlankDB.sdf")
         SetField(window, "SortText", folder)
         window.Connection.ConnectionString = "Data Source = " & database
-        window.StoreValue(New TordeVio.SSDataCompact(database, "BlankDB.sdf"))
+        window.DataStore = New TordeVio.SSDataCompact(database, "BlankDB.sdf")
         window.CurrentTab = window.ProductsTab
         Dim handle As IntPtr = window.Handle
         Return window

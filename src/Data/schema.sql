@@ -15,7 +15,7 @@ INSERT INTO Settings VALUES ('SQLCleanup', 'Every Exit');
 CREATE TABLE Company_Details (Company_Name TEXT);
 INSERT INTO Company_Details VALUES ('My Company');
 
--- Read by MainLoad (Main.7.vb) twice: before the licence check its rows by position, column 1 the
+-- Read by MainLoad (Main.LoadAndNavigator.vb) twice: before the licence check its rows by position, column 1 the
 -- setting of the Settings row in the same place; on a registered copy Rows(0).Item("CompanyName").
 CREATE VIEW Company AS SELECT (SELECT Company_Name FROM Company_Details) AS CompanyName, Value FROM Settings ORDER BY rowid;
 

@@ -3,13 +3,12 @@ Imports System.IO
 Partial Public Class Main
     Inherits Form
 
-    'ABAIXO EVENTOS TELAS EXIBIDAS AO SELECIONAR ITEM MENU-----------------------------------------------<
 
-#Region "Tela Clientes"
+#Region "Branches, alerts and company info"
 
-#Region "Ao clicar botões salvar"
+#Region "Save branch"
 
-    Private Sub SaveRecord2(ByVal e As Object, ByVal [as] As EventArgs) Handles SaveBranchButton.Click
+    Private Sub SaveBranch(ByVal sender As Object, ByVal e As EventArgs) Handles SaveBranchButton.Click
 
         Dim mode As String = GetMode()
 
@@ -113,9 +112,9 @@ Partial Public Class Main
 
 #End Region
 
-#Region "Ao selecionar celula/coluna Área Representada"
+#Region "Alert preview"
 
-    Private Sub ShowRecordPreview(ByVal e As Object, ByVal [as] As System.Windows.Forms.DataGridViewCellEventArgs) Handles AlertsGrid.CellDoubleClick
+    Private Sub ShowRecordPreview(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles AlertsGrid.CellDoubleClick
 
         ' This needs a selected row. There is no try here, so SelectedRows(0) throws when none is
         ' selected.
@@ -160,7 +159,7 @@ Partial Public Class Main
             End With
 
             ' The columns are removed after binding. The grid follows the table's column list, so
-            ' it drops them as well. The second column is the one LoadRecordImage reads as a
+            ' it drops them as well. The second column is the one PreviewSelectedTransaction reads as a
             ' picture.
             With resultTable.Columns
                 .Remove(StringResources.GetString(1040318219))
@@ -190,9 +189,9 @@ Partial Public Class Main
 #End Region
 
 
-#Region "Remover coluna conteúdo byte[] da DataGridView"
+#Region "Alerts grid column removal"
 
-    Private Sub RemoveIdColumn(ByVal e As Object, ByVal [as] As EventArgs) Handles AlertsGrid.DataBindingComplete
+    Private Sub RemoveIdColumn(ByVal sender As Object, ByVal e As EventArgs) Handles AlertsGrid.DataBindingComplete
         Try
             ' Columns.Remove throws when the column is absent. The catch turns later calls, made
             ' after the column is gone, into no-ops.
@@ -205,8 +204,8 @@ Partial Public Class Main
 #End Region
 
 
-#Region "Cancela operação edição linha"
-    Private Sub EnableRecordEditing(ByVal e As Object, ByVal [as] As EventArgs) Handles CancelAlertButton.Click
+#Region "Cancel alert edit"
+    Private Sub CancelAlertEdit(ByVal sender As Object, ByVal e As EventArgs) Handles CancelAlertButton.Click
 
         AlertPanel.Enabled = False
         AlertsGrid.Enabled = True
@@ -216,8 +215,8 @@ Partial Public Class Main
 
 #End Region
 
-#Region "Botão salvar edição"
-    Private Sub UpdateRecord(ByVal e As Object, ByVal [as] As EventArgs) Handles SaveAlertButton.Click
+#Region "Save alert"
+    Private Sub SaveAlert(ByVal sender As Object, ByVal e As EventArgs) Handles SaveAlertButton.Click
 
         Dim dataCompact As New TordeVio.SSDataCompact(CType(CachedState(), String), GetHeaderText())
         Dim settingsTable As New DataTable()
@@ -228,8 +227,7 @@ Partial Public Class Main
         ' that.
         settingsTable.Rows(0).Item(StringResources.GetString(1040317329)) = AlertComboBox.Text
 
-        Dim settings As New AppSettings()
-        settings = GetCurrentSelection()
+        Dim settings As AppSettings = GetCurrentSelection()
 
         ' The in-memory selection takes the new owner only once Update has stored it.
         settings.Owner = AlertComboBox.Text
@@ -250,8 +248,8 @@ Partial Public Class Main
 
 #End Region
 
-#Region "Botão cancelar novo registro"
-    Private Sub CancelAdd(ByVal e As Object, ByVal [as] As EventArgs) Handles CancelInfoButton.Click
+#Region "Cancel company info edit"
+    Private Sub CancelInfoEdit(ByVal sender As Object, ByVal e As EventArgs) Handles CancelInfoButton.Click
 
         InfoPanel.Enabled = False
         EditLink.Enabled = True
@@ -262,8 +260,8 @@ Partial Public Class Main
 
 #End Region
 
-#Region "Botão salvar novo registro"
-    Private Sub SaveFirstRow(ByVal e As Object, ByVal [as] As EventArgs) Handles SaveInfoButton.Click
+#Region "Save company info"
+    Private Sub SaveInfo(ByVal sender As Object, ByVal e As EventArgs) Handles SaveInfoButton.Click
 
         Dim targetTable As DataTable
 
@@ -312,11 +310,10 @@ Partial Public Class Main
 
 #End Region
 
-    'ABAIXO EVENTOS CONTROLES LOCALIZADOS NO MENU AÇÕES DO SISTEMA-----------------------------------------------<
 
-#Region "Menu Ações Sistema"
-#Region "Seleção menus"
-    Private Sub LoadSelectedRecord(ByVal e As Object, ByVal [as] As System.Windows.Forms.DataGridViewCellEventArgs) Handles TransactionGrid.CellDoubleClick
+#Region "Transactions"
+#Region "Edit transaction"
+    Private Sub EditSelectedTransaction(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TransactionGrid.CellDoubleClick
 
         Try
 
@@ -342,7 +339,7 @@ Partial Public Class Main
 
             End If
 
-            ' ActiveTab is set by LoadRecordImage. If it is still Nothing, this throws and the
+            ' ActiveTab is set by PreviewSelectedTransaction. If it is still Nothing, this throws and the
             ' outer catch shows message 109.
             Select Case ActiveTab.Name
 
@@ -493,12 +490,12 @@ Partial Public Class Main
     End Sub
 #End Region
 
-#Region "Ao clicar botao Visualizar"
+#Region "Transaction preview"
     ''' <summary>
-    ''' This fills the same tabs as LoadSelectedRecord. It does no permission checks and no mode
+    ''' This fills the same tabs as EditSelectedTransaction. It does no permission checks and no mode
     ''' change, then loads the record's picture.
     ''' </summary>
-    Private Sub LoadRecordImage(ByVal e As Object, ByVal [as] As EventArgs) Handles TransactionGrid.SelectionChanged
+    Private Sub PreviewSelectedTransaction(ByVal sender As Object, ByVal e As EventArgs) Handles TransactionGrid.SelectionChanged
 
         Try
 
@@ -557,7 +554,7 @@ Partial Public Class Main
 
             End Select
 
-            ' The shown tab is stored so LoadSelectedRecord can choose which permission to check.
+            ' The shown tab is stored so EditSelectedTransaction can choose which permission to check.
             ActiveTab = TransactionTabControl.SelectedTab
 
             imageTable = New DataTable()

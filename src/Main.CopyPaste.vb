@@ -329,11 +329,11 @@ Partial Public Class Main
     End Sub
 
     Private Sub EnableOnLinkClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        CType(DetailsPanel, Control).Enabled = True
+        DetailsPanel.Enabled = True
     End Sub
 
     Private Sub DisableOnLinkExit(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(DetailsPanel, Control).Enabled = False
+        DetailsPanel.Enabled = False
     End Sub
 #End Region
 
@@ -368,11 +368,10 @@ Partial Public Class Main
         ' without asking.
         Try
             If GetMode() <> String.Empty Then
-                Dim vClose As DialogResult = DialogResult.Cancel
-                vClose = LicenseManager.ShowXmlMessage(309, MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
+                Dim answer As DialogResult = LicenseManager.ShowXmlMessage(309, MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
                 ' Only an explicit No keeps the window open. Yes or any other result lets the
                 ' close go ahead.
-                If vClose = DialogResult.No Then
+                If answer = DialogResult.No Then
                     e.Cancel = True : Exit Sub
                 End If
             End If

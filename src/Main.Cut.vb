@@ -54,7 +54,7 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' This is the same field CopySelectedText reads, so setting it chooses the panel used by the
+    ''' This is the same field CutSelectedText reads, so setting it chooses the panel used by the
     ''' next cut.
     ''' </summary>
     Friend Property CurrentTab As TabPage
@@ -71,7 +71,7 @@ Partial Public Class Main
     ''' page in PreviousTab, then sets PasteMenuItem from the clipboard contents. Any failure is
     ''' swallowed.
     ''' </summary>
-    Private Sub CopySelectedText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutMenuItem.Click
+    Private Sub CutSelectedText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutMenuItem.Click
         ' The outer Try also covers a PreviousTab of Nothing, in which case the handler does
         ' nothing at all.
         Try

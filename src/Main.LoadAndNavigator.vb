@@ -372,7 +372,7 @@ Wakeup:
     End Sub
 
     ''' <summary>
-    ''' SaveRecord3 switches on this mode text. The insert mode inserts, the edit mode edits, and
+    ''' SaveProduct switches on this mode text. The insert mode inserts, the edit mode edits, and
     ''' any other value only resets the form.
     ''' </summary>
     Friend Function GetMode() As String
@@ -391,7 +391,7 @@ Wakeup:
     ''' Saves the form as a new or edited row. The four required boxes must be filled. The row
     ''' update and its log entry are committed in one transaction, or both are rolled back.
     ''' </summary>
-    Private Sub SaveRecord3(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
+    Private Sub SaveProduct(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
         Dim mode As String = GetMode()
 
         ' Or evaluates all four boxes. Any empty one stops the save before the data is touched.

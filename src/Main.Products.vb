@@ -11,7 +11,7 @@ Partial Public Class Main
     '-----------------------------------------------------------------------------------------'
     ' DataGridView events
     '-----------------------------------------------------------------------------------------'
-    Private Sub ShowSelectedRecord(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles ProductsGrid.CellDoubleClick
+    Private Sub EditSelectedProduct(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles ProductsGrid.CellDoubleClick
         Try
             Dim settings As AppSettings = GetCurrentSelection()
             ' The permission check runs before any control is changed, so a refusal leaves the
@@ -26,8 +26,8 @@ Partial Public Class Main
 
             ' From here on, every exit path must reverse these enable states and the mode, as both
             ' catch blocks do.
-            CType(DetailsPanel, Control).Enabled = True
-            CType(TaskPanel, Control).Enabled = False
+            DetailsPanel.Enabled = True
+            TaskPanel.Enabled = False
             SetMode(StringResources.GetString(1040303396))
             LogoPictureBox.Enabled = True : LastLink.Enabled = False : FirstLink.Enabled = False : PreviousLink.Enabled = False : NextLink.Enabled = False
             ProductsGrid.Enabled = False : BranchComboBox.Enabled = True
@@ -40,8 +40,8 @@ Partial Public Class Main
                 selectedRow = ProductsGrid.SelectedRows(0)
             Catch
                 LicenseManager.ShowXmlMessage(308, MsgBoxStyle.Information)
-                CType(DetailsPanel, Control).Enabled = False
-                CType(TaskPanel, Control).Enabled = True
+                DetailsPanel.Enabled = False
+                TaskPanel.Enabled = True
                 ProductsGrid.Enabled = True
                 SetMode(String.Empty)
                 LogoPictureBox.Enabled = False
@@ -58,7 +58,7 @@ Partial Public Class Main
                 ProductIdTextBox.Enabled = True : ProductNameTextBox.Enabled = True
             End If
 
-            With CType(DetailsPanel, Control).Controls
+            With DetailsPanel.Controls
                 .Item(StringResources.GetString(1040307196)).Text = selectedRow.Cells(StringResources.GetString(1040318208)).Value
                 .Item(StringResources.GetString(1040307151)).Text = selectedRow.Cells(StringResources.GetString(1040315198)).Value
                 .Item(StringResources.GetString(1040306898)).Text = selectedRow.Cells(StringResources.GetString(1040318225)).Value
@@ -107,8 +107,8 @@ Partial Public Class Main
             priceTable.Dispose()
         Catch
             LicenseManager.ShowXmlMessage(109, MsgBoxStyle.Exclamation)
-            CType(DetailsPanel, Control).Enabled = False
-            CType(TaskPanel, Control).Enabled = True
+            DetailsPanel.Enabled = False
+            TaskPanel.Enabled = True
             ProductsGrid.Enabled = True
             LogoPictureBox.Enabled = False
             SetMode(String.Empty)
@@ -116,16 +116,16 @@ Partial Public Class Main
         End Try
     End Sub
     ''' <summary>
-    ''' Enables the text boxes again that ShowSelectedRecord may have disabled, then returns to the
+    ''' Enables the text boxes again that EditSelectedProduct may have disabled, then returns to the
     ''' browsing state.
     ''' </summary>
     Private Sub CancelEdit(ByVal sender As Object, ByVal e As EventArgs) Handles CancelButton.Click
         ProductIdTextBox.Enabled = True : ProductNameTextBox.Enabled = True
 
-        CType(DetailsPanel, Control).Enabled = False
+        DetailsPanel.Enabled = False
         SetMode(String.Empty)
         LogoPictureBox.Enabled = False
-        CType(TaskPanel, Control).Enabled = True
+        TaskPanel.Enabled = True
         ProductsGrid.Enabled = True
         LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040305607))
     End Sub
@@ -194,7 +194,7 @@ Partial Public Class Main
             End If
         End If
     End Sub
-    Private Sub RefreshDetails(ByVal sender As Object, ByVal e As EventArgs) Handles ProductsGrid.SelectionChanged
+    Private Sub ShowSelectedProduct(ByVal sender As Object, ByVal e As EventArgs) Handles ProductsGrid.SelectionChanged
         Try
             ' Remove throws when a column is absent, and the empty catch ignores it. If the first
             ' Remove throws, the second is skipped.
@@ -207,11 +207,10 @@ Partial Public Class Main
         ' Any failure here, such as no selected row or no matching data row, leaves the details
         ' unchanged without a message.
         Try
-            Dim selectedRow As New DataGridViewRow
-            selectedRow = ProductsGrid.SelectedRows(0)
+            Dim selectedRow As DataGridViewRow = ProductsGrid.SelectedRows(0)
 
             'Refresh the DGV info box
-            With CType(DetailsPanel, Control).Controls
+            With DetailsPanel.Controls
                 .Item(StringResources.GetString(1040307196)).Text = selectedRow.Cells(StringResources.GetString(1040318208)).Value
                 .Item(StringResources.GetString(1040307151)).Text = selectedRow.Cells(StringResources.GetString(1040315198)).Value
                 .Item(StringResources.GetString(1040306898)).Text = selectedRow.Cells(StringResources.GetString(1040318225)).Value
@@ -233,13 +232,11 @@ Partial Public Class Main
         End Try
     End Sub
     Private Sub BrowseImage(ByVal sender As Object, ByVal e As EventArgs) Handles LogoPictureBox.Click
-        Dim openDialog As New OpenFileDialog : Dim result As DialogResult
+        Dim openDialog As New OpenFileDialog
         With openDialog
             .Filter = StringResources.GetString(1040316503) : .Title = StringResources.GetString(1040316830)
         End With
-        result = DialogResult.Cancel
-
-        result = openDialog.ShowDialog
+        Dim result As DialogResult = openDialog.ShowDialog
         ' Only OK loads the chosen file into the picture box. The file is not stored in the
         ' database here.
         If result = DialogResult.OK Then LogoPictureBox.ImageLocation = openDialog.FileName
@@ -260,12 +257,12 @@ Partial Public Class Main
         dataCompact = Nothing : priceTable.Dispose()
     End Sub
 
-    Private Sub BeginEdit(ByVal sender As Object, ByVal e As EventArgs) Handles CancelUserAccessButton.Click
-        CType(UsersPanel, Control).Enabled = False : UsersGrid.Enabled = True : CType(TaskPanel, Control).Enabled = True
+    Private Sub CancelUserEdit(ByVal sender As Object, ByVal e As EventArgs) Handles CancelUserAccessButton.Click
+        UsersPanel.Enabled = False : UsersGrid.Enabled = True : TaskPanel.Enabled = True
         SetMode(String.Empty)
         LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040306075))
     End Sub
-    Private Sub SaveRecord(ByVal sender As Object, ByVal e As EventArgs) Handles SaveUserAccessButton.Click
+    Private Sub SaveUser(ByVal sender As Object, ByVal e As EventArgs) Handles SaveUserAccessButton.Click
         Dim rowNumbers As List(Of Integer), record As DataRow
 
         Try
@@ -335,7 +332,7 @@ Partial Public Class Main
 
         ' RecordView must be pointed at the reloaded table, or the grid keeps showing the old one.
         DataTable = DataStore.Requery(DataTable) : RecordView.Table = DataTable
-        CType(UsersPanel, Control).Enabled = False : UsersGrid.Enabled = True : CType(TaskPanel, Control).Enabled = True
+        UsersPanel.Enabled = False : UsersGrid.Enabled = True : TaskPanel.Enabled = True
         LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040306075))
     End Sub
 

@@ -691,7 +691,7 @@ RefreshView:
         DataTable = DataStore.Requery(DataTable)
 
         RecordView.Table = DataTable
-        CType(TaskPanel, Control).Enabled = True
+        TaskPanel.Enabled = True
         TransactionTabControl.Enabled = False
         TransactionGrid.Enabled = True
         LicenseManager.UpdateNavigationLinks(StringResources.GetString(1040305697))

@@ -4,7 +4,7 @@ Imports TordeVio
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
-    Private Sub EditSelectedRecord(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles UsersGrid.CellDoubleClick
+    Private Sub EditSelectedUser(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles UsersGrid.CellDoubleClick
         Dim selectedRow As DataGridViewRow
         Dim rowNumbers As List(Of Integer)
         Dim recordRow As DataRow
@@ -137,7 +137,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub LoadRecordFields(ByVal sender As Object, ByVal e As EventArgs) Handles UsersGrid.SelectionChanged
+    Private Sub ShowSelectedUser(ByVal sender As Object, ByVal e As EventArgs) Handles UsersGrid.SelectionChanged
         Dim selectedRow As DataGridViewRow
 
         ' Columns.Remove by name throws when the column is already gone; swallowing it lets this
@@ -295,7 +295,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub BeginEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles BranchesGrid.CellDoubleClick
+    Private Sub EditSelectedBranch(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles BranchesGrid.CellDoubleClick
         Try
             Dim selectedRow As DataGridViewRow
             Dim isUniqueFirst, isUniqueSecond As Boolean
@@ -363,7 +363,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub PopulateDetails(ByVal sender As Object, ByVal e As EventArgs) Handles BranchesGrid.SelectionChanged
+    Private Sub ShowSelectedBranch(ByVal sender As Object, ByVal e As EventArgs) Handles BranchesGrid.SelectionChanged
         Try
             ' Throws once the column is already removed; ignored so later selections still fill
             ' the panel.
@@ -372,8 +372,7 @@ Partial Public Class Main
         End Try
 
         Try
-            Dim selectedRow As DataGridViewRow = New DataGridViewRow()
-            selectedRow = BranchesGrid.SelectedRows(0)
+            Dim selectedRow As DataGridViewRow = BranchesGrid.SelectedRows(0)
             Dim rowNumbers As List(Of Integer)
 
             With BranchesPanel.Controls
@@ -387,8 +386,8 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub CancelEdit2(ByVal sender As Object, ByVal e As EventArgs) Handles CancelBranchButton.Click
-        ' These text boxes are re-enabled because BeginEdit may have disabled them; clearing the
+    Private Sub CancelBranchEdit(ByVal sender As Object, ByVal e As EventArgs) Handles CancelBranchButton.Click
+        ' These text boxes are re-enabled because EditSelectedBranch may have disabled them; clearing the
         ' mode lets tabs be switched again.
         IdBranchTextBox.Enabled = True
         NameBranchTextBox.Enabled = True

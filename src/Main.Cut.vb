@@ -28,14 +28,14 @@ Partial Public Class Main
     End Function
 
     Friend Function IsBusy() As Boolean
-        Return IsBusy2
+        Return Busy
     End Function
 
     ''' <summary>
     ''' Only stores the flag. Nothing shown here reads it except IsBusy.
     ''' </summary>
     Friend Sub SetBusy(ByVal value As Boolean)
-        IsBusy2 = value
+        Busy = value
     End Sub
 
     ''' <summary>

@@ -191,10 +191,10 @@ Partial Public Class Main
     Private CurrentStatusText As String
 
     ''' <summary>
-    ''' Boolean fields start as False, so IsBusy2, IsSearching, IsExporting and InTransaction all
+    ''' Boolean fields start as False, so Busy, IsSearching, IsExporting and InTransaction all
     ''' read False until something sets them.
     ''' </summary>
-    Private IsBusy2 As Boolean
+    Private Busy As Boolean
 
     Private CurrentTag As Object
 

@@ -22,7 +22,7 @@ Partial Public Class Main
         Feedback = New SSFeedback
         RecordView = New DataView
         Log = New SSLog()
-        Results = New LoginInfo
+        Login = New LoginInfo
         DataTable = New System.Data.DataTable
         ' A new window starts outside any transaction.
         InTransaction = False

@@ -351,8 +351,8 @@ Partial Public Class Main
         Return SortText
     End Function
 
-    Friend Function GetViewState() As LoginInfo
-        Return Results
+    Friend Function GetLogin() As LoginInfo
+        Return Login
     End Function
     Friend Sub SetCurrentSelection(ByVal value As AppSettings)
         Criteria = value

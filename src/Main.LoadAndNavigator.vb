@@ -282,18 +282,17 @@ Wakeup:
         ' The login prompt only appears when the current settings' Filter matches this resource
         ' string.
         If settings.Filter = StringResources.GetString(1040318345) Then
-            Dim result As DialogResult = DialogResult.Cancel
-            result = RegTool.ShowDialog
+            Dim result As DialogResult = RegTool.ShowDialog
 
             If result = DialogResult.OK Then
 
-                Results.FirstName = RegTool.CompRegMonth.Text
-                Results.LastName = RegTool.CompRegYear.Text
-                SetSelectedItem(LicenseManager.LoadUserPermissions(Results.FirstName))
+                Login.UserName = RegTool.CompRegMonth.Text
+                Login.Password = RegTool.CompRegYear.Text
+                SetSelectedItem(LicenseManager.LoadUserPermissions(Login.UserName))
 
                 ' Login passes only when the loaded permissions' Role equals the second entered
                 ' field and loading reported no errors.
-                If SelectedItem.Role = Results.LastName And SelectedItem.ErrorStatus.HasErrors = False Then
+                If SelectedItem.Role = Login.Password And SelectedItem.ErrorStatus.HasErrors = False Then
                 Else
                     LicenseManager.ShowXmlMessage(107, MsgBoxStyle.Exclamation)
 

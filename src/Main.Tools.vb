@@ -20,8 +20,8 @@ Partial Public Class Main
         Friend Notes As String
     End Structure
     Friend Structure LoginInfo
-        Friend FirstName As String
-        Friend LastName As String
+        Friend UserName As String
+        Friend Password As String
     End Structure
 
     Friend Structure Dimensions

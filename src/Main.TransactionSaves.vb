@@ -242,13 +242,13 @@ Partial Public Class Main
                             NewRwTransaction.Item(StringResources.GetString(1040311467)) = Decimal.Multiply(CDec(SalePriceBox().Text), CDec(UnitsSaleTextBox.Text))
                             NewRwTransaction.Item(StringResources.GetString(1040316946)) = ItemValRows(0)(StringResources.GetString(1040316930))
 
-                            Dim ds2 As New SSDataCompact(CStr(CachedState()), GetHeaderText())
-                            Dim dt2 As New DataTable
-                            ds2.SelectCommand = StringResources.GetString(1040311549) & IdSaleTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) & ItemValRows(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)
-                            dt2 = ds2.GetData(dt2, False)
-                            If dt2.Rows.Count = 0 Then LicenseManager.ShowXmlMessage(338, MsgBoxStyle.Exclamation) : Exit Sub
-                            If CInt(UnitsSaleTextBox.Text) > CInt(dt2.Rows(0).Item(StringResources.GetString(1040317305))) Then
-                                MsgBox(StringResources.GetString(1040311339) & Environment.NewLine & StringResources.GetString(1040311416) & dt2.Rows(0).Item(StringResources.GetString(1040317305)) & StringResources.GetString(1040311685), MsgBoxStyle.Exclamation, Application.ProductName)
+                            Dim stockData As New SSDataCompact(CStr(CachedState()), GetHeaderText())
+                            Dim stockTable As New DataTable
+                            stockData.SelectCommand = StringResources.GetString(1040311549) & IdSaleTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) & ItemValRows(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)
+                            stockTable = stockData.GetData(stockTable, False)
+                            If stockTable.Rows.Count = 0 Then LicenseManager.ShowXmlMessage(338, MsgBoxStyle.Exclamation) : Exit Sub
+                            If CInt(UnitsSaleTextBox.Text) > CInt(stockTable.Rows(0).Item(StringResources.GetString(1040317305))) Then
+                                MsgBox(StringResources.GetString(1040311339) & Environment.NewLine & StringResources.GetString(1040311416) & stockTable.Rows(0).Item(StringResources.GetString(1040317305)) & StringResources.GetString(1040311685), MsgBoxStyle.Exclamation, Application.ProductName)
                                 Exit Sub
                             End If
 
@@ -324,13 +324,13 @@ Partial Public Class Main
                                 .Item(StringResources.GetString(1040317170)) = String.Empty
 
                                 If SumToReduce > 0 Then
-                                    Dim ds2 As New SSDataCompact(CStr(CachedState()), GetHeaderText())
-                                    Dim dt2 As New DataTable
-                                    ds2.SelectCommand = StringResources.GetString(1040311549) & IdSaleTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) & ItemValRows(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)
-                                    dt2 = ds2.GetData(dt2, False)
-                                    If dt2.Rows.Count = 0 Then LicenseManager.ShowXmlMessage(338, MsgBoxStyle.Exclamation) : DataTable.Rows(CurrentRowNUmbersRepair(0)).RejectChanges() : Exit Sub
-                                    If SumToReduce > CInt(dt2.Rows(0).Item(StringResources.GetString(1040317305))) Then
-                                        MsgBox(StringResources.GetString(1040311339) & Environment.NewLine & StringResources.GetString(1040311416) & dt2.Rows(0).Item(StringResources.GetString(1040317305)) & StringResources.GetString(1040311685), MsgBoxStyle.Exclamation, Application.ProductName)
+                                    Dim stockData As New SSDataCompact(CStr(CachedState()), GetHeaderText())
+                                    Dim stockTable As New DataTable
+                                    stockData.SelectCommand = StringResources.GetString(1040311549) & IdSaleTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) & ItemValRows(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)
+                                    stockTable = stockData.GetData(stockTable, False)
+                                    If stockTable.Rows.Count = 0 Then LicenseManager.ShowXmlMessage(338, MsgBoxStyle.Exclamation) : DataTable.Rows(CurrentRowNUmbersRepair(0)).RejectChanges() : Exit Sub
+                                    If SumToReduce > CInt(stockTable.Rows(0).Item(StringResources.GetString(1040317305))) Then
+                                        MsgBox(StringResources.GetString(1040311339) & Environment.NewLine & StringResources.GetString(1040311416) & stockTable.Rows(0).Item(StringResources.GetString(1040317305)) & StringResources.GetString(1040311685), MsgBoxStyle.Exclamation, Application.ProductName)
                                         DataTable.Rows(CurrentRowNUmbersRepair(0)).RejectChanges()
                                         Exit Sub
                                     End If
@@ -445,17 +445,17 @@ Partial Public Class Main
                                 NewRwTransaction.Item(StringResources.GetString(1040316946)) = rowsSold(0)(StringResources.GetString(1040316930))
                                 NewRwTransaction.Item(StringResources.GetString(1040317170)) = ItemVals(0)(StringResources.GetString(1040316930))
 
-                                Dim ds2 As New SSDataCompact(CStr(CachedState()), GetHeaderText())
-                                Dim dt2 As New DataTable
-                                ds2.SelectCommand = StringResources.GetString(1040311549) & IdTranTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) _
+                                Dim stockData As New SSDataCompact(CStr(CachedState()), GetHeaderText())
+                                Dim stockTable As New DataTable
+                                stockData.SelectCommand = StringResources.GetString(1040311549) & IdTranTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) _
                                                     & ItemVals(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)
-                                dt2 = ds2.GetData(dt2, False)
-                                If dt2.Rows.Count = 0 Then
+                                stockTable = stockData.GetData(stockTable, False)
+                                If stockTable.Rows.Count = 0 Then
                                     LicenseManager.ShowXmlMessage(338, MsgBoxStyle.Exclamation)
                                     Exit Sub
                                 End If
-                                If CInt(UnitsTranTextBox.Text) > CInt(dt2.Rows(0).Item(StringResources.GetString(1040317305))) Then
-                                    MsgBox(StringResources.GetString(1040311339) & Environment.NewLine & StringResources.GetString(1040311416) & dt2.Rows(0).Item(StringResources.GetString(1040317305)) & StringResources.GetString(1040311685), MsgBoxStyle.Exclamation, Application.ProductName)
+                                If CInt(UnitsTranTextBox.Text) > CInt(stockTable.Rows(0).Item(StringResources.GetString(1040317305))) Then
+                                    MsgBox(StringResources.GetString(1040311339) & Environment.NewLine & StringResources.GetString(1040311416) & stockTable.Rows(0).Item(StringResources.GetString(1040317305)) & StringResources.GetString(1040311685), MsgBoxStyle.Exclamation, Application.ProductName)
                                     Exit Sub
                                 End If
                                 DataTable.Rows.Add(NewRwTransaction)
@@ -541,19 +541,19 @@ Partial Public Class Main
                                     .Item(StringResources.GetString(1040317170)) = ItemVals(0)(StringResources.GetString(1040316930))
 
                                     If SumToReduce > 0 Then
-                                        Dim ds2 As New SSDataCompact(CStr(CachedState()), GetHeaderText())
-                                        Dim dt2 As New DataTable
-                                        ds2.SelectCommand = StringResources.GetString(1040311549) & IdTranTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) _
+                                        Dim stockData As New SSDataCompact(CStr(CachedState()), GetHeaderText())
+                                        Dim stockTable As New DataTable
+                                        stockData.SelectCommand = StringResources.GetString(1040311549) & IdTranTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) _
                                                             & ItemVals(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)
-                                        dt2 = ds2.GetData(dt2, False)
-                                        If dt2.Rows.Count = 0 Then
+                                        stockTable = stockData.GetData(stockTable, False)
+                                        If stockTable.Rows.Count = 0 Then
                                             LicenseManager.ShowXmlMessage(338, MsgBoxStyle.Exclamation)
                                             DataTable.Rows(CurrentRowNUmbersRepair(0)).RejectChanges()
                                             Exit Sub
                                         End If
-                                        If SumToReduce > CInt(dt2.Rows(0).Item(StringResources.GetString(1040317305))) Then
+                                        If SumToReduce > CInt(stockTable.Rows(0).Item(StringResources.GetString(1040317305))) Then
                                             MsgBox(StringResources.GetString(1040311339) & Environment.NewLine & _
-                                                StringResources.GetString(1040311416) & dt2.Rows(0).Item(StringResources.GetString(1040317305)) & StringResources.GetString(1040311685), MsgBoxStyle.Exclamation, Application.ProductName)
+                                                StringResources.GetString(1040311416) & stockTable.Rows(0).Item(StringResources.GetString(1040317305)) & StringResources.GetString(1040311685), MsgBoxStyle.Exclamation, Application.ProductName)
                                             DataTable.Rows(CurrentRowNUmbersRepair(0)).RejectChanges()
                                             Exit Sub
                                         End If

@@ -235,7 +235,7 @@ Partial Public Class Main
     Private SearchText As String
     Private SortText As String
 
-    Private Results As LoginInfo
+    Private Login As LoginInfo
     Private IsSearching As Boolean
 
     Private IsExporting As Boolean

@@ -58,20 +58,20 @@ Public Class MultiSale
 
 
             Dim data As New TordeVio.SSDataCompact(My.Forms.Main.CachedState(), My.Forms.Main.GetHeaderText())
-            Dim checkDT As New DataTable
-            Dim Branch As New DataTable
+            Dim BranchDT As New DataTable
+            Dim NameDT As New DataTable
 
             'Populate Branches
             data.SelectCommand = StringResources.GetString(1040288525)
-            checkDT = data.GetData(checkDT, False)
-            Me.Cmb_Branch_Sale.DataSource = checkDT
+            BranchDT = data.GetData(BranchDT, False)
+            Me.Cmb_Branch_Sale.DataSource = BranchDT
             Me.Cmb_Branch_Sale.DisplayMember = StringResources.GetString(1040315198)
             Me.Cmb_Branch_Sale.ValueMember = StringResources.GetString(1040316930)
 
             'Populate Name
             data.SelectCommand = StringResources.GetString(1040314211)
-            Branch = data.GetData(Branch, False)
-            Me.Cmb_Name_Sale.DataSource = Branch
+            NameDT = data.GetData(NameDT, False)
+            Me.Cmb_Name_Sale.DataSource = NameDT
             Me.Cmb_Name_Sale.DisplayMember = StringResources.GetString(1040315198)
 
         Catch ex As Exception
@@ -408,15 +408,15 @@ Public Class MultiSale
     Private Sub MultiData_BeforeUpdate(ByVal sender As Object, ByVal e As System.Data.SqlServerCe.SqlCeRowUpdatingEventArgs) Handles MultiData.BeforeUpdate
         'Varibles
         Dim cDR As DataRow = e.Row
-        Dim ValueSale As Integer = Nothing
-        Dim UserSale As String = String.Empty
+        Dim UnitsSale As Integer = Nothing
+        Dim BranchSale As String = String.Empty
         'Get Values
-        ValueSale = cDR.Item(StringResources.GetString(1040317305))
-        UserSale = cDR.Item(StringResources.GetString(1040316946))
+        UnitsSale = cDR.Item(StringResources.GetString(1040317305))
+        BranchSale = cDR.Item(StringResources.GetString(1040316946))
         Try
 
 
-            Me.MultiState = LicenseManager.ApplyStockAdjustment(cDR, ValueSale, UserSale, StringResources.GetString(1040311448), My.Forms.Main.ActiveTransaction, True, String.Empty)
+            Me.MultiState = LicenseManager.ApplyStockAdjustment(cDR, UnitsSale, BranchSale, StringResources.GetString(1040311448), My.Forms.Main.ActiveTransaction, True, String.Empty)
 
             If Not Me.MultiState Then
 
@@ -564,14 +564,14 @@ Public Class MultiSale
 
     Private Sub Txt_ID_Sale_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles Txt_ID_Sale.Validating
         Try
-            Dim GetData As New TordeVio.SSDataCompact(My.Forms.Main.CachedState(), My.Forms.Main.GetHeaderText())
+            Dim ProductData As New TordeVio.SSDataCompact(My.Forms.Main.CachedState(), My.Forms.Main.GetHeaderText())
             Dim PriceDT As New DataTable
             Dim txtTemp As TextBox = CType(sender, TextBox)
 
             'Check to see if product exists
             If (txtTemp.Text <> String.Empty And txtTemp.Enabled) Then
-                GetData.SelectCommand = StringResources.GetString(1040311480) & Replace(Me.Txt_ID_Sale.Text, "'", "''") & StringResources.GetString(1040316661)
-                PriceDT = GetData.GetData(PriceDT, False)
+                ProductData.SelectCommand = StringResources.GetString(1040311480) & Replace(Me.Txt_ID_Sale.Text, "'", "''") & StringResources.GetString(1040316661)
+                PriceDT = ProductData.GetData(PriceDT, False)
 
                 If (PriceDT.Rows.Count < 1) Then
                     LicenseManager.ShowXmlMessage(318, MsgBoxStyle.Exclamation)

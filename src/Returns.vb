@@ -68,16 +68,16 @@ Public Class Returns
             Me.InputPanel.Refresh()
             Me.ControlsPanel.Refresh()
             Dim ComdSS As New SSDataCompact(CStr(_General.CachedState()), _General.GetHeaderText())
-            Dim TablesNames As New DataTable
-            Dim TableAtr As New DataTable
+            Dim Branches As New DataTable
+            Dim ItemNames As New DataTable
             ComdSS.SelectCommand = "SELECT DB_Display_Name, DB_Real_Name FROM DB_Names"
-            TablesNames = ComdSS.GetData(TablesNames, False)
-            Me.BranchComboBox.DataSource = TablesNames
+            Branches = ComdSS.GetData(Branches, False)
+            Me.BranchComboBox.DataSource = Branches
             Me.BranchComboBox.DisplayMember = "DB_Display_Name"
             Me.BranchComboBox.ValueMember = "DB_Real_Name"
             ComdSS.SelectCommand = "SELECT DB_Display_Name FROM Item_List"
-            TableAtr = ComdSS.GetData(TableAtr, False)
-            Me.NameComboBox.DataSource = TableAtr
+            ItemNames = ComdSS.GetData(ItemNames, False)
+            Me.NameComboBox.DataSource = ItemNames
             Me.NameComboBox.DisplayMember = "DB_Display_Name"
 
         Catch exp As Exception
@@ -368,18 +368,18 @@ Public Class Returns
 
     Private Sub Multidata_BeforeUpdate(ByVal sender As System.Object, ByVal e As System.Data.SqlServerCe.SqlCeRowUpdatingEventArgs) Handles Multidata.BeforeUpdate
         Dim DR As DataRow = e.Row
-        Dim itmid As Integer = 0
-        Dim rowstatus As String = String.Empty
+        Dim units As Integer = 0
+        Dim branch As String = String.Empty
         ' Units_Sales is passed as the quantity, and Item_ID (the branch DB_Real_Name) as the
         ' string argument. These conversions sit outside the Try, so a failure escapes Update into
         ' RecordButton_Click's catch, which rolls back.
-        itmid = CInt(DR("Units_Sales"))
-        rowstatus = CStr(DR("Item_ID"))
+        units = CInt(DR("Units_Sales"))
+        branch = CStr(DR("Item_ID"))
         Try
             ' A false result or a throw leaves Retvalue false, and RecordButton_Click checks it
             ' after Update to roll back the whole save. The last assignment below wins, so this
             ' row's status is to skip every remaining row.
-            Retvalue = LicenseManager.ApplyStockAdjustment(DR, itmid, rowstatus, "Return", _General.ActiveTransaction, True, String.Empty)
+            Retvalue = LicenseManager.ApplyStockAdjustment(DR, units, branch, "Return", _General.ActiveTransaction, True, String.Empty)
             If Not Retvalue Then
                 e.Status = System.Data.UpdateStatus.ErrorsOccurred
                 e.Status = System.Data.UpdateStatus.SkipAllRemainingRows
@@ -453,10 +453,10 @@ Public Class Returns
 
 
             Try
-                Dim imgsrtm As New IO.MemoryStream
-                _General.DataStore.ReadBLOB(AdditonTable.Rows(0), "Item_Image", imgsrtm)
-                If Not _General.DataStore.Errors.HasErrors And imgsrtm.Length <> 0 Then
-                    Me.CompanyLogo.Image = Image.FromStream(imgsrtm)
+                Dim imageStream As New IO.MemoryStream
+                _General.DataStore.ReadBLOB(AdditonTable.Rows(0), "Item_Image", imageStream)
+                If Not _General.DataStore.Errors.HasErrors And imageStream.Length <> 0 Then
+                    Me.CompanyLogo.Image = Image.FromStream(imageStream)
                 Else
                     ' This is used when the image column is empty or the read reported errors.
                     Me.CompanyLogo.ImageLocation = _General.GetFooterText() & "Default.jpg"
@@ -491,12 +491,12 @@ Public Class Returns
     ''' in the box. CInt rounds, so fractional text passes.
     ''' </summary>
     Private Sub PriceTextBox_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles PriceTextBox.Validating, UnitsTextBox.Validating
-        Dim ctrthis As TextBox = CType(sender, TextBox)
-        If Not ctrthis.Enabled Then Exit Sub ' Mono validates every box on closing, the disabled ones too
+        Dim box As TextBox = CType(sender, TextBox)
+        If Not box.Enabled Then Exit Sub ' Mono validates every box on closing, the disabled ones too
         Try
 
-            Dim getothr As Integer = CInt(ctrthis.Text)
-            If getothr < 0 Then
+            Dim value As Integer = CInt(box.Text)
+            If value < 0 Then
 
                 LicenseManager.ShowXmlMessage(331, MsgBoxStyle.Exclamation)
                 e.Cancel = True
@@ -516,9 +516,9 @@ Public Class Returns
 
             Dim valid As New SSDataCompact(CStr(_General.CachedState()), _General.GetHeaderText())
             Dim validtable As New DataTable
-            Dim ctrthis As TextBox = CType(sender, TextBox)
+            Dim box As TextBox = CType(sender, TextBox)
             ' An empty code passes; any other code must exist in Sales.
-            If ctrthis.Text <> String.Empty And ctrthis.Enabled Then
+            If box.Text <> String.Empty And box.Enabled Then
                 valid.SelectCommand = "SELECT * FROM Sales WHERE Reference_Code = '" & Me.IdTextBox.Text.Replace("'", "''") & "'"
                 validtable = valid.GetData(validtable, False)
                 If validtable.Rows.Count < 1 Then

@@ -32,7 +32,7 @@ Public Class Sales_Report
     ''' Read once on load and reused in every title formula. It stays empty if the first query
     ''' returns no rows.
     ''' </summary>
-    Private decimal_Department As String = String.Empty
+    Private DepartmentName As String = String.Empty
     Private decimal_Branch As String = String.Empty
 
     ''' <summary>
@@ -54,7 +54,7 @@ Public Class Sales_Report
         SS_Table = SS_Comm.GetData(SS_Table, False)
 
         If SS_Table.Rows.Count > 0 Then
-            decimal_Department = CType(SS_Table.Rows(0)(StringResources.GetString(1040315198)), String)
+            DepartmentName = CType(SS_Table.Rows(0)(StringResources.GetString(1040315198)), String)
         End If
 
         SS_ReportFeedback.ClearStatusMessage = StringResources.GetString(1040317820)
@@ -149,7 +149,7 @@ Public Class Sales_Report
 
         With MRD_SalesRP
             With .DataDefinition
-                .FormulaFields.Item(StringResources.GetString(1040299831)).Text = StringResources.GetString(1040299849) & decimal_Department & StringResources.GetString(1040299874)
+                .FormulaFields.Item(StringResources.GetString(1040299831)).Text = StringResources.GetString(1040299849) & DepartmentName & StringResources.GetString(1040299874)
                 .FormulaFields.Item(StringResources.GetString(1040299899)).Text = StringResources.GetString(1040299849) & selval & StringResources.GetString(1040298123)
             End With
         End With
@@ -230,7 +230,7 @@ Public Class Sales_Report
 
             With MRD_SalesRP
                 With .DataDefinition
-                    .FormulaFields.Item(StringResources.GetString(1040299831)).Text = StringResources.GetString(1040299849) & decimal_Department & StringResources.GetString(1040299874)
+                    .FormulaFields.Item(StringResources.GetString(1040299831)).Text = StringResources.GetString(1040299849) & DepartmentName & StringResources.GetString(1040299874)
                     ' Refresh takes the branch name straight from the combo, so the title follows
                     ' the current selection.
                     .FormulaFields.Item(StringResources.GetString(1040299899)).Text = StringResources.GetString(1040299849) & CmbBranch.Text & StringResources.GetString(1040298123)

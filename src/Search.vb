@@ -1,10 +1,10 @@
 Public Class Search
     Private MyDataTable As New DataTable
     Private MyCommand As New TordeVio.SSDataCompact(CStr(My.Settings.MyBillingConString), My.Settings.MyCustomerSp), Report As New TordeVio.SSPageNavigator
-    Private Sub btn_cncl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Close.Click
+    Private Sub Btn_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Close.Click
         Me.Close()
     End Sub
-    Private Sub btn_ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Search.Click
+    Private Sub Btn_Search_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Search.Click
         Dim FieldValue As String = Txt_Search.Text, FieldName As String = Cmb_Field.Text, QueryString As String = String.Empty
         Dim MyCol1 As New DataColumn(My_Names.Company_Code), MyCol2 As New DataColumn(My_Names.Branch_Code)
         'check requirement
@@ -70,7 +70,7 @@ Public Class Search
     Private Sub Search_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.Dispose()
     End Sub
-    Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Search_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim Mytable As New MainDataSet.ProductsDataTable
         With Cmb_Field.Items
             .Clear()

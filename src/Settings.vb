@@ -22,20 +22,20 @@ Public Class Settings
     ''' <summary>
     ''' Closes the Settings form
     ''' </summary>
+    ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    ''' <param name="s"></param>
     ''' <remarks></remarks>
-    Private Sub btn_Close_Click(ByVal e As Object, ByVal s As EventArgs) Handles Btn_Cancel.Click
+    Private Sub Btn_Cancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Cancel.Click
         'Closes Form
         Me.Close()
     End Sub
-    Private Sub FRM_Settings_Activated(ByVal e As Object, ByVal s As EventArgs) Handles MyBase.Activated
+    Private Sub FRM_Settings_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated
     End Sub
-    Private Sub FRM_Settings_Click(ByVal e As Object, ByVal s As EventArgs) Handles MyBase.Click
+    Private Sub FRM_Settings_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Click
 
     End Sub
     'Forces the and janitor to clean up the screen
-    Private Sub FRM_Settings_Closing(ByVal e As Object, ByVal s As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub FRM_Settings_Closing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
         Me.Dispose()
     End Sub
     'Form control settings and allows user to choose between various options via form selection
@@ -43,10 +43,10 @@ Public Class Settings
     ''' <summary>
     ''' Loads Application default settings
     ''' </summary>
+    ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    ''' <param name="s"></param>
     ''' <remarks></remarks>
-    Private Sub FRM_Settings_Load(ByVal e As Object, ByVal s As EventArgs) Handles MyBase.Load
+    Private Sub FRM_Settings_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim i As DataRow
         With Me.Cmb_Security.Items
             .Clear()
@@ -166,10 +166,10 @@ Public Class Settings
     ''' <summary>
     '''  Start value colour preferences
     ''' </summary>
+    ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    ''' <param name="s"></param>
     ''' <remarks></remarks>
-    Private Sub FRM_Settings_Load_Start_Colour(ByVal e As Object, ByVal s As LinkLabelLinkClickedEventArgs) Handles LL_Start.LinkClicked
+    Private Sub LL_Start_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LL_Start.LinkClicked
         'Starting colour for the Data Form
         Try
             'Preferentance
@@ -186,10 +186,10 @@ Public Class Settings
     ''' <summary>
     ''' End value colour preferences
     ''' </summary>
+    ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    ''' <param name="s"></param>
     ''' <remarks></remarks>
-    Private Sub FRM_Settings_Load_End_Colour(ByVal e As Object, ByVal s As LinkLabelLinkClickedEventArgs) Handles LL_End.LinkClicked
+    Private Sub LL_End_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles LL_End.LinkClicked
         'Ending colour for the Data Form
         Try
             'Preferentance
@@ -204,10 +204,10 @@ Public Class Settings
     ''' <summary>
     ''' Saves the settings to the database and updates the main form with the prefered colours
     ''' </summary>
+    ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    ''' <param name="s"></param>
     ''' <remarks></remarks>
-    Private Sub FRM_Settings_Click_ButtonSave(ByVal e As Object, ByVal s As EventArgs) Handles Btn_Save.Click
+    Private Sub Btn_Save_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Save.Click
         'Save to database -> reload the colour settings for the application
         '=====================================================================
         Dim cnnA As Main.AppSettings
@@ -247,17 +247,17 @@ Public Class Settings
         End Try
 
         Dim PurgeDT As DataTable
-        Dim C4 As SSDataCompact
+        Dim PurgeData As SSDataCompact
         Try
             ' Enabling needs at least one row in Purge. If there is none, the option is forced
             ' back to Disabled before saving.
             If DT.Rows.Item(5).Item("Value") = "Enabled" Then
-                C4 = New SSDataCompact(My.Forms.Main.CachedState, My.Forms.Main.GetHeaderText)
+                PurgeData = New SSDataCompact(My.Forms.Main.CachedState, My.Forms.Main.GetHeaderText)
                 PurgeDT = New DataTable
                 'Preferences
-                C4.SelectCommand = "SELECT * FROM Purge"
+                PurgeData.SelectCommand = "SELECT * FROM Purge"
                 'Preferences
-                PurgeDT = C4.GetData(PurgeDT, False)
+                PurgeDT = PurgeData.GetData(PurgeDT, False)
                 If PurgeDT.Rows.Count = 0 Then
                     LicenseManager.ShowXmlMessage(310, MsgBoxStyle.Exclamation)
                     'Preferences
@@ -317,7 +317,7 @@ Public Class Settings
         Me.Close()
     End Sub
 
-    Private Sub FRM_Settings_Click_Combo(sender As Object, e As EventArgs) Handles Cmb_Security.SelectedIndexChanged, Cmb_Logging.SelectedIndexChanged, Cmb_Alert.SelectedIndexChanged, Cmb_Dump.SelectedIndexChanged, Cmb_Optimise.SelectedIndexChanged
+    Private Sub Combo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Cmb_Security.SelectedIndexChanged, Cmb_Logging.SelectedIndexChanged, Cmb_Alert.SelectedIndexChanged, Cmb_Dump.SelectedIndexChanged, Cmb_Optimise.SelectedIndexChanged
         ' Each combo writes to a fixed row index, which must match the row order listed in the
         ' load method.
         Dim CMB As ComboBox = CType(sender, ComboBox)
@@ -338,7 +338,7 @@ Public Class Settings
         End Try
     End Sub
 
-    Private Sub FRM_Settings_Paint(sender As Object, e As PaintEventArgs) Handles SsPanel1.Paint
+    Private Sub SsPanel1_Paint(sender As Object, e As PaintEventArgs) Handles SsPanel1.Paint
     End Sub
 
     Private Sub LL_Reset_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LL_Reset.LinkClicked

@@ -166,7 +166,7 @@ Public Class View_Stock_List
     ''' Runs on the viewer's refresh. It rereads the record size, restarts at row 0 and reruns the
     ''' current select command, including any branch change.
     ''' </summary>
-    Private Sub CRV_Stock_List_Navigate(ByVal sender As Object, ByVal e As CrystalDecisions.Windows.Forms.ViewerEventArgs) Handles CRV_Stock_List.ReportRefresh
+    Private Sub CRV_Stock_List_ReportRefresh(ByVal sender As Object, ByVal e As CrystalDecisions.Windows.Forms.ViewerEventArgs) Handles CRV_Stock_List.ReportRefresh
         'Do nothing if user data is not correct
         If Valid_Input = False Then
             Call LicenseManager.ShowXmlMessage(114, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)

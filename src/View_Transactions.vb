@@ -3,8 +3,8 @@ Imports CrystalDecisions.CrystalReports
 Imports System.Data.Sqlserverce
 
 ''' <summary>
-''' Transaction report screen. FlagA records whether the balance objects are currently shown, and
-''' FlagB records whether the fetch limit box holds a whole number from 1 to 500.
+''' Transaction report screen. BalanceShown records whether the balance objects are currently shown, and
+''' BatchValid records whether the fetch limit box holds a whole number from 1 to 500.
 ''' </summary>
 Public Class View_Transactions
     Dim SSPN As New SSPageNavigator
@@ -13,15 +13,15 @@ Public Class View_Transactions
     Dim ELOCRPT As New SectionedReport
     Dim SSDC As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
     Dim SSF As New SSFeedback
-    Private FlagA As Boolean = False
+    Private BalanceShown As Boolean = False
     ''' <summary>
     ''' Starts True because the load step puts 100 in the fetch limit box. Refresh and paging refuse
     ''' to run while this is False.
     ''' </summary>
-    Private FlagB As Boolean = True
+    Private BatchValid As Boolean = True
     Private RLV As SSResultLimitValues
 
-    Private Sub ViewZeroTrans(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub View_Transactions_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Branches As New DataTable
         Dim Products As New DataTable
         Dim DefaultBranch As String = String.Empty
@@ -63,7 +63,7 @@ Public Class View_Transactions
             Cmb_Products.ValueMember = "GroupCode"
             Cmb_Products.Text = "Select a Product"
 
-            ' Setting the text raises TextChanged, which validates it and sets FlagB. The value
+            ' Setting the text raises TextChanged, which validates it and sets BatchValid. The value
             ' matches the 100 given to RLV below.
             Txt_Batch.Text = "100"
             DefaultBranch = Cmb_Branch.Text
@@ -152,7 +152,7 @@ Public Class View_Transactions
 
     Private Sub FillReport(ByVal sender As Object, ByVal e As CrystalDecisions.Windows.Forms.ViewerEventArgs) Handles CRV_Transactions.ReportRefresh
         'Check for validated value.
-        If FlagB = False Then
+        If BatchValid = False Then
             LicenseManager.ShowXmlMessage(114, vbExclamation)
             Exit Sub
         End If
@@ -212,14 +212,14 @@ Public Class View_Transactions
                 Dim CalculatedFields As New LicenseManager.BalanceSummary
                 CalculatedFields = LicenseManager.CalculateBalanceSummary(Cmb_Products.SelectedValue, DP_From.Value, DP_To.Value, Cmb_Branch.SelectedValue)
 
-                ' Suppression is changed only when the shown state differs from FlagA, so repeated
+                ' Suppression is changed only when the shown state differs from BalanceShown, so repeated
                 ' refreshes skip redundant changes.
-                If FlagA = False Then
+                If BalanceShown = False Then
                     ELOCRPT.GetThirdSection().ReportObjects("minBil").ObjectFormat.EnableSuppress = False
                     ELOCRPT.GetThirdSection().ReportObjects("minAct").ObjectFormat.EnableSuppress = False
                     ELOCRPT.GetFifthSection().ReportObjects("minAmt").ObjectFormat.EnableSuppress = False
                     ELOCRPT.GetFifthSection().ReportObjects("minval").ObjectFormat.EnableSuppress = False
-                    FlagA = True
+                    BalanceShown = True
                 End If
 
                 ' StartBalance goes into MinValue and EndBalance into MinBillable, both as quoted
@@ -227,13 +227,13 @@ Public Class View_Transactions
                 ELOCRPT.DataDefinition.FormulaFields("MinValue").Text = "'" & CalculatedFields.StartBalance & "'"
                 ELOCRPT.DataDefinition.FormulaFields("MinBillable").Text = "'" & CalculatedFields.EndBalance & "'"
             Else
-                If FlagA = True Then
+                If BalanceShown = True Then
                     'Hide the Minimum Group
                     ELOCRPT.GetThirdSection().ReportObjects("minBil").ObjectFormat.EnableSuppress = True
                     ELOCRPT.GetThirdSection().ReportObjects("minAct").ObjectFormat.EnableSuppress = True
                     ELOCRPT.GetFifthSection().ReportObjects("minAmt").ObjectFormat.EnableSuppress = True
                     ELOCRPT.GetFifthSection().ReportObjects("minval").ObjectFormat.EnableSuppress = True
-                    FlagA = False
+                    BalanceShown = False
                 End If
             End If
 
@@ -255,7 +255,7 @@ Public Class View_Transactions
     ''' </summary>
     Private Sub BatchLostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Batch.LostFocus
         If Txt_Batch.Text <> String.Empty Then
-            If FlagB Then
+            If BatchValid Then
                 RLV.RecordSize = Txt_Batch.Text
                 RLV.SourceTable = "PosTransMaster"
                 RLV.StartRow = 0
@@ -268,7 +268,7 @@ Public Class View_Transactions
 
     ''' <summary>
     ''' Runs on every keystroke. Text that is empty, not numeric, or outside 1 to 500 shows message
-    ''' 333 and clears FlagB.
+    ''' 333 and clears BatchValid.
     ''' </summary>
     Private Sub BatchValidate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Batch.TextChanged
         Try
@@ -276,16 +276,16 @@ Public Class View_Transactions
             Dim Numero As Integer = Txt_Batch.Text
             If Numero < 1 Or Numero > 500 Then
                 LicenseManager.ShowXmlMessage(333, vbExclamation)
-                FlagB = False
+                BatchValid = False
                 Exit Sub
             Else
-                FlagB = True
+                BatchValid = True
             End If
 
         Catch ex As Exception
 
             LicenseManager.ShowXmlMessage(333, vbExclamation)
-            FlagB = False
+            BatchValid = False
             Exit Sub
 
         End Try
@@ -295,29 +295,29 @@ Public Class View_Transactions
     ''' Validated fires only when Validating did not cancel, so the value is known to be in range.
     ''' </summary>
     Private Sub BatchValidated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Batch.Validated
-        FlagB = True
+        BatchValid = True
     End Sub
 
     ''' <summary>
     ''' Cancelling keeps focus in the box until a value from 1 to 500 is entered.
     ''' </summary>
-    Private Sub Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Txt_Batch.Validating
+    Private Sub BatchValidating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Txt_Batch.Validating
 
         Try
             Dim Numero As Integer = Txt_Batch.Text
             If Numero < 1 Or Numero > 500 Then
                 e.Cancel = True
                 LicenseManager.ShowXmlMessage(333, vbExclamation)
-                FlagB = False
+                BatchValid = False
                 Exit Sub
             Else
-                FlagB = True
+                BatchValid = True
             End If
 
         Catch ex As Exception
             e.Cancel = True
             LicenseManager.ShowXmlMessage(333, vbExclamation)
-            FlagB = False
+            BatchValid = False
             Exit Sub
         End Try
 
@@ -325,7 +325,7 @@ Public Class View_Transactions
 
     Private Sub navigatePage(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LL_Next_Page.LinkClicked, LL_Previous_Page.LinkClicked, LL_First_Page.LinkClicked, LL_Last_Page.LinkClicked
         'Check for bad entry.
-        If FlagB = False Then
+        If BatchValid = False Then
             LicenseManager.ShowXmlMessage(114, vbExclamation)
             Exit Sub
         End If
@@ -375,7 +375,7 @@ Public Class View_Transactions
     ''' <summary>
     ''' Balances are per product, so choosing the placeholder also unchecks the box.
     ''' </summary>
-    Private Sub ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Products.SelectedValueChanged
+    Private Sub ProductChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Products.SelectedValueChanged
         If Cmb_Products.Text <> "Select a Product" Then
             CB_Calc.Enabled = True
         Else

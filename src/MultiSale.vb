@@ -33,7 +33,6 @@ Public Class MultiSale
 
             'Check whether companies wants different color
             Try
-                Dim MyDiaG As New ColorDialog
                 If (My.Forms.Main.GetCurrentSelection().SourcePath <> String.Empty And (My.Forms.Main.TaskPanel.StartColor <> Color.FromArgb(My.Forms.Main.GetCurrentSelection().SourcePath))) Then
                     Me.SP_Input.StartColor = Color.FromArgb(My.Forms.Main.GetCurrentSelection().SourcePath)
                     Me.SP_Controls.EndColor = Color.FromArgb(My.Forms.Main.GetCurrentSelection().SourcePath)

@@ -40,7 +40,6 @@ Public Class Returns
                                {Me.ItmDT.Columns("Reference_Code")})
             ItmDT.Constraints.Add(Cons)
             Try
-                Dim tcolor2 As New ColorDialog
                 ' And evaluates both sides, so an empty setting still reaches CInt, throws, and
                 ' falls back to WhiteSmoke. A set value is an ARGB integer stored as text.
                 If _General.GetCurrentSelection().SourcePath <> String.Empty And _

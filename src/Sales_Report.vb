@@ -33,7 +33,6 @@ Public Class Sales_Report
     ''' returns no rows.
     ''' </summary>
     Private DepartmentName As String = String.Empty
-    Private decimal_Branch As String = String.Empty
 
     ''' <summary>
     ''' True until a batch-size check fails. Refresh and paging test it before querying.
@@ -74,8 +73,8 @@ Public Class Sales_Report
 
         With SS_Comm.Parameters
             ' .Date drops the time part, so both bounds are whole days. On load both are today.
-            sp_From.Value = CDate(DtFrom.Value.Date)
-            sp_To.Value = CDate(DtTo.Value.Date)
+            sp_From.Value = DtFrom.Value.Date
+            sp_To.Value = DtTo.Value.Date
             .Add(sp_From)
             .Add(sp_To)
         End With
@@ -172,7 +171,7 @@ Public Class Sales_Report
         If Flag_Validate = True Then
 
             ' A To date before the From date is rejected before any query runs.
-            If CDate(DtTo.Value.Date) < CDate(DtFrom.Value.Date) Then
+            If DtTo.Value.Date < DtFrom.Value.Date Then
                 LicenseManager.ShowXmlMessage(327, MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
@@ -186,8 +185,8 @@ Public Class Sales_Report
             Dim sp_To As New SqlServerCe.SqlCeParameter(StringResources.GetString(1040299630), SqlDbType.DateTime)
 
             With SS_Comm.Parameters
-                sp_From.Value = CDate(DtFrom.Value.Date)
-                sp_To.Value = CDate(DtTo.Value.Date)
+                sp_From.Value = DtFrom.Value.Date
+                sp_To.Value = DtTo.Value.Date
 
                 .Add(sp_From)
                 .Add(sp_To)
@@ -312,8 +311,8 @@ Public Class Sales_Report
             Dim sp_To As New SqlServerCe.SqlCeParameter(StringResources.GetString(1040299630), SqlDbType.DateTime)
 
             With SS_Comm.Parameters
-                sp_From.Value = CDate(DtFrom.Value.Date)
-                sp_To.Value = CDate(DtTo.Value.Date)
+                sp_From.Value = DtFrom.Value.Date
+                sp_To.Value = DtTo.Value.Date
 
                 .Add(sp_From)
                 .Add(sp_To)

@@ -139,7 +139,6 @@ Public Class Settings
             End Select
         Next
         Try
-            Dim CD As New ColorDialog
             ' Colours are stored as signed ARGB integers, e.g. Silver is -4144960 and WhiteSmoke
             ' is -657931. An empty value leaves the designer colour in place.
             If DT.Rows.Item(3).Item(1) <> String.Empty Then
@@ -288,7 +287,6 @@ Public Class Settings
         ' the main panels pick up the new values.
         My.Forms.Main.SetCurrentSelection(cnnA)
         Try
-            Dim CD As New ColorDialog
             If My.Forms.Main.GetCurrentSelection.SourcePath <> String.Empty Then
                 My.Forms.Main.TaskPanel.StartColor = Color.FromArgb(CType(My.Forms.Main.GetCurrentSelection.SourcePath, Integer))
                 My.Forms.Main.TaskPanel.StartColor = Color.FromArgb(CType(My.Forms.Main.GetCurrentSelection.SourcePath, Integer))

@@ -83,7 +83,7 @@ End Module
 ''' (GroupCode). The load lists the branch's movements from @FromDate to @ToDate; a refresh lists,
 ''' per product, the balance brought forward at @FromDate and then the movements.
 ''' </summary>
-Friend Module SSSQLSELects
+Friend Module SQLSelects
 
     Private Const Movements As String = "SELECT Trans_ID, Trans_Date, Trans_Type, GroupCode, Store_ID, Units FROM PosTransMaster WHERE "
     Private Const BroughtForward As String = "SELECT NULL AS Trans_ID, date(@FromDate) AS Trans_Date, 'Brought forward' AS Trans_Type, GroupCode, Store_ID, SUM(Units) AS Units FROM PosTransMaster WHERE "

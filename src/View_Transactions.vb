@@ -27,7 +27,7 @@ Public Class View_Transactions
         Dim DefaultBranch As String = String.Empty
         Dim Branchstore As String = String.Empty
 
-        SSDC.SelectCommand = SSSQLSELects.GetBranch
+        SSDC.SelectCommand = SQLSelects.GetBranch
         Inputtable = SSDC.GetData(Inputtable, False)
 
         If Inputtable.Rows.Count > 0 Then
@@ -38,10 +38,10 @@ Public Class View_Transactions
         ' was set before the failure.
         Try
             With SSDC
-                .SelectCommand = SSSQLSELects.getbranches
+                .SelectCommand = SQLSelects.getbranches
                 Branches = .GetData(Branches, False)
 
-                .SelectCommand = SSSQLSELects.getproducts
+                .SelectCommand = SQLSelects.getproducts
                 Products = .GetData(Products, False)
 
                 Dim NewBlankRow As DataRow
@@ -99,7 +99,7 @@ Public Class View_Transactions
         SSDC.FetchLimit = RLV
         ' The statement is built by joining the fixed SQL pieces around the branch id, so the
         ' order of the pieces matters.
-        SSDC.SelectCommand = SSSQLSELects.getselectheader & Cmb_Branch.SelectedValue & SSSQLSELects.getbranchclose & SSSQLSELects.DateReport
+        SSDC.SelectCommand = SQLSelects.getselectheader & Cmb_Branch.SelectedValue & SQLSelects.getbranchclose & SQLSelects.DateReport
         Inputtable = SSDC.GetData(Inputtable, True)
 
         Dim errs As SSErrors = SSDC.Errors
@@ -180,9 +180,9 @@ Public Class View_Transactions
 
         ' With a product chosen, the product and branch ids each go into the statement twice.
         If Cmb_Products.Text <> "Select a Product" Then
-            SSDC.SelectCommand = SSSQLSELects.getproductheader & Cmb_Products.SelectedValue & SSSQLSELects.getareaheader & Cmb_Branch.SelectedValue & SSSQLSELects.getord & Cmb_Products.SelectedValue & SSSQLSELects.getare & Cmb_Branch.SelectedValue & SSSQLSELects.getmastersort
+            SSDC.SelectCommand = SQLSelects.getproductheader & Cmb_Products.SelectedValue & SQLSelects.getareaheader & Cmb_Branch.SelectedValue & SQLSelects.getord & Cmb_Products.SelectedValue & SQLSelects.getare & Cmb_Branch.SelectedValue & SQLSelects.getmastersort
         Else
-            SSDC.SelectCommand = SSSQLSELects.getordselectheader & Cmb_Branch.SelectedValue & SSSQLSELects.getbranchclose & SSSQLSELects.getordbranch & Cmb_Branch.SelectedValue & SSSQLSELects.getbranchclose & SSSQLSELects.getordsort
+            SSDC.SelectCommand = SQLSelects.getordselectheader & Cmb_Branch.SelectedValue & SQLSelects.getbranchclose & SQLSelects.getordbranch & Cmb_Branch.SelectedValue & SQLSelects.getbranchclose & SQLSelects.getordsort
         End If
 
         ' An empty box keeps the previous fetch limit. StartRow is reset to 0, so every refresh

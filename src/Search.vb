@@ -1,6 +1,6 @@
 Public Class Search
     Private MyDataTable As New DataTable
-    Private MyCommand As New TordeVio.SSDataCompact(CStr(My.Settings.MyBillingConString), My.Settings.MyCustomerSp), Report As New TordeVio.SSPageNavigator
+    Private MyCommand As New TordeVio.SSDataCompact(My.Settings.MyBillingConString, My.Settings.MyCustomerSp), Report As New TordeVio.SSPageNavigator
     Private Sub Btn_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Close.Click
         Me.Close()
     End Sub
@@ -47,7 +47,7 @@ Public Class Search
         ' rows with a match in Srno are returned.
         WorkTable.Rows.Clear()
         Try
-            Selectcommand = New TordeVio.SSDataCompact(CStr(My.Settings.MyBillingConString))
+            Selectcommand = New TordeVio.SSDataCompact(My.Settings.MyBillingConString)
             For Each Row As DataRow In Mytable.Rows
                 Selectcommand.SelectCommand = "Select " + My_Names.Branch_Code + "," + My_Names.Company_Code + " From Srno  Where Cus_Srno='" & Row.Item(My_Names.Cus_Srno).ToString().Replace("'", "''") & "'"
                 DummyTable = Selectcommand.GetData(DummyTable, False)

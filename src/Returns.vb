@@ -17,8 +17,8 @@ Public Class Returns
     Private WithEvents Multidata As New SSDataCompact(CStr(_General.CachedState()), _General.GetHeaderText())
     Private ItmDT As DataTable = New MainDataSet.TransactionsDataTable
     Private Retvalue As Boolean
-    Private Additon As New SSDataCompact(CStr(_General.CachedState()), _General.GetHeaderText())
-    Private AdditonTable As New DataTable
+    Private Addition As New SSDataCompact(CStr(_General.CachedState()), _General.GetHeaderText())
+    Private AdditionTable As New DataTable
 
 
     Private Sub Btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Cancel.Click
@@ -441,19 +441,19 @@ Public Class Returns
         Try
             ' Quotes are doubled for the SQL literal. If no row matches, Rows(0) throws and the
             ' catch leaves the inputs as they were.
-            Additon.SelectCommand = "SELECT * FROM Sales WHERE Reference_Code = '" & Me.IdTextBox.Text.Replace("'", "''") & "'"
-            AdditonTable = Additon.GetData(AdditonTable, False)
-            If Me.NameComboBox.Text <> AdditonTable.Rows(0)("DB_Display_Name") Then
-                Me.NameComboBox.Text = CStr(AdditonTable.Rows(0)("DB_Display_Name"))
+            Addition.SelectCommand = "SELECT * FROM Sales WHERE Reference_Code = '" & Me.IdTextBox.Text.Replace("'", "''") & "'"
+            AdditionTable = Addition.GetData(AdditionTable, False)
+            If Me.NameComboBox.Text <> AdditionTable.Rows(0)("DB_Display_Name") Then
+                Me.NameComboBox.Text = CStr(AdditionTable.Rows(0)("DB_Display_Name"))
 
             End If
-            Me.DescriptionTextBox.Text = CType(AdditonTable.Rows(0)("Record_Notes"), String)
-            Me.PriceTextBox.Text = CType(AdditonTable.Rows(0)("Price_Sales"), String)
+            Me.DescriptionTextBox.Text = CType(AdditionTable.Rows(0)("Record_Notes"), String)
+            Me.PriceTextBox.Text = CType(AdditionTable.Rows(0)("Price_Sales"), String)
 
 
             Try
                 Dim imageStream As New IO.MemoryStream
-                _General.DataStore.ReadBLOB(AdditonTable.Rows(0), "Item_Image", imageStream)
+                _General.DataStore.ReadBLOB(AdditionTable.Rows(0), "Item_Image", imageStream)
                 If Not _General.DataStore.Errors.HasErrors And imageStream.Length <> 0 Then
                     Me.CompanyLogo.Image = Image.FromStream(imageStream)
                 Else
@@ -471,14 +471,14 @@ Public Class Returns
 
     Private Sub NameComboBox_DropDownClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NameComboBox.DropDownClosed
         Try
-            Additon.SelectCommand = "SELECT * FROM Sales WHERE List_Name = '" & Me.NameComboBox.Text.Replace("'", "''") & "'"
-            AdditonTable = Additon.GetData(AdditonTable, False)
+            Addition.SelectCommand = "SELECT * FROM Sales WHERE List_Name = '" & Me.NameComboBox.Text.Replace("'", "''") & "'"
+            AdditionTable = Addition.GetData(AdditionTable, False)
             ' Setting IdTextBox.Text runs IdTextBox_TextChanged, which also fills the price and
             ' image from that code.
-            If Me.IdTextBox.Text <> AdditonTable.Rows(0)("Reference_Code") Then
-                Me.IdTextBox.Text = CType(AdditonTable.Rows(0)("Reference_Code"), String)
+            If Me.IdTextBox.Text <> AdditionTable.Rows(0)("Reference_Code") Then
+                Me.IdTextBox.Text = CType(AdditionTable.Rows(0)("Reference_Code"), String)
             End If
-            Me.DescriptionTextBox.Text = CType(AdditonTable.Rows(0)("Record_Notes"), String)
+            Me.DescriptionTextBox.Text = CType(AdditionTable.Rows(0)("Record_Notes"), String)
 
         Catch exp As Exception
             'do nothing

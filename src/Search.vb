@@ -6,16 +6,16 @@ Public Class Search
     End Sub
     Private Sub Btn_Search_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Search.Click
         Dim FieldValue As String = Txt_Search.Text, FieldName As String = Cmb_Field.Text, QueryString As String = String.Empty
-        Dim MyCol1 As New DataColumn(My_Names.Company_Code), MyCol2 As New DataColumn(My_Names.Branch_Code)
+        Dim CompanyColumn As New DataColumn(My_Names.Company_Code), BranchColumn As New DataColumn(My_Names.Branch_Code)
         'check requirement
         If FieldValue = String.Empty Or FieldName = String.Empty Then
             LicenseManager.ShowXmlMessage(330, MsgBoxStyle.Exclamation) : Exit Sub
         End If
         'Column settings
-        With MyCol1
+        With CompanyColumn
             .DataType = GetType(String)
         End With
-        With MyCol2
+        With BranchColumn
             .DataType = GetType(String)
         End With
         'SP settings
@@ -28,8 +28,8 @@ Public Class Search
         'Report Setting
         Report.SetReportNavigation(MyDataTable, MyCommand)
         'Adding New Column
-        MyDataTable.Columns.Add(MyCol1)
-        MyDataTable.Columns.Add(MyCol2)
+        MyDataTable.Columns.Add(CompanyColumn)
+        MyDataTable.Columns.Add(BranchColumn)
         ' On error the grid and the page links keep their previous state.
         If Not MyCommand.Errors.HasErrors Then
             MyDataTable = GetBranchInfo(MyDataTable)
@@ -42,16 +42,16 @@ Public Class Search
     End Sub
 
     Function GetBranchInfo(ByVal Mytable As DataTable) As DataTable
-        Dim DummyTable As New DataTable, WorkTable As DataTable = Mytable.Copy, Selectcommand As TordeVio.SSDataCompact
+        Dim CodesTable As New DataTable, WorkTable As DataTable = Mytable.Copy, SrnoData As TordeVio.SSDataCompact
         ' Copy keeps the schema, including the two code columns, while clearing the rows so only
         ' rows with a match in Srno are returned.
         WorkTable.Rows.Clear()
         Try
-            Selectcommand = New TordeVio.SSDataCompact(My.Settings.MyBillingConString)
+            SrnoData = New TordeVio.SSDataCompact(My.Settings.MyBillingConString)
             For Each Row As DataRow In Mytable.Rows
-                Selectcommand.SelectCommand = "Select " + My_Names.Branch_Code + "," + My_Names.Company_Code + " From Srno  Where Cus_Srno='" & Row.Item(My_Names.Cus_Srno).ToString().Replace("'", "''") & "'"
-                DummyTable = Selectcommand.GetData(DummyTable, False)
-                For Each MyRow As DataRow In DummyTable.Rows
+                SrnoData.SelectCommand = "Select " + My_Names.Branch_Code + "," + My_Names.Company_Code + " From Srno  Where Cus_Srno='" & Row.Item(My_Names.Cus_Srno).ToString().Replace("'", "''") & "'"
+                CodesTable = SrnoData.GetData(CodesTable, False)
+                For Each MyRow As DataRow In CodesTable.Rows
                     Row.Item(My_Names.Company_Code) = MyRow.Item(My_Names.Company_Code)
                     Row.Item(My_Names.Branch_Code) = MyRow.Item(My_Names.Branch_Code)
                     ' A record with no Srno match is dropped, and a record with several matches is
@@ -85,7 +85,7 @@ Public Class Search
     Private Sub PageNavigator_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LL_First.LinkClicked, LL_Next.LinkClicked, LL_Previous.LinkClicked, LL_Last.LinkClicked
         ' New columns are built on every click because a DataColumn can belong to only one table,
         ' and each fetched page is a fresh table without them.
-        Dim MyCol1 As New DataColumn(My_Names.Company_Code), MyCol2 As New DataColumn(My_Names.Branch_Code), SelectedLink As LinkLabel = CType(sender, LinkLabel)
+        Dim CompanyColumn As New DataColumn(My_Names.Company_Code), BranchColumn As New DataColumn(My_Names.Branch_Code), SelectedLink As LinkLabel = CType(sender, LinkLabel)
         Select Case SelectedLink.Name
             ' The page links start disabled, so MyCommand already holds the query and the 50-row
             ' limit from the last search.
@@ -95,17 +95,17 @@ Public Class Search
             Case LL_Previous.Name : MyDataTable = Report.PreviousPage(MyCommand)
         End Select
         'Column settings
-        With MyCol1
+        With CompanyColumn
             .DataType = GetType(String)
         End With
-        With MyCol2
+        With BranchColumn
             .DataType = GetType(String)
         End With
         'Page Setting
         Report.SetReportNavigation(MyDataTable, MyCommand)
         'Adding New Column
-        MyDataTable.Columns.Add(MyCol1)
-        MyDataTable.Columns.Add(MyCol2)
+        MyDataTable.Columns.Add(CompanyColumn)
+        MyDataTable.Columns.Add(BranchColumn)
         MyDataTable = GetBranchInfo(MyDataTable)
         LL_First.Enabled = Report.First_Page_Link
         LL_Next.Enabled = Report.Next_Page_Link

@@ -209,37 +209,37 @@ Public Class Settings
     Private Sub Btn_Save_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Save.Click
         'Save to database -> reload the colour settings for the application
         '=====================================================================
-        Dim cnnA As Main.AppSettings
-        cnnA = My.Forms.Main.GetCurrentSelection
+        Dim Selection As Main.AppSettings
+        Selection = My.Forms.Main.GetCurrentSelection
         Try
-            cnnA.SourcePath = DT.Rows.Item(3).Item("Value")
+            Selection.SourcePath = DT.Rows.Item(3).Item("Value")
         Catch
         End Try
         Try
-            cnnA.TargetPath = DT.Rows.Item(4).Item("Value")
+            Selection.TargetPath = DT.Rows.Item(4).Item("Value")
         Catch
         End Try
         Try
-            cnnA.Owner = DT.Rows.Item(0).Item("Value")
+            Selection.Owner = DT.Rows.Item(0).Item("Value")
         Catch
         End Try
         Try
-            cnnA.Author = DT.Rows.Item(1).Item("Value")
+            Selection.Author = DT.Rows.Item(1).Item("Value")
         Catch
         End Try
         Try
-            cnnA.Notes = DT.Rows.Item(6).Item("Value")
+            Selection.Notes = DT.Rows.Item(6).Item("Value")
         Catch
         End Try
         Try
             ' Only a supervisor may change this value. For anyone else the row is put back to the
             ' current value, so the refused change is not saved by Update.
-            If cnnA.Title <> DT.Rows.Item(2).Item("Value") Then
+            If Selection.Title <> DT.Rows.Item(2).Item("Value") Then
                 If UCase(My.Forms.Main.SelectedItem.UserLevel) <> "SUPERVISOR" Then
                     LicenseManager.ShowXmlMessage(311, MsgBoxStyle.Exclamation)
-                    DT.Rows.Item(2).Item("Value") = cnnA.Title
+                    DT.Rows.Item(2).Item("Value") = Selection.Title
                 Else
-                    cnnA.Title = DT.Rows.Item(2).Item("Value")
+                    Selection.Title = DT.Rows.Item(2).Item("Value")
                 End If
             End If
         Catch
@@ -261,31 +261,31 @@ Public Class Settings
                     LicenseManager.ShowXmlMessage(310, MsgBoxStyle.Exclamation)
                     'Preferences
                     DT.Rows.Item(5).Item("Value") = "Disabled"
-                    cnnA.Filter = "Disabled"
+                    Selection.Filter = "Disabled"
                     ' An Enabled choice skips the supervisor check below, so only turning the
                     ' option off is restricted.
                     Exit Try
                 Else
                     'Preferences
-                    cnnA.Filter = DT.Rows.Item(5).Item("Value")
+                    Selection.Filter = DT.Rows.Item(5).Item("Value")
                     Exit Try
                 End If
             End If
             'Preferences
-            If UCase(My.Forms.Main.SelectedItem.UserLevel) <> "SUPERVISOR" And My.Forms.Main.SelectedItem.UserLevel <> String.Empty And cnnA.Filter <> DT.Rows.Item(5).Item("Value") Then
+            If UCase(My.Forms.Main.SelectedItem.UserLevel) <> "SUPERVISOR" And My.Forms.Main.SelectedItem.UserLevel <> String.Empty And Selection.Filter <> DT.Rows.Item(5).Item("Value") Then
                 LicenseManager.ShowXmlMessage(311, MsgBoxStyle.Exclamation)
                 'Preferences
                 DT.Rows.Item(5).Item("Value") = "Enabled"
-                cnnA.Filter = "Enabled"
+                Selection.Filter = "Enabled"
             Else
                 'Preferences
-                cnnA.Filter = DT.Rows.Item(5).Item("Value")
+                Selection.Filter = DT.Rows.Item(5).Item("Value")
             End If
         Catch
         End Try
         ' The selection is stored before the colours are read back through GetCurrentSelection, so
         ' the main panels pick up the new values.
-        My.Forms.Main.SetCurrentSelection(cnnA)
+        My.Forms.Main.SetCurrentSelection(Selection)
         Try
             If My.Forms.Main.GetCurrentSelection.SourcePath <> String.Empty Then
                 My.Forms.Main.TaskPanel.StartColor = Color.FromArgb(CType(My.Forms.Main.GetCurrentSelection.SourcePath, Integer))

@@ -16,7 +16,7 @@ Partial Friend Module LicenseManager
     ''' </summary>
     Friend Function CalculateBalanceSummary(ByVal product As Object, ByVal fromDate As Date, ByVal toDate As Date, ByVal branch As Object) As BalanceSummary
         Dim summary As New BalanceSummary
-        Dim data As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
+        Dim data As New SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
         Dim sums As New DataTable
         Dim values() As Object = {product, branch, fromDate.Date, toDate.Date}
         Dim names() As String = {"@product", "@branch", "@FromDate", "@ToDate"}

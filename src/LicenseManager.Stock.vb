@@ -12,7 +12,7 @@ Partial Friend Module LicenseManager
     Friend Function ApplyStockAdjustment(ByVal row As DataRow, ByVal units As Integer, ByVal branchKey As String, ByVal action As String, ByVal transaction As SqlCeTransaction, ByVal relative As Boolean, ByVal branchName As String) As Boolean
         Dim product As String = CStr(row(StringResources.GetString(1040318208)))
         Dim unitsColumn As String = StringResources.GetString(1040316429)
-        Dim data As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
+        Dim data As New SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
         If transaction IsNot Nothing Then
             data.Transaction = transaction
             data.SetTransaction(transaction.Connection)
@@ -51,7 +51,7 @@ Partial Friend Module LicenseManager
     ''' yet used in any transaction.
     ''' </summary>
     Friend Function IsUniqueEntry(ByVal table As String, ByVal column As String, ByVal value As Object) As Boolean
-        Dim data As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
+        Dim data As New SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
         Dim parameter As New SqlCeParameter
         parameter.ParameterName = "@value"
         parameter.Value = value

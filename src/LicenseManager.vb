@@ -121,7 +121,7 @@ Partial Friend Module LicenseManager
     ''' </summary>
     Friend Function LoadUserPermissions(ByVal userName As String) As UserPermissions
         Dim permissions As New UserPermissions
-        Dim data As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
+        Dim data As New SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
         Dim users As New DataTable
         Dim parameter As New System.Data.SqlServerCe.SqlCeParameter
         parameter.ParameterName = "@login"
@@ -149,7 +149,7 @@ Partial Friend Module LicenseManager
     ''' </summary>
     Friend Sub WriteErrorLog(ByVal data As SSDataCompact, ByVal ex As Exception)
         Try
-            Dim logData As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
+            Dim logData As New SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
             Dim logTable As New DataTable
             logData.SelectCommand = "SELECT * FROM TempLog"
             logTable = logData.GetData(logTable, False)

@@ -120,7 +120,7 @@ Partial Public Class Main
         ' selected.
         Dim selectedRow As DataGridViewRow = AlertsGrid.SelectedRows(0)
 
-        Dim dataCompact As New TordeVio.SSDataCompact(CType(CachedState(), String), GetHeaderText())
+        Dim dataCompact As New TordeVio.SSDataCompact(GetDatabaseFile(), GetBlankDatabaseFile())
         Dim limitValues As TordeVio.SSResultLimitValues
         Dim parameter As SqlServerCe.SqlCeParameter
         Dim resultTable As New DataTable()
@@ -218,7 +218,7 @@ Partial Public Class Main
 #Region "Save alert"
     Private Sub SaveAlert(ByVal sender As Object, ByVal e As EventArgs) Handles SaveAlertButton.Click
 
-        Dim dataCompact As New TordeVio.SSDataCompact(CType(CachedState(), String), GetHeaderText())
+        Dim dataCompact As New TordeVio.SSDataCompact(GetDatabaseFile(), GetBlankDatabaseFile())
         Dim settingsTable As New DataTable()
 
         dataCompact.SelectCommand = StringResources.GetString(1040315362)
@@ -227,7 +227,7 @@ Partial Public Class Main
         ' that.
         settingsTable.Rows(0).Item(StringResources.GetString(1040317329)) = AlertComboBox.Text
 
-        Dim settings As AppSettings = GetCurrentSelection()
+        Dim settings As AppSettings = GetSettings()
 
         ' The in-memory selection takes the new owner only once Update has stored it.
         settings.Owner = AlertComboBox.Text
@@ -238,7 +238,7 @@ Partial Public Class Main
             LicenseManager.ShowXmlMessage(106, MsgBoxStyle.Exclamation)
             Exit Sub
         End If
-        SetCurrentSelection(settings)
+        SetSettings(settings)
 
         AlertPanel.Enabled = False
         AlertsGrid.Enabled = True
@@ -324,13 +324,13 @@ Partial Public Class Main
             Dim selectedRow As DataGridViewRow
             Dim firstRows As DataRow()
 
-            Dim settings As AppSettings = GetCurrentSelection()
+            Dim settings As AppSettings = GetSettings()
             Dim permissions As LicenseManager.UserPermissions
 
             ' Permission flags are checked only when the current filter matches this value.
             ' CanReverse is required for every tab, then one tab-specific flag on top of it.
             If settings.Filter = StringResources.GetString(1040318345) Then
-                permissions = SelectedItem()
+                permissions = GetPermissions()
 
                 If permissions.CanReverse = False Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
@@ -345,10 +345,10 @@ Partial Public Class Main
 
                 Case StringResources.GetString(1040309944)
 
-                    settings = GetCurrentSelection()
+                    settings = GetSettings()
 
                     If settings.Filter = StringResources.GetString(1040318345) Then
-                        permissions = SelectedItem()
+                        permissions = GetPermissions()
 
                         If permissions.CanAdd = False Then
                             LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
@@ -358,10 +358,10 @@ Partial Public Class Main
 
                 Case StringResources.GetString(1040303072)
 
-                    settings = GetCurrentSelection()
+                    settings = GetSettings()
 
                     If settings.Filter = StringResources.GetString(1040318345) Then
-                        permissions = SelectedItem()
+                        permissions = GetPermissions()
 
                         If permissions.CanEdit = False Then
                             LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
@@ -371,10 +371,10 @@ Partial Public Class Main
 
                 Case StringResources.GetString(1040308532)
 
-                    settings = GetCurrentSelection()
+                    settings = GetSettings()
 
                     If settings.Filter = StringResources.GetString(1040318345) Then
-                        permissions = SelectedItem()
+                        permissions = GetPermissions()
 
                         If permissions.CanDelete = False Then
                             LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
@@ -411,7 +411,7 @@ Partial Public Class Main
             End Try
 
 
-            dataCompact = New TordeVio.SSDataCompact(CType(CachedState(), String), GetHeaderText())
+            dataCompact = New TordeVio.SSDataCompact(GetDatabaseFile(), GetBlankDatabaseFile())
             lookupTable = New DataTable()
             dataCompact.SelectCommand = StringResources.GetString(1040317409)
             lookupTable = dataCompact.GetData(lookupTable, False)
@@ -505,7 +505,7 @@ Partial Public Class Main
             Dim secondRows As DataRow()
             Dim selectedRow As DataGridViewRow = TransactionGrid.SelectedRows(0)
 
-            dataCompact = New TordeVio.SSDataCompact(CType(CachedState(), String), GetHeaderText())
+            dataCompact = New TordeVio.SSDataCompact(GetDatabaseFile(), GetBlankDatabaseFile())
             lookupTable = New DataTable()
             dataCompact.SelectCommand = StringResources.GetString(1040317409)
             lookupTable = dataCompact.GetData(lookupTable, False)
@@ -577,7 +577,7 @@ Partial Public Class Main
                 If (DataStore.Errors.HasErrors = False And imageStream.Length <> 0) Then
                     CompanyPictureBox.Image = Image.FromStream(imageStream)
                 Else
-                    CompanyPictureBox.ImageLocation = GetFooterText() & StringResources.GetString(1040315323)
+                    CompanyPictureBox.ImageLocation = GetTemplatesFolder() & StringResources.GetString(1040315323)
                 End If
 
             Catch

@@ -17,7 +17,7 @@ Partial Public Class Main
         ActiveTab = PurchaseTab
         Connection = New SqlCeConnection()
         Session = New TabHelper
-        DataStore = New SSDataCompact(CStr(CachedState()), GetHeaderText())
+        DataStore = New SSDataCompact(GetDatabaseFile(), GetBlankDatabaseFile())
         ResultLimits = New SSResultLimitValues
         Feedback = New SSFeedback
         RecordView = New DataView

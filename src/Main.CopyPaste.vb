@@ -339,23 +339,23 @@ Partial Public Class Main
 
 
 #Region "Methods"
-    Friend Function GetCurrentSelection() As AppSettings
-        Return Criteria
+    Friend Function GetSettings() As AppSettings
+        Return CurrentSettings
     End Function
 
-    Friend Function GetHeaderText() As String
-        Return SearchText
+    Friend Function GetBlankDatabaseFile() As String
+        Return BlankDatabaseFile
     End Function
 
-    Friend Function GetFooterText() As String
-        Return SortText
+    Friend Function GetTemplatesFolder() As String
+        Return TemplatesFolder
     End Function
 
     Friend Function GetLogin() As LoginInfo
         Return Login
     End Function
-    Friend Sub SetCurrentSelection(ByVal value As AppSettings)
-        Criteria = value
+    Friend Sub SetSettings(ByVal value As AppSettings)
+        CurrentSettings = value
     End Sub
 #End Region
 

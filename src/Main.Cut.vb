@@ -20,11 +20,10 @@ Partial Public Class Main
     Friend WithEvents LogoInfoButton As System.Windows.Forms.Button
 
     ''' <summary>
-    ''' Returns the status text as Object. Nothing shown here assigns it, so it stays Nothing unless
-    ''' set elsewhere in the class.
+    ''' Returns the database file that MainLoad sets. It is Nothing before then.
     ''' </summary>
-    Friend Function CachedState() As Object
-        Return CurrentStatusText
+    Friend Function GetDatabaseFile() As String
+        Return DatabaseFile
     End Function
 
     Friend Function IsBusy() As Boolean
@@ -39,14 +38,14 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' Returns what SetSelectedItem last stored. Before the first call it converts Nothing.
+    ''' Returns what SetPermissions last stored. Before the first call every member is empty.
     ''' </summary>
-    Friend Function SelectedItem() As LicenseManager.UserPermissions
-        Return CType(CurrentTag, LicenseManager.UserPermissions)
+    Friend Function GetPermissions() As LicenseManager.UserPermissions
+        Return Permissions
     End Function
 
-    Friend Sub SetSelectedItem(ByVal value As LicenseManager.UserPermissions)
-        CurrentTag = value
+    Friend Sub SetPermissions(ByVal value As LicenseManager.UserPermissions)
+        Permissions = value
     End Sub
 
     Private Sub CloseForm(sender As System.Object, e As System.EventArgs) Handles ExitMenuItem.Click

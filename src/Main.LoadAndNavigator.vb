@@ -63,13 +63,13 @@ Partial Public Class Main
     Private Sub MainLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Set up form variables & environment
-        CurrentStatusText = "AccessDatabase.sdf"
-        SearchText = "BlankDB.sdf"
-        SortText = Application.StartupPath & "\Templates"
-        LogoPictureBox.ImageLocation = GetFooterText() & "\SSBackground.jpg"
+        DatabaseFile = "AccessDatabase.sdf"
+        BlankDatabaseFile = "BlankDB.sdf"
+        TemplatesFolder = Application.StartupPath & "\Templates"
+        LogoPictureBox.ImageLocation = GetTemplatesFolder() & "\SSBackground.jpg"
 
         ' Check access database
-        If File.Exists(CurrentStatusText) = False Then
+        If File.Exists(DatabaseFile) = False Then
             ' A relative path resolves against the working directory, not StartupPath.
             LicenseManager.ShowXmlMessage(115, MsgBoxStyle.Critical)
             Application.Exit()
@@ -84,13 +84,13 @@ Partial Public Class Main
         End If
 
         ' Set connection string
-        Connection.ConnectionString = "Data Source = " & CachedState & StringResources.GetString(1040315349) & GetHeaderText()
+        Connection.ConnectionString = "Data Source = " & GetDatabaseFile() & StringResources.GetString(1040315349) & GetBlankDatabaseFile()
 
-        Dim compactData As New SSDataCompact(CStr(CachedState), SearchText)
+        Dim compactData As New SSDataCompact(GetDatabaseFile(), BlankDatabaseFile)
         DataStore = compactData
 
         ' Load company details into class
-        Dim companyData As New SSDataCompact(CurrentStatusText, GetHeaderText())
+        Dim companyData As New SSDataCompact(DatabaseFile, GetBlankDatabaseFile())
         Dim companyTable As New DataTable
         companyData.SelectCommand = "SELECT * FROM Company"
         companyTable = companyData.GetData(companyTable, False)
@@ -99,31 +99,31 @@ Partial Public Class Main
         ' the fields for the missing rows stay unset. Row order decides the field, and column 1
         ' holds the value.
         Try
-            Criteria.Owner = companyTable.Rows(0).Item(1)
+            CurrentSettings.Owner = companyTable.Rows(0).Item(1)
         Catch
         End Try
         Try
-            Criteria.Author = companyTable.Rows(1).Item(1)
+            CurrentSettings.Author = companyTable.Rows(1).Item(1)
         Catch
         End Try
         Try
-            Criteria.Title = companyTable.Rows(2).Item(1)
+            CurrentSettings.Title = companyTable.Rows(2).Item(1)
         Catch
         End Try
         Try
-            Criteria.SourcePath = companyTable.Rows(3).Item(1)
+            CurrentSettings.SourcePath = companyTable.Rows(3).Item(1)
         Catch
         End Try
         Try
-            Criteria.TargetPath = companyTable.Rows(4).Item(1)
+            CurrentSettings.TargetPath = companyTable.Rows(4).Item(1)
         Catch
         End Try
         Try
-            Criteria.Filter = companyTable.Rows(5).Item(1)
+            CurrentSettings.Filter = companyTable.Rows(5).Item(1)
         Catch
         End Try
         Try
-            Criteria.Notes = companyTable.Rows(6).Item(1)
+            CurrentSettings.Notes = companyTable.Rows(6).Item(1)
         Catch
         End Try
 
@@ -137,7 +137,7 @@ Partial Public Class Main
         Try
             If status = StringResources.GetString(1040315143) Then
 
-                Dim restoredData As New SSDataCompact(CStr(CachedState), GetHeaderText())
+                Dim restoredData As New SSDataCompact(GetDatabaseFile(), GetBlankDatabaseFile())
                 Dim restoredTable As New DataTable
                 restoredData.SelectCommand = "SELECT * FROM Company"
                 restoredTable = restoredData.GetData(restoredTable, False)
@@ -277,7 +277,7 @@ Partial Public Class Main
 ' A failed login offers a retry that jumps back here. The number of retries has no limit.
 Wakeup:
 
-        Dim settings As AppSettings = GetCurrentSelection()
+        Dim settings As AppSettings = GetSettings()
 
         ' The login prompt only appears when the current settings' Filter matches this resource
         ' string.
@@ -288,11 +288,11 @@ Wakeup:
 
                 Login.UserName = RegTool.CompRegMonth.Text
                 Login.Password = RegTool.CompRegYear.Text
-                SetSelectedItem(LicenseManager.LoadUserPermissions(Login.UserName))
+                SetPermissions(LicenseManager.LoadUserPermissions(Login.UserName))
 
                 ' Login passes only when the loaded permissions' Role equals the second entered
                 ' field and loading reported no errors.
-                If SelectedItem.Role = Login.Password And SelectedItem.ErrorStatus.HasErrors = False Then
+                If GetPermissions().Role = Login.Password And GetPermissions().ErrorStatus.HasErrors = False Then
                 Else
                     LicenseManager.ShowXmlMessage(107, MsgBoxStyle.Exclamation)
 
@@ -345,7 +345,7 @@ Wakeup:
             LicenseManager.ShowXmlMessage(103, MsgBoxStyle.Information)
             ' An error log is written only when the current settings' Author matches this resource
             ' string.
-            If GetCurrentSelection().Author = StringResources.GetString(1040318345) Then
+            If GetSettings().Author = StringResources.GetString(1040318345) Then
                 LicenseManager.WriteErrorLog(DataStore, ex)
             End If
             Application.Exit()
@@ -363,7 +363,7 @@ Wakeup:
             CALDAVIOAbout.ShowDialog()
         Catch ex As Exception
             LicenseManager.ShowXmlMessage(103, MsgBoxStyle.Information)
-            If GetCurrentSelection().Author = StringResources.GetString(1040318345) Then
+            If GetSettings().Author = StringResources.GetString(1040318345) Then
                 LicenseManager.WriteErrorLog(DataStore, ex)
             End If
             Application.Exit()

@@ -13,11 +13,11 @@ Partial Public Class Main
     '-----------------------------------------------------------------------------------------'
     Private Sub EditSelectedProduct(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles ProductsGrid.CellDoubleClick
         Try
-            Dim settings As AppSettings = GetCurrentSelection()
+            Dim settings As AppSettings = GetSettings()
             ' The permission check runs before any control is changed, so a refusal leaves the
             ' screen exactly as it was.
             If settings.Filter = StringResources.GetString(1040318327) Then
-                Dim user As LicenseManager.UserPermissions = SelectedItem()
+                Dim user As LicenseManager.UserPermissions = GetPermissions()
                 If Not user.CanReverse Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
@@ -85,10 +85,10 @@ Partial Public Class Main
                 ' default picture or from BrowseImage no longer applies.
                 LogoPictureBox.ImageLocation = "" : LogoPictureBox.Image = Image.FromStream(imageStream)
             Else
-                LogoPictureBox.ImageLocation = GetFooterText() & StringResources.GetString(1040315323)
+                LogoPictureBox.ImageLocation = GetTemplatesFolder() & StringResources.GetString(1040315323)
             End If
 
-            Dim dataCompact As New SSDataCompact(CStr(CachedState()), GetHeaderText())
+            Dim dataCompact As New SSDataCompact(GetDatabaseFile(), GetBlankDatabaseFile())
             Dim priceTable As New DataTable
             Try
                 ' Single quotes in the typed text and the combo value are doubled, so it's becomes
@@ -136,8 +136,8 @@ Partial Public Class Main
     ''' Title matches.
     ''' </summary>
     Private Sub HandleRowUpdating(ByVal sender As Object, ByVal e As SqlCeRowUpdatingEventArgs) Handles DataStore.BeforeUpdate
-        If GetCurrentSelection().Title = StringResources.GetString(1040318345) Then
-            Dim logTable As New DataTable, dataCompact As New SSDataCompact(CStr(CachedState()), GetHeaderText())
+        If GetSettings().Title = StringResources.GetString(1040318345) Then
+            Dim logTable As New DataTable, dataCompact As New SSDataCompact(GetDatabaseFile(), GetBlankDatabaseFile())
             Dim limits As New SSResultLimitValues
             dataCompact.SelectCommand = StringResources.GetString(1040316417)
             limits.RecordSize = 1 : limits.SourceTable = StringResources.GetString(1040316457) : dataCompact.FetchLimit = limits
@@ -173,10 +173,10 @@ Partial Public Class Main
             End If
 
             'this logs the individual row that is passed here to RowUpdating
-            Dim user As LicenseManager.UserPermissions = SelectedItem()
+            Dim user As LicenseManager.UserPermissions = GetPermissions()
             ' With an empty user name a fixed name is logged, so every entry carries a user.
             If Not user.UserName = String.Empty Then
-                Log.PerformLog(e.Row, e, SelectedItem().UserName, e.Row.Table.TableName, logTable)
+                Log.PerformLog(e.Row, e, GetPermissions().UserName, e.Row.Table.TableName, logTable)
             Else
                 Log.PerformLog(e.Row, e, StringResources.GetString(1040316494), e.Row.Table.TableName, logTable)
             End If
@@ -225,7 +225,7 @@ Partial Public Class Main
             If DataStore.Errors.HasErrors = False And Not imageStream.Length = 0 Then
                 LogoPictureBox.Image = Image.FromStream(imageStream)
             Else
-                LogoPictureBox.ImageLocation = GetFooterText() & StringResources.GetString(1040315323)
+                LogoPictureBox.ImageLocation = GetTemplatesFolder() & StringResources.GetString(1040315323)
             End If
         Catch
 
@@ -242,7 +242,7 @@ Partial Public Class Main
         If result = DialogResult.OK Then LogoPictureBox.ImageLocation = openDialog.FileName
     End Sub
     Private Sub LoadLookupText(ByVal sender As Object, ByVal e As EventArgs) Handles BranchComboBox.SelectedIndexChanged
-        Dim dataCompact As New SSDataCompact(CStr(CachedState()), GetHeaderText())
+        Dim dataCompact As New SSDataCompact(GetDatabaseFile(), GetBlankDatabaseFile())
         Dim priceTable As New DataTable
         Try
             dataCompact.SelectCommand = StringResources.GetString(1040316579) & Replace(ProductIdTextBox.Text, "'", "''") & StringResources.GetString(1040316653) _
@@ -323,10 +323,10 @@ Partial Public Class Main
         ' above.
         SetMode(String.Empty)
 
-        Dim user As LicenseManager.UserPermissions = SelectedItem()
+        Dim user As LicenseManager.UserPermissions = GetPermissions()
         ' UCase makes only the user's side upper case, so the resource text must itself be upper
         ' case to match. Exit Sub after Application.Restart keeps the requery below from running.
-        If Not user.UserName = UserNameTextBox.Text And Not UCase(SelectedItem().UserName) = StringResources.GetString(1040316689) And GetCurrentSelection().Filter = StringResources.GetString(1040318345) Then
+        If Not user.UserName = UserNameTextBox.Text And Not UCase(GetPermissions().UserName) = StringResources.GetString(1040316689) And GetSettings().Filter = StringResources.GetString(1040318345) Then
             LicenseManager.ShowXmlMessage(205, MsgBoxStyle.Information) : Application.Restart() : Exit Sub
         End If
 

@@ -38,7 +38,7 @@ Partial Public Class Main
             ' Lets the status label repaint before the compaction blocks the UI thread.
             Windows.Forms.Application.DoEvents()
             engine = New SqlServerCe.SqlCeEngine(Connection.ConnectionString)
-            oldFile = New IO.FileInfo(CStr(CachedState()))
+            oldFile = New IO.FileInfo(GetDatabaseFile())
             ' The old size is read now, before compaction; the FileInfo keeps it.
             oldFile.Refresh()
             engine.Compact(Connection.ConnectionString)
@@ -46,7 +46,7 @@ Partial Public Class Main
             engine.Dispose()
             ' A new FileInfo is created after compaction so the size is read from the file as it
             ' now is.
-            newFile = New IO.FileInfo(CStr(CachedState()))
+            newFile = New IO.FileInfo(GetDatabaseFile())
             ' Equal sizes mean nothing was reclaimed; otherwise both sizes are shown in bytes.
             If newFile.Length = oldFile.Length Then
                 MsgBox(StringResources.GetString(1040312132), MsgBoxStyle.Information + MsgBoxStyle.OkOnly)

@@ -10,21 +10,21 @@ Partial Public Class Main
     Private Sub OnActionButtonClick(ByVal e As Object, ByVal args As EventArgs) Handles SavePurchaseButton.Click, SaveSaleButton.Click, SaveTranButton.Click
         Dim TheButton As Button = CType(e, Button)
 
-        If GetCurrentSelection().Filter = StringResources.GetString(1040318345) Then
-            If TransactionTabControl.SelectedTab.Name = StringResources.GetString(1040309944) And SelectedItem().CanAdd = False Then
+        If GetSettings().Filter = StringResources.GetString(1040318345) Then
+            If TransactionTabControl.SelectedTab.Name = StringResources.GetString(1040309944) And GetPermissions().CanAdd = False Then
                 LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                 GoTo RefreshView
             End If
-            If TransactionTabControl.SelectedTab.Name = StringResources.GetString(1040303072) And SelectedItem().CanEdit = False Then
+            If TransactionTabControl.SelectedTab.Name = StringResources.GetString(1040303072) And GetPermissions().CanEdit = False Then
                 LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                 GoTo RefreshView
             End If
-            If TransactionTabControl.SelectedTab.Name = StringResources.GetString(1040308532) And SelectedItem().CanDelete = False Then
+            If TransactionTabControl.SelectedTab.Name = StringResources.GetString(1040308532) And GetPermissions().CanDelete = False Then
                 LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                 GoTo RefreshView
             End If
         End If
-        Dim ds As New SSDataCompact(CStr(CachedState()), GetHeaderText())
+        Dim ds As New SSDataCompact(GetDatabaseFile(), GetBlankDatabaseFile())
         Dim dt As New DataTable
         Dim LastItemNumber As String = String.Empty
         Dim filter As String
@@ -242,7 +242,7 @@ Partial Public Class Main
                             NewRwTransaction.Item(StringResources.GetString(1040311467)) = Decimal.Multiply(CDec(SalePriceBox().Text), CDec(UnitsSaleTextBox.Text))
                             NewRwTransaction.Item(StringResources.GetString(1040316946)) = ItemValRows(0)(StringResources.GetString(1040316930))
 
-                            Dim stockData As New SSDataCompact(CStr(CachedState()), GetHeaderText())
+                            Dim stockData As New SSDataCompact(GetDatabaseFile(), GetBlankDatabaseFile())
                             Dim stockTable As New DataTable
                             stockData.SelectCommand = StringResources.GetString(1040311549) & IdSaleTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) & ItemValRows(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)
                             stockTable = stockData.GetData(stockTable, False)
@@ -324,7 +324,7 @@ Partial Public Class Main
                                 .Item(StringResources.GetString(1040317170)) = String.Empty
 
                                 If SumToReduce > 0 Then
-                                    Dim stockData As New SSDataCompact(CStr(CachedState()), GetHeaderText())
+                                    Dim stockData As New SSDataCompact(GetDatabaseFile(), GetBlankDatabaseFile())
                                     Dim stockTable As New DataTable
                                     stockData.SelectCommand = StringResources.GetString(1040311549) & IdSaleTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) & ItemValRows(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)
                                     stockTable = stockData.GetData(stockTable, False)
@@ -445,7 +445,7 @@ Partial Public Class Main
                                 NewRwTransaction.Item(StringResources.GetString(1040316946)) = rowsSold(0)(StringResources.GetString(1040316930))
                                 NewRwTransaction.Item(StringResources.GetString(1040317170)) = ItemVals(0)(StringResources.GetString(1040316930))
 
-                                Dim stockData As New SSDataCompact(CStr(CachedState()), GetHeaderText())
+                                Dim stockData As New SSDataCompact(GetDatabaseFile(), GetBlankDatabaseFile())
                                 Dim stockTable As New DataTable
                                 stockData.SelectCommand = StringResources.GetString(1040311549) & IdTranTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) _
                                                     & ItemVals(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)
@@ -541,7 +541,7 @@ Partial Public Class Main
                                     .Item(StringResources.GetString(1040317170)) = ItemVals(0)(StringResources.GetString(1040316930))
 
                                     If SumToReduce > 0 Then
-                                        Dim stockData As New SSDataCompact(CStr(CachedState()), GetHeaderText())
+                                        Dim stockData As New SSDataCompact(GetDatabaseFile(), GetBlankDatabaseFile())
                                         Dim stockTable As New DataTable
                                         stockData.SelectCommand = StringResources.GetString(1040311549) & IdTranTextBox.Text.Replace("'", "''") & StringResources.GetString(1040316653) _
                                                             & ItemVals(0)(StringResources.GetString(1040316930)) & StringResources.GetString(1040316661)

@@ -15,14 +15,14 @@ Partial Public Class Main
 
         ' Each guard below exits before any panel or mode change, so a refused edit leaves the
         ' screen as it was.
-        If GetCurrentSelection().Filter = StringResources.GetString(1040318327) Then
-            If Not SelectedItem().CanReverse Then
+        If GetSettings().Filter = StringResources.GetString(1040318327) Then
+            If Not GetPermissions().CanReverse Then
                 LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
         End If
 
-        If GetCurrentSelection().Filter = StringResources.GetString(1040316709) Then
+        If GetSettings().Filter = StringResources.GetString(1040316709) Then
             LicenseManager.ShowXmlMessage(314, MsgBoxStyle.Exclamation)
             Exit Sub
         End If
@@ -43,7 +43,7 @@ Partial Public Class Main
         End Try
 
         ' Check on the authorization for the selected record
-        If UCase(selectedRow.Cells(StringResources.GetString(1040316763)).Value) <> UCase(SelectedItem().UserName) And Not (UCase(SelectedItem().UserName) = StringResources.GetString(1040316689)) Then
+        If UCase(selectedRow.Cells(StringResources.GetString(1040316763)).Value) <> UCase(GetPermissions().UserName) And Not (UCase(GetPermissions().UserName) = StringResources.GetString(1040316689)) Then
             LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
             Exit Sub
         End If
@@ -85,7 +85,7 @@ Partial Public Class Main
 
             ' Every user except the one matching the resource value, and every record whose owner
             ' cell matches that value, gets the combos locked.
-            If UCase(SelectedItem().UserName) <> StringResources.GetString(1040316689) Or UCase(UsersGrid.SelectedRows(0).Cells(StringResources.GetString(1040316763)).Value) = StringResources.GetString(1040316689) Then
+            If UCase(GetPermissions().UserName) <> StringResources.GetString(1040316689) Or UCase(UsersGrid.SelectedRows(0).Cells(StringResources.GetString(1040316763)).Value) = StringResources.GetString(1040316689) Then
                 ' CType throws for any control that is not a ComboBox, and the empty catch skips
                 ' it, so only combo boxes are disabled.
                 For Each disabledControl In UsersLayoutPanel.Controls
@@ -104,7 +104,7 @@ Partial Public Class Main
                     Exit Sub
                 End If
 
-                If UCase(SelectedItem().UserName) = StringResources.GetString(1040316689) Then
+                If UCase(GetPermissions().UserName) = StringResources.GetString(1040316689) Then
                     UserNameTextBox.Enabled = True
                     FullNameTextBox.Enabled = True
                     Exit Sub
@@ -193,7 +193,7 @@ Partial Public Class Main
             Exit Sub
         End If
 
-        LogoPictureBox.ImageLocation = GetFooterText() & StringResources.GetString(1040315323)
+        LogoPictureBox.ImageLocation = GetTemplatesFolder() & StringResources.GetString(1040315323)
         ' Unbinding every grid means each tab shows fresh data the next time it is loaded.
         ProductsGrid.DataSource = Nothing
         UsersGrid.DataSource = Nothing
@@ -228,7 +228,7 @@ Partial Public Class Main
             Dim resultTable As System.Data.DataTable
             Dim tableName As String = CStr(selectedRow.Cells(StringResources.GetString(1040316797)).Value)
 
-            dataCompact = New SSDataCompact(CStr(CachedState()), GetHeaderText())
+            dataCompact = New SSDataCompact(GetDatabaseFile(), GetBlankDatabaseFile())
             resultTable = New System.Data.DataTable()
 
             ' Paging values: up to 50 records, starting at the first row.
@@ -300,8 +300,8 @@ Partial Public Class Main
             Dim selectedRow As DataGridViewRow
             Dim isUniqueFirst, isUniqueSecond As Boolean
 
-            If GetCurrentSelection().Filter = StringResources.GetString(1040318345) Then
-                If Not SelectedItem().CanReverse Then
+            If GetSettings().Filter = StringResources.GetString(1040318345) Then
+                If Not GetPermissions().CanReverse Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If

@@ -186,9 +186,9 @@ Partial Public Class Main
 
     ''' <summary>
     ''' String fields start as Nothing, not as an empty string, until they are first assigned. Code
-    ''' that reads this field, SearchText or SortText before then must handle Nothing.
+    ''' that reads this field, BlankDatabaseFile or TemplatesFolder before then must handle Nothing.
     ''' </summary>
-    Private CurrentStatusText As String
+    Private DatabaseFile As String
 
     ''' <summary>
     ''' Boolean fields start as False, so Busy, IsSearching, IsExporting and InTransaction all
@@ -196,7 +196,7 @@ Partial Public Class Main
     ''' </summary>
     Private Busy As Boolean
 
-    Private CurrentTag As Object
+    Private Permissions As LicenseManager.UserPermissions
 
     ''' <summary>
     ''' PreviousTab and ActiveTab are Nothing until a tab is assigned, so the first tab change has
@@ -230,10 +230,10 @@ Partial Public Class Main
     Friend RecordView As DataView
     Friend Log As SSLog
 
-    Private Criteria As AppSettings
+    Private CurrentSettings As AppSettings
 
-    Private SearchText As String
-    Private SortText As String
+    Private BlankDatabaseFile As String
+    Private TemplatesFolder As String
 
     Private Login As LoginInfo
     Private IsSearching As Boolean

@@ -1,10 +1,10 @@
 Public Class MultiSale
     'Sale Variables
-    Private WithEvents MultiData As New TordeVio.SSDataCompact(My.Forms.Main.CachedState(), My.Forms.Main.GetHeaderText())
+    Private WithEvents MultiData As New TordeVio.SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
     Private SaleDT As New MainDataSet.TransactionsDataTable
     Private MultiState As Boolean
     'Category Variables
-    Private CategoryData As New TordeVio.SSDataCompact(My.Forms.Main.CachedState(), My.Forms.Main.GetHeaderText())
+    Private CategoryData As New TordeVio.SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
     Private CategoryDT As New DataTable
 
     Sub New()
@@ -33,9 +33,9 @@ Public Class MultiSale
 
             'Check whether companies wants different color
             Try
-                If (My.Forms.Main.GetCurrentSelection().SourcePath <> String.Empty And (My.Forms.Main.TaskPanel.StartColor <> Color.FromArgb(My.Forms.Main.GetCurrentSelection().SourcePath))) Then
-                    Me.SP_Input.StartColor = Color.FromArgb(My.Forms.Main.GetCurrentSelection().SourcePath)
-                    Me.SP_Controls.EndColor = Color.FromArgb(My.Forms.Main.GetCurrentSelection().SourcePath)
+                If (My.Forms.Main.GetSettings().SourcePath <> String.Empty And (My.Forms.Main.TaskPanel.StartColor <> Color.FromArgb(My.Forms.Main.GetSettings().SourcePath))) Then
+                    Me.SP_Input.StartColor = Color.FromArgb(My.Forms.Main.GetSettings().SourcePath)
+                    Me.SP_Controls.EndColor = Color.FromArgb(My.Forms.Main.GetSettings().SourcePath)
                 End If
             Catch ex As Exception
                 Me.SP_Input.StartColor = Color.WhiteSmoke
@@ -43,9 +43,9 @@ Public Class MultiSale
             End Try
 
             Try
-                If (My.Forms.Main.GetCurrentSelection().TargetPath <> String.Empty And (My.Forms.Main.TaskPanel.EndColor <> Color.FromArgb(My.Forms.Main.GetCurrentSelection().TargetPath))) Then
-                    Me.SP_Input.EndColor = Color.FromArgb(My.Forms.Main.GetCurrentSelection().TargetPath)
-                    Me.SP_Controls.StartColor = Color.FromArgb(My.Forms.Main.GetCurrentSelection().TargetPath)
+                If (My.Forms.Main.GetSettings().TargetPath <> String.Empty And (My.Forms.Main.TaskPanel.EndColor <> Color.FromArgb(My.Forms.Main.GetSettings().TargetPath))) Then
+                    Me.SP_Input.EndColor = Color.FromArgb(My.Forms.Main.GetSettings().TargetPath)
+                    Me.SP_Controls.StartColor = Color.FromArgb(My.Forms.Main.GetSettings().TargetPath)
                 End If
             Catch ex As Exception
                 Me.SP_Input.EndColor = Color.Silver
@@ -56,7 +56,7 @@ Public Class MultiSale
             Me.SP_Controls.Refresh()
 
 
-            Dim data As New TordeVio.SSDataCompact(My.Forms.Main.CachedState(), My.Forms.Main.GetHeaderText())
+            Dim data As New TordeVio.SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
             Dim BranchDT As New DataTable
             Dim NameDT As New DataTable
 
@@ -83,8 +83,8 @@ Public Class MultiSale
         Try
 
             'Check User Permissions
-            If My.Forms.Main.GetCurrentSelection().Filter = StringResources.GetString(1040318345) Then
-                If My.Forms.Main.SelectedItem().CanReverse = False Or My.Forms.Main.SelectedItem().CanEdit = False Then
+            If My.Forms.Main.GetSettings().Filter = StringResources.GetString(1040318345) Then
+                If My.Forms.Main.GetPermissions().CanReverse = False Or My.Forms.Main.GetPermissions().CanEdit = False Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -128,8 +128,8 @@ Public Class MultiSale
         Try
 
             'Check User Permissions
-            If My.Forms.Main.GetCurrentSelection().Filter = StringResources.GetString(1040318345) Then
-                If My.Forms.Main.SelectedItem().CanSubmit = False Or My.Forms.Main.SelectedItem().CanEdit = False Then
+            If My.Forms.Main.GetSettings().Filter = StringResources.GetString(1040318345) Then
+                If My.Forms.Main.GetPermissions().CanSubmit = False Or My.Forms.Main.GetPermissions().CanEdit = False Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -173,7 +173,7 @@ Public Class MultiSale
     Private Sub Btn_Add_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Add.Click
         Try
 
-            Dim data As New TordeVio.SSDataCompact(My.Forms.Main.CachedState(), My.Forms.Main.GetHeaderText())
+            Dim data As New TordeVio.SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
             Dim checkDT As New DataTable
             data.SelectCommand = StringResources.GetString(1040311549) & Replace(Me.Txt_ID_Sale.Text, "'", "''") & StringResources.GetString(1040316653) & Me.Cmb_Branch_Sale.SelectedValue & StringResources.GetString(1040316661)
             checkDT = data.GetData(checkDT, False)
@@ -278,8 +278,8 @@ Public Class MultiSale
         Try
 
             'Check User Permissions
-            If My.Forms.Main.GetCurrentSelection().Filter = StringResources.GetString(1040318345) Then
-                If My.Forms.Main.SelectedItem().CanReverse = False Or My.Forms.Main.SelectedItem().CanEdit = False Then
+            If My.Forms.Main.GetSettings().Filter = StringResources.GetString(1040318345) Then
+                If My.Forms.Main.GetPermissions().CanReverse = False Or My.Forms.Main.GetPermissions().CanEdit = False Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -323,8 +323,8 @@ Public Class MultiSale
         Try
 
             'Check User Permissions
-            If My.Forms.Main.GetCurrentSelection().Filter = StringResources.GetString(1040318345) Then
-                If My.Forms.Main.SelectedItem().CanRefund = False Then
+            If My.Forms.Main.GetSettings().Filter = StringResources.GetString(1040318345) Then
+                If My.Forms.Main.GetPermissions().CanRefund = False Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -433,10 +433,10 @@ Public Class MultiSale
         'Check User Permissions
         Dim checkDT As DataTable
         Dim checkData As TordeVio.SSDataCompact
-        If My.Forms.Main.GetCurrentSelection().Title = StringResources.GetString(1040318345) Then
+        If My.Forms.Main.GetSettings().Title = StringResources.GetString(1040318345) Then
             'Instantiate objects
             checkDT = New DataTable
-            checkData = New TordeVio.SSDataCompact(My.Forms.Main.CachedState(), My.Forms.Main.GetHeaderText())
+            checkData = New TordeVio.SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
             Dim Limit As New TordeVio.SSResultLimitValues
             checkData.SelectCommand = StringResources.GetString(1040316417)
             Limit.RecordSize = 1
@@ -457,8 +457,8 @@ Public Class MultiSale
 
             My.Forms.Main.Log.ExceptionColumns.Add(StringResources.GetString(1040318219))
 
-            If Not My.Forms.Main.SelectedItem().UserName = String.Empty Then
-                My.Forms.Main.Log.PerformLog(e.Row, e, My.Forms.Main.SelectedItem().UserName, e.Row.Table.TableName, checkDT)
+            If Not My.Forms.Main.GetPermissions().UserName = String.Empty Then
+                My.Forms.Main.Log.PerformLog(e.Row, e, My.Forms.Main.GetPermissions().UserName, e.Row.Table.TableName, checkDT)
             Else
                 My.Forms.Main.Log.PerformLog(e.Row, e, StringResources.GetString(1040316494), e.Row.Table.TableName, checkDT)
             End If
@@ -505,7 +505,7 @@ Public Class MultiSale
                 If (My.Forms.Main.DataStore.Errors.HasErrors = False And ms.Length <> 0) Then
                     Me.PB_Company.Image = Image.FromStream(ms)
                 Else
-                    Me.PB_Company.ImageLocation = My.Forms.Main.GetFooterText() & StringResources.GetString(1040315323)
+                    Me.PB_Company.ImageLocation = My.Forms.Main.GetTemplatesFolder() & StringResources.GetString(1040315323)
                 End If
             Catch ex As Exception
             End Try
@@ -563,7 +563,7 @@ Public Class MultiSale
 
     Private Sub Txt_ID_Sale_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles Txt_ID_Sale.Validating
         Try
-            Dim ProductData As New TordeVio.SSDataCompact(My.Forms.Main.CachedState(), My.Forms.Main.GetHeaderText())
+            Dim ProductData As New TordeVio.SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
             Dim PriceDT As New DataTable
             Dim txtTemp As TextBox = CType(sender, TextBox)
 

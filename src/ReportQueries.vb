@@ -27,7 +27,7 @@ Friend Module ReportQueries
     ''' </summary>
     <Extension()> _
     Friend Function can_export_reports(ByVal user As LicenseManager.UserPermissions) As Boolean
-        Dim data As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
+        Dim data As New SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
         Dim users As New DataTable
         Dim parameter As New System.Data.SqlServerCe.SqlCeParameter
         parameter.ParameterName = "@login"
@@ -42,7 +42,7 @@ Friend Module ReportQueries
     ''' The first value that sql reads, or an empty text.
     ''' </summary>
     Friend Function ReadReportSetting(ByVal sql As String) As String
-        Dim data As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
+        Dim data As New SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
         Dim values As New DataTable
         data.SelectCommand = sql
         values = data.GetData(values, False)

@@ -14,10 +14,10 @@ Public Class Returns
     ''' This is declared WithEvents so Multidata_BeforeUpdate receives each row before it is
     ''' written.
     ''' </summary>
-    Private WithEvents Multidata As New SSDataCompact(CStr(_General.CachedState()), _General.GetHeaderText())
+    Private WithEvents Multidata As New SSDataCompact(_General.GetDatabaseFile(), _General.GetBlankDatabaseFile())
     Private ItmDT As DataTable = New MainDataSet.TransactionsDataTable
     Private Retvalue As Boolean
-    Private Addition As New SSDataCompact(CStr(_General.CachedState()), _General.GetHeaderText())
+    Private Addition As New SSDataCompact(_General.GetDatabaseFile(), _General.GetBlankDatabaseFile())
     Private AdditionTable As New DataTable
 
 
@@ -42,12 +42,12 @@ Public Class Returns
             Try
                 ' And evaluates both sides, so an empty setting still reaches CInt, throws, and
                 ' falls back to WhiteSmoke. A set value is an ARGB integer stored as text.
-                If _General.GetCurrentSelection().SourcePath <> String.Empty And _
-                _General.TaskPanel.StartColor <> Color.FromArgb(CInt(_General.GetCurrentSelection().SourcePath)) Then
+                If _General.GetSettings().SourcePath <> String.Empty And _
+                _General.TaskPanel.StartColor <> Color.FromArgb(CInt(_General.GetSettings().SourcePath)) Then
                     ' The input panel's start color matches the controls panel's end color so the
                     ' two gradients meet.
-                    Me.InputPanel.StartColor = Color.FromArgb(CInt(_General.GetCurrentSelection().SourcePath))
-                    Me.ControlsPanel.EndColor = Color.FromArgb(CInt(_General.GetCurrentSelection().SourcePath))
+                    Me.InputPanel.StartColor = Color.FromArgb(CInt(_General.GetSettings().SourcePath))
+                    Me.ControlsPanel.EndColor = Color.FromArgb(CInt(_General.GetSettings().SourcePath))
 
                 End If
             Catch exp As Exception
@@ -55,10 +55,10 @@ Public Class Returns
                 Me.ControlsPanel.EndColor = Color.WhiteSmoke
             End Try
             Try
-                If _General.GetCurrentSelection().TargetPath <> String.Empty And _
-                _General.TaskPanel.EndColor <> Color.FromArgb(CInt(_General.GetCurrentSelection().TargetPath)) Then
-                    Me.InputPanel.EndColor = Color.FromArgb(CInt(_General.GetCurrentSelection().TargetPath))
-                    Me.ControlsPanel.StartColor = Color.FromArgb(CInt(_General.GetCurrentSelection().TargetPath))
+                If _General.GetSettings().TargetPath <> String.Empty And _
+                _General.TaskPanel.EndColor <> Color.FromArgb(CInt(_General.GetSettings().TargetPath)) Then
+                    Me.InputPanel.EndColor = Color.FromArgb(CInt(_General.GetSettings().TargetPath))
+                    Me.ControlsPanel.StartColor = Color.FromArgb(CInt(_General.GetSettings().TargetPath))
                 End If
             Catch exp As Exception
                 Me.InputPanel.EndColor = Color.Silver
@@ -66,7 +66,7 @@ Public Class Returns
             End Try
             Me.InputPanel.Refresh()
             Me.ControlsPanel.Refresh()
-            Dim ComdSS As New SSDataCompact(CStr(_General.CachedState()), _General.GetHeaderText())
+            Dim ComdSS As New SSDataCompact(_General.GetDatabaseFile(), _General.GetBlankDatabaseFile())
             Dim Branches As New DataTable
             Dim ItemNames As New DataTable
             ComdSS.SelectCommand = "SELECT DB_Display_Name, DB_Real_Name FROM DB_Names"
@@ -91,8 +91,8 @@ Public Class Returns
 
             ' Checks apply only when the setting is the exact text "True". Editing needs both
             ' CanReverse and CanEdit.
-            If _General.GetCurrentSelection().Filter = "True" Then
-                If Not _General.SelectedItem().CanReverse Or Not _General.SelectedItem().CanEdit Then
+            If _General.GetSettings().Filter = "True" Then
+                If Not _General.GetPermissions().CanReverse Or Not _General.GetPermissions().CanEdit Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -131,10 +131,10 @@ Public Class Returns
 
     Private Sub NewButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewButton.Click
         Try
-            If _General.GetCurrentSelection().Filter = "True" Then
+            If _General.GetSettings().Filter = "True" Then
 
                 ' Starting a new line needs both CanSubmit and CanEdit.
-                If Not _General.SelectedItem().CanSubmit Or Not _General.SelectedItem().CanEdit Then
+                If Not _General.GetPermissions().CanSubmit Or Not _General.GetPermissions().CanEdit Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -248,8 +248,8 @@ Public Class Returns
 
     Private Sub EditButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditButton.Click
         Try
-            If _General.GetCurrentSelection().Filter = "True" Then
-                If Not _General.SelectedItem().CanReverse Or Not _General.SelectedItem().CanEdit Then
+            If _General.GetSettings().Filter = "True" Then
+                If Not _General.GetPermissions().CanReverse Or Not _General.GetPermissions().CanEdit Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -287,9 +287,9 @@ Public Class Returns
 
     Private Sub Btn_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Delete.Click
         Try
-            If _General.GetCurrentSelection().Filter = "True" Then
+            If _General.GetSettings().Filter = "True" Then
                 ' Deleting needs only CanRefund.
-                If Not _General.SelectedItem().CanRefund Then
+                If Not _General.GetPermissions().CanRefund Then
                     LicenseManager.ShowXmlMessage(108, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -392,9 +392,9 @@ Public Class Returns
         Dim COM_Table As DataTable
         Dim COM_Multi As SSDataCompact
         Dim SSR_Values As SSResultLimitValues
-        If _General.GetCurrentSelection().Title = "True" Then
+        If _General.GetSettings().Title = "True" Then
             COM_Table = New DataTable
-            COM_Multi = New SSDataCompact(CStr(_General.CachedState()), _General.GetHeaderText())
+            COM_Multi = New SSDataCompact(_General.GetDatabaseFile(), _General.GetBlankDatabaseFile())
             SSR_Values = New SSResultLimitValues
             COM_Multi.SelectCommand = "SELECT * FROM com"
             SSR_Values.RecordSize = 1
@@ -414,10 +414,10 @@ Public Class Returns
             ' Record_ID is left out of the log for this call only. The list is cleared after each
             ' row so entries do not pile up across rows.
             _General.Log.ExceptionColumns.Add("Record_ID")
-            With _General.SelectedItem()
+            With _General.GetPermissions()
                 ' An empty user name is logged as "System".
                 If .UserName <> String.Empty Then
-                    _General.Log.PerformLog(e.Row, e, _General.SelectedItem().UserName, e.Row.Table.TableName, COM_Table)
+                    _General.Log.PerformLog(e.Row, e, _General.GetPermissions().UserName, e.Row.Table.TableName, COM_Table)
                 Else
                     _General.Log.PerformLog(e.Row, e, "System", e.Row.Table.TableName, COM_Table)
                 End If
@@ -458,7 +458,7 @@ Public Class Returns
                     Me.CompanyLogo.Image = Image.FromStream(imageStream)
                 Else
                     ' This is used when the image column is empty or the read reported errors.
-                    Me.CompanyLogo.ImageLocation = _General.GetFooterText() & "Default.jpg"
+                    Me.CompanyLogo.ImageLocation = _General.GetTemplatesFolder() & "Default.jpg"
                 End If
             Catch exp As Exception
 
@@ -513,7 +513,7 @@ Public Class Returns
     Private Sub IdTextBox_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles IdTextBox.Validating
         Try
 
-            Dim valid As New SSDataCompact(CStr(_General.CachedState()), _General.GetHeaderText())
+            Dim valid As New SSDataCompact(_General.GetDatabaseFile(), _General.GetBlankDatabaseFile())
             Dim validtable As New DataTable
             Dim box As TextBox = CType(sender, TextBox)
             ' An empty code passes; any other code must exist in Sales.

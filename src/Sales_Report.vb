@@ -20,7 +20,7 @@ Public Class Sales_Report
     ''' One command object is shared by load, refresh and paging. The navigator reads its FetchLimit
     ''' and parameters to fetch other pages.
     ''' </summary>
-    Private SS_Comm As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
+    Private SS_Comm As New SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
     Dim SS_Table As New DataTable
 
     Private SS_PageNavigation As New SSPageNavigator
@@ -79,7 +79,7 @@ Public Class Sales_Report
             .Add(sp_To)
         End With
 
-        Dim comp As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
+        Dim comp As New SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
         Dim tbl As New DataTable
         Dim selval As String = String.Empty
 
@@ -155,7 +155,7 @@ Public Class Sales_Report
 
         ' Export is hidden only when both settings match. Either one alone leaves the button
         ' visible.
-        If My.Forms.Main.GetCurrentSelection().Filter = StringResources.GetString(1040318345) And My.Forms.Main.SelectedItem().can_export_reports = CBool(StringResources.GetString(1040318382)) Then
+        If My.Forms.Main.GetSettings().Filter = StringResources.GetString(1040318345) And My.Forms.Main.GetPermissions().can_export_reports = CBool(StringResources.GetString(1040318382)) Then
             CvSales.ShowExportButton = False
         Else
             CvSales.ShowExportButton = True

@@ -5,7 +5,7 @@ Public Class Settings
     ''' Built from the main window's cached state when this form is created, so the main window must
     ''' already exist.
     ''' </summary>
-    Dim DTC As New SSDataCompact(My.Forms.Main.CachedState, My.Forms.Main.GetHeaderText)
+    Dim DTC As New SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
     Dim CD As New ColorDialog
     Dim DT As New DataTable
     'Constructor
@@ -210,7 +210,7 @@ Public Class Settings
         'Save to database -> reload the colour settings for the application
         '=====================================================================
         Dim Selection As Main.AppSettings
-        Selection = My.Forms.Main.GetCurrentSelection
+        Selection = My.Forms.Main.GetSettings()
         Try
             Selection.SourcePath = DT.Rows.Item(3).Item("Value")
         Catch
@@ -235,7 +235,7 @@ Public Class Settings
             ' Only a supervisor may change this value. For anyone else the row is put back to the
             ' current value, so the refused change is not saved by Update.
             If Selection.Title <> DT.Rows.Item(2).Item("Value") Then
-                If UCase(My.Forms.Main.SelectedItem.UserLevel) <> "SUPERVISOR" Then
+                If UCase(My.Forms.Main.GetPermissions().UserLevel) <> "SUPERVISOR" Then
                     LicenseManager.ShowXmlMessage(311, MsgBoxStyle.Exclamation)
                     DT.Rows.Item(2).Item("Value") = Selection.Title
                 Else
@@ -251,7 +251,7 @@ Public Class Settings
             ' Enabling needs at least one row in Purge. If there is none, the option is forced
             ' back to Disabled before saving.
             If DT.Rows.Item(5).Item("Value") = "Enabled" Then
-                PurgeData = New SSDataCompact(My.Forms.Main.CachedState, My.Forms.Main.GetHeaderText)
+                PurgeData = New SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
                 PurgeDT = New DataTable
                 'Preferences
                 PurgeData.SelectCommand = "SELECT * FROM Purge"
@@ -272,7 +272,7 @@ Public Class Settings
                 End If
             End If
             'Preferences
-            If UCase(My.Forms.Main.SelectedItem.UserLevel) <> "SUPERVISOR" And My.Forms.Main.SelectedItem.UserLevel <> String.Empty And Selection.Filter <> DT.Rows.Item(5).Item("Value") Then
+            If UCase(My.Forms.Main.GetPermissions().UserLevel) <> "SUPERVISOR" And My.Forms.Main.GetPermissions().UserLevel <> String.Empty And Selection.Filter <> DT.Rows.Item(5).Item("Value") Then
                 LicenseManager.ShowXmlMessage(311, MsgBoxStyle.Exclamation)
                 'Preferences
                 DT.Rows.Item(5).Item("Value") = "Enabled"
@@ -283,13 +283,13 @@ Public Class Settings
             End If
         Catch
         End Try
-        ' The selection is stored before the colours are read back through GetCurrentSelection, so
+        ' The selection is stored before the colours are read back through GetSettings(), so
         ' the main panels pick up the new values.
-        My.Forms.Main.SetCurrentSelection(Selection)
+        My.Forms.Main.SetSettings(Selection)
         Try
-            If My.Forms.Main.GetCurrentSelection.SourcePath <> String.Empty Then
-                My.Forms.Main.TaskPanel.StartColor = Color.FromArgb(CType(My.Forms.Main.GetCurrentSelection.SourcePath, Integer))
-                My.Forms.Main.TaskPanel.StartColor = Color.FromArgb(CType(My.Forms.Main.GetCurrentSelection.SourcePath, Integer))
+            If My.Forms.Main.GetSettings().SourcePath <> String.Empty Then
+                My.Forms.Main.TaskPanel.StartColor = Color.FromArgb(CType(My.Forms.Main.GetSettings().SourcePath, Integer))
+                My.Forms.Main.TaskPanel.StartColor = Color.FromArgb(CType(My.Forms.Main.GetSettings().SourcePath, Integer))
             End If
         Catch
             ' On an unreadable start colour, both main panels fall back to WhiteSmoke.
@@ -298,9 +298,9 @@ Public Class Settings
         End Try
 
         Try
-            If My.Forms.Main.GetCurrentSelection.TargetPath <> String.Empty Then
-                My.Forms.Main.TaskPanel.EndColor = Color.FromArgb(CType(My.Forms.Main.GetCurrentSelection.TargetPath, Integer))
-                My.Forms.Main.TaskPanel.EndColor = Color.FromArgb(CType(My.Forms.Main.GetCurrentSelection.TargetPath, Integer))
+            If My.Forms.Main.GetSettings().TargetPath <> String.Empty Then
+                My.Forms.Main.TaskPanel.EndColor = Color.FromArgb(CType(My.Forms.Main.GetSettings().TargetPath, Integer))
+                My.Forms.Main.TaskPanel.EndColor = Color.FromArgb(CType(My.Forms.Main.GetSettings().TargetPath, Integer))
             End If
         Catch
             My.Forms.Main.TaskPanel.EndColor = Color.Silver

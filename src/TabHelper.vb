@@ -25,7 +25,7 @@ Partial Friend NotInheritable Class TabHelper
     ''' the main panels.
     ''' </summary>
     Friend Sub ApplyStyle(ByVal page As TabPage)
-        Dim settings As Main.AppSettings = My.Forms.Main.GetCurrentSelection()
+        Dim settings As Main.AppSettings = My.Forms.Main.GetSettings()
         For Each panel As TordeVio.SSPanel In FindControls(Of TordeVio.SSPanel)(page)
             Try
                 If settings.SourcePath <> String.Empty Then panel.StartColor = Color.FromArgb(CInt(settings.SourcePath))
@@ -56,7 +56,7 @@ Partial Friend NotInheritable Class TabHelper
 
     Private Sub BindChoices(ByVal combos As List(Of ComboBox), ByVal table As String, ByVal valueColumn As String)
         If combos.Count = 0 Then Exit Sub
-        Dim data As New TordeVio.SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
+        Dim data As New TordeVio.SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
         data.SelectCommand = "SELECT * FROM " & table
         Dim choices As DataTable = data.GetData(New DataTable, False)
         For Each combo As ComboBox In combos

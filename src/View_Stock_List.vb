@@ -8,7 +8,7 @@ Public Class View_Stock_List
     ''' Data source object used to query the database
     ''' </summary>
     ''' <remarks></remarks>
-    Private DB_Source As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
+    Private DB_Source As New SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
 
     ''' <summary>
     ''' Datatable used to transport user data 
@@ -74,7 +74,7 @@ Public Class View_Stock_List
                 'supress it there is an error
             End Try
             'Populate search fields
-            Dim DB_Source_Set_Up As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
+            Dim DB_Source_Set_Up As New SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
             Dim DT_Branch As New DataTable
             DB_Source_Set_Up.SelectCommand = "SELECT * FROM Branch"
             DT_Branch = DB_Source_Set_Up.GetData(DT_Branch, False)
@@ -145,7 +145,7 @@ Public Class View_Stock_List
 
             ' Export is hidden only for the "Managers" privilege type without the export right.
             ' Every other user keeps the button.
-            If My.Forms.Main.SelectedItem().UserLevel = "Managers" And My.Forms.Main.SelectedItem().can_export_reports = False Then
+            If My.Forms.Main.GetPermissions().UserLevel = "Managers" And My.Forms.Main.GetPermissions().can_export_reports = False Then
                 Me.CRV_Stock_List.ShowExportButton = False
             Else
                 Me.CRV_Stock_List.ShowExportButton = True

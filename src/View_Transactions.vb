@@ -11,7 +11,7 @@ Public Class View_Transactions
 
     Dim Inputtable As New DataTable
     Dim ELOCRPT As New SectionedReport
-    Dim SSDC As New SSDataCompact(CStr(My.Forms.Main.CachedState()), My.Forms.Main.GetHeaderText())
+    Dim SSDC As New SSDataCompact(My.Forms.Main.GetDatabaseFile(), My.Forms.Main.GetBlankDatabaseFile())
     Dim SSF As New SSFeedback
     Private BalanceShown As Boolean = False
     ''' <summary>

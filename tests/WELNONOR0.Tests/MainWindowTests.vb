@@ -8,7 +8,7 @@ Public Class MainWindowTests
         Ui.Run(Sub()
                    ' An alert setting saved through the Settings window, in a copy of the database
                    ' that the start then opens from its folder.
-                   Dim folder As String = IO.Path.GetDirectoryName(CStr(Ui.MainBehindGate().CachedState()))
+                   Dim folder As String = IO.Path.GetDirectoryName(Ui.MainBehindGate().GetDatabaseFile())
                    Using answers As New Answers(DialogResult.OK) With {.Work = Sub(w)
                                                                                    Dim settings As Settings = CType(w, Settings)
                                                                                    settings.Cmb_Alert.Text = "Enabled"
@@ -25,7 +25,7 @@ Public Class MainWindowTests
                        Assert.Equal({Ui.Message(306), Ui.Message(105)}, answers.Shown.Where(Function(t) t.Contains(".")).ToArray())
                    End Using
                    Assert.False(window.Visible)
-                   Assert.Equal("Enabled", window.GetCurrentSelection().Owner)
+                   Assert.Equal("Enabled", window.GetSettings().Owner)
                End Sub)
     End Sub
 
@@ -137,9 +137,9 @@ Public Class MainWindowTests
                    Ui.Raise(window.MainTabControl, "OnDeselecting", leaving)
                    Assert.False(leaving.Cancel)
                    Assert.Null(window.ProductsGrid.DataSource)
-                   Dim colours As Main.AppSettings = window.GetCurrentSelection()
+                   Dim colours As Main.AppSettings = window.GetSettings()
                    colours.SourcePath = CStr(Color.Red.ToArgb())
-                   window.SetCurrentSelection(colours)
+                   window.SetSettings(colours)
                    Ui.Raise(window.MainTabControl, "OnSelecting", New TabControlCancelEventArgs(window.InfoTab, 4, False, TabControlAction.Selecting))
                    Assert.Same(window.InfoTab, window.CurrentTab)
                    Assert.Equal(Color.Red.ToArgb(), window.InfoPanel.StartColor.ToArgb())
@@ -183,10 +183,10 @@ Public Class MainWindowTests
                            command.ExecuteNonQuery()
                        End Using
                    End Using
-                   Dim before As Long = New IO.FileInfo(CStr(window.CachedState())).Length
+                   Dim before As Long = New IO.FileInfo(window.GetDatabaseFile()).Length
                    Using answers As New Answers(DialogResult.OK)
                        window.ToolStripMenuItem1.PerformClick()
-                       Dim after As Long = New IO.FileInfo(CStr(window.CachedState())).Length
+                       Dim after As Long = New IO.FileInfo(window.GetDatabaseFile()).Length
                        Assert.True(after < before)
                        Assert.Equal({StringResources.GetString(1040312189) & Environment.NewLine & StringResources.GetString(1040310424) & before & Environment.NewLine & StringResources.GetString(1040310455) & after}, answers.Shown.ToArray())
                    End Using

@@ -13,7 +13,7 @@ Public Class MultiSaleTests
         Assert.Empty(Open(Sub(w)
                               colours = {w.SP_Input.StartColor.ToArgb(), w.SP_Controls.EndColor.ToArgb(), w.SP_Input.EndColor.ToArgb(), w.SP_Controls.StartColor.ToArgb()}
                               list = w.DG_Sale.DataSource
-                          End Sub, Sub(main) main.SetCurrentSelection(New Main.AppSettings With {.SourcePath = CStr(Color.Navy.ToArgb()), .TargetPath = CStr(Color.Gold.ToArgb())})))
+                          End Sub, Sub(main) main.SetSettings(New Main.AppSettings With {.SourcePath = CStr(Color.Navy.ToArgb()), .TargetPath = CStr(Color.Gold.ToArgb())})))
         Assert.Equal({Color.Navy.ToArgb(), Color.Navy.ToArgb(), Color.Gold.ToArgb(), Color.Gold.ToArgb()}, colours)
         Assert.IsType(Of MainDataSet.TransactionsDataTable)(list)
     End Sub
@@ -149,7 +149,7 @@ Public Class MultiSaleTests
         Assert.Equal({Ui.Message(108)}, Open(Sub(w)
                                                  w.Btn_New.PerformClick()
                                                  inputOpen = w.SP_Input.Enabled
-                                             End Sub, Sub(main) main.SetCurrentSelection(New Main.AppSettings With {.Filter = StringResources.GetString(1040318345)})))
+                                             End Sub, Sub(main) main.SetSettings(New Main.AppSettings With {.Filter = StringResources.GetString(1040318345)})))
         Assert.False(inputOpen)
     End Sub
 

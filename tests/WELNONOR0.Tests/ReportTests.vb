@@ -112,7 +112,7 @@ Public Class ReportTests
         Dim main As Main = Ui.MainBehindGate()
         Dim today As String = "'" & Date.Today.ToString("yyyy-MM-dd") & " 10:00:00'"
         Dim yesterday As String = "'" & Date.Today.AddDays(-1).ToString("yyyy-MM-dd") & " 10:00:00'"
-        Using connection As New SqlCeConnection("Data Source = " & CStr(main.CachedState()))
+        Using connection As New SqlCeConnection("Data Source = " & main.GetDatabaseFile())
             connection.Open()
             For Each sql As String In New String() {
                 "INSERT INTO Branch VALUES (1, 'North'), (2, 'South')",

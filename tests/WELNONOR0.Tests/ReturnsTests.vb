@@ -58,7 +58,7 @@ Public Class ReturnsTests
                               closed = w.IsDisposed
                           End Sub, Sub(main) shell = main))
         Assert.True(closed)
-        Assert.Equal(0, New TordeVio.SSDataCompact(CStr(shell.CachedState())) With {.SelectCommand = "SELECT * FROM Transactions"}.GetData(New DataTable, False).Rows.Count)
+        Assert.Equal(0, New TordeVio.SSDataCompact(shell.GetDatabaseFile()) With {.SelectCommand = "SELECT * FROM Transactions"}.GetData(New DataTable, False).Rows.Count)
     End Sub
 
     <Fact>
@@ -79,7 +79,7 @@ Public Class ReturnsTests
                               w.IdTextBox.Text = "R1"
                               state = {w.DescriptionTextBox.Text, w.PriceTextBox.Text, w.CompanyLogo.ImageLocation}
                           End Sub, Sub(main)
-                                       folder = main.GetFooterText()
+                                       folder = main.GetTemplatesFolder()
                                        AddProduct(main)
                                    End Sub))
         Assert.Equal({"Blue pen", "12.5", folder & "Default.jpg"}, state)
@@ -112,7 +112,7 @@ Public Class ReturnsTests
         Assert.Equal({Ui.Message(108)}, Open(Sub(w)
                                                  w.NewButton.PerformClick()
                                                  inputOpen = w.InputPanel.Enabled
-                                             End Sub, Sub(main) main.SetCurrentSelection(New Main.AppSettings With {.Filter = "True"})))
+                                             End Sub, Sub(main) main.SetSettings(New Main.AppSettings With {.Filter = "True"})))
         Assert.False(inputOpen)
     End Sub
 
@@ -121,7 +121,7 @@ Public Class ReturnsTests
     End Function
 
     Private Shared Sub AddProduct(ByVal main As Main)
-        Using connection As New SqlCeConnection("Data Source = " & CStr(main.CachedState()))
+        Using connection As New SqlCeConnection("Data Source = " & main.GetDatabaseFile())
             connection.Open()
             Call New SqlCeCommand("INSERT INTO Sales (Reference_Code, List_Name, DB_Display_Name, Record_Notes, Price_Sales) VALUES ('R1', 'Pen', 'Pen', 'Blue pen', 12.5)", connection).ExecuteNonQuery()
         End Using

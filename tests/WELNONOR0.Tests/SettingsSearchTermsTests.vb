@@ -10,9 +10,9 @@ Public Class SettingsSearchTermsTests
     Public Sub SettingsSavesTheChosenColourAndOptionAndRecoloursMain()
         Ui.Run(Sub()
                    Dim main As Main = Ui.MainBehindGate()
-                   Dim loaded As Main.AppSettings = main.GetCurrentSelection()
+                   Dim loaded As Main.AppSettings = main.GetSettings()
                    loaded.Title = "Disabled" ' the Logging row, as MainLoad reads it
-                   main.SetCurrentSelection(loaded)
+                   main.SetSettings(loaded)
                    Using a As New Answers(DialogResult.OK) With {.Work = Sub(w)
                                                                              Dim window As Settings = TryCast(w, Settings)
                                                                              If window Is Nothing Then w.DialogResult = DialogResult.OK : Exit Sub ' the colour dialog, its colour taken
@@ -24,10 +24,10 @@ Public Class SettingsSearchTermsTests
                        Assert.Equal(2, a.Shown.Count) ' the window and its colour dialog
                    End Using
                    Dim black As String = CStr(Color.Black.ToArgb())
-                   Assert.Equal("Enabled", main.GetCurrentSelection().Owner)
-                   Assert.Equal(black, main.GetCurrentSelection().SourcePath)
+                   Assert.Equal("Enabled", main.GetSettings().Owner)
+                   Assert.Equal(black, main.GetSettings().SourcePath)
                    Assert.Equal(Color.Black.ToArgb(), main.TaskPanel.StartColor.ToArgb())
-                   Dim stored As DataTable = New TordeVio.SSDataCompact(CStr(main.CachedState())) With {.SelectCommand = "SELECT * FROM Settings"}.GetData(New DataTable, False)
+                   Dim stored As DataTable = New TordeVio.SSDataCompact(main.GetDatabaseFile()) With {.SelectCommand = "SELECT * FROM Settings"}.GetData(New DataTable, False)
                    Assert.Equal("Enabled", stored.Select("Name = 'Alerts'")(0)("Value"))
                    Assert.Equal(black, stored.Select("Name = 'StartColor'")(0)("Value"))
                End Sub)
@@ -50,7 +50,7 @@ Public Class SettingsSearchTermsTests
                        main.SettingsMenuItem.PerformClick()
                    End Using
                    Assert.Equal({Color.Silver.ToArgb(), Color.WhiteSmoke.ToArgb()}, colours) ' the panel's own, as no colour is stored
-                   Dim stored As DataTable = New TordeVio.SSDataCompact(CStr(main.CachedState())) With {.SelectCommand = "SELECT * FROM Settings WHERE Name LIKE '%Color'"}.GetData(New DataTable, False)
+                   Dim stored As DataTable = New TordeVio.SSDataCompact(main.GetDatabaseFile()) With {.SelectCommand = "SELECT * FROM Settings WHERE Name LIKE '%Color'"}.GetData(New DataTable, False)
                    Assert.Equal({"", ""}, stored.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Value"))))
                End Sub)
     End Sub
@@ -59,16 +59,16 @@ Public Class SettingsSearchTermsTests
     Public Sub SettingsSavedByANonSupervisorLeavesAnUnchangedSecurityAsItIs()
         Ui.Run(Sub()
                    Dim main As Main = Ui.MainBehindGate()
-                   Dim loaded As Main.AppSettings = main.GetCurrentSelection()
+                   Dim loaded As Main.AppSettings = main.GetSettings()
                    loaded.Title = "Disabled" : loaded.Filter = "Disabled" ' the Logging and Security rows, as MainLoad reads them
-                   main.SetCurrentSelection(loaded)
-                   main.SetSelectedItem(New LicenseManager.UserPermissions With {.UserLevel = "Clerk"})
+                   main.SetSettings(loaded)
+                   main.SetPermissions(New LicenseManager.UserPermissions With {.UserLevel = "Clerk"})
                    Using a As New Answers(DialogResult.OK) With {.Work = Sub(w) CType(w, Settings).Btn_Save.PerformClick()}
                        main.SettingsMenuItem.PerformClick()
                        Assert.Equal({"Settings"}, a.Shown) ' no refusal
                    End Using
-                   Assert.Equal("Disabled", main.GetCurrentSelection().Filter)
-                   Dim stored As DataTable = New TordeVio.SSDataCompact(CStr(main.CachedState())) With {.SelectCommand = "SELECT * FROM Settings WHERE Name = 'Security'"}.GetData(New DataTable, False)
+                   Assert.Equal("Disabled", main.GetSettings().Filter)
+                   Dim stored As DataTable = New TordeVio.SSDataCompact(main.GetDatabaseFile()) With {.SelectCommand = "SELECT * FROM Settings WHERE Name = 'Security'"}.GetData(New DataTable, False)
                    Assert.Equal("Disabled", stored.Rows(0)("Value"))
                End Sub)
     End Sub
@@ -147,7 +147,7 @@ Public Class SettingsSearchTermsTests
     Public Sub CompactShrinksTheDatabaseAndReportsBothSizes()
         Ui.Run(Sub()
                    Dim main As Main = Ui.MainBehindGate()
-                   Dim database As String = CStr(main.CachedState())
+                   Dim database As String = main.GetDatabaseFile()
                    Using connection As New SqlCeConnection("Data Source = " & database)
                        connection.Open()
                        For Each sql As String In {"INSERT INTO Purge WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 2000) SELECT hex(randomblob(200)) FROM n", "DELETE FROM Purge"}

@@ -59,9 +59,9 @@ Friend Module Ui
         Dim database As String = Path.Combine(folder, "AccessDatabase.sdf")
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AccessDatabase.sdf"), database)
         Dim window As Main = WELNONOR._0.My.MyProject.Forms.Main
-        SetField(window, "CurrentStatusText", database)
-        SetField(window, "SearchText", "BlankDB.sdf")
-        SetField(window, "SortText", folder)
+        SetField(window, "DatabaseFile", database)
+        SetField(window, "BlankDatabaseFile", "BlankDB.sdf")
+        SetField(window, "TemplatesFolder", folder)
         window.Connection.ConnectionString = "Data Source = " & database
         window.DataStore = New TordeVio.SSDataCompact(database, "BlankDB.sdf")
         window.CurrentTab = window.ProductsTab

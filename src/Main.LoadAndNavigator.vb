@@ -282,12 +282,12 @@ Wakeup:
         ' The login prompt only appears when the current settings' Filter matches this resource
         ' string.
         If settings.Filter = StringResources.GetString(1040318345) Then
-            Dim result As DialogResult = RegTool.ShowDialog
+            Dim result As DialogResult = LoginDialog.ShowDialog
 
             If result = DialogResult.OK Then
 
-                Login.UserName = RegTool.CompRegMonth.Text
-                Login.Password = RegTool.CompRegYear.Text
+                Login.UserName = LoginDialog.UserNameTextBox.Text
+                Login.Password = LoginDialog.PasswordTextBox.Text
                 SetPermissions(LicenseManager.LoadUserPermissions(Login.UserName))
 
                 ' Login passes only when the loaded permissions' Role equals the second entered

@@ -1,12 +1,11 @@
 ''' <summary>
-''' The login dialog of start-up: user name (CompRegMonth) and password (CompRegYear); OK returns
-''' DialogResult.OK.
+''' The login dialog of start-up: user name and password; OK returns DialogResult.OK.
 ''' </summary>
-Public Class RegTool
+Public Class LoginDialog
     Inherits Form
 
-    Friend WithEvents CompRegMonth As New TextBox
-    Friend WithEvents CompRegYear As New TextBox
+    Friend WithEvents UserNameTextBox As New TextBox
+    Friend WithEvents PasswordTextBox As New TextBox
     Friend WithEvents OKButton As New Button
     Friend WithEvents CancelLoginButton As New Button
 
@@ -19,12 +18,12 @@ Public Class RegTool
         Me.ClientSize = New Size(300, 120)
         userLabel.Text = "User name" : userLabel.SetBounds(12, 15, 90, 20)
         passwordLabel.Text = "Password" : passwordLabel.SetBounds(12, 45, 90, 20)
-        CompRegMonth.SetBounds(110, 12, 175, 20)
-        CompRegYear.SetBounds(110, 42, 175, 20) : CompRegYear.UseSystemPasswordChar = True
+        UserNameTextBox.SetBounds(110, 12, 175, 20)
+        PasswordTextBox.SetBounds(110, 42, 175, 20) : PasswordTextBox.UseSystemPasswordChar = True
         OKButton.Text = "OK" : OKButton.SetBounds(129, 80, 75, 25) : OKButton.DialogResult = DialogResult.OK
         CancelLoginButton.Text = "Cancel" : CancelLoginButton.SetBounds(210, 80, 75, 25) : CancelLoginButton.DialogResult = DialogResult.Cancel
         Me.AcceptButton = OKButton : Me.CancelButton = CancelLoginButton
-        Me.Controls.AddRange(New Control() {userLabel, passwordLabel, CompRegMonth, CompRegYear, OKButton, CancelLoginButton})
+        Me.Controls.AddRange(New Control() {userLabel, passwordLabel, UserNameTextBox, PasswordTextBox, OKButton, CancelLoginButton})
     End Sub
 
 End Class

@@ -14,9 +14,9 @@ Partial Public Class Main
     ''' </summary>
     Private Sub CopySelection(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyMenuItem.Click
         Try
-            ' When PreviousTab is Nothing this throws, and the outer handler returns without
+            ' When CurrentTabPage is Nothing this throws, and the outer handler returns without
             ' copying.
-            Select Case PreviousTab.Name
+            Select Case CurrentTabPage.Name
                 Case StringResources.GetString(1040305607)
                     Dim tb As TextBox
                     Dim cb As ComboBox
@@ -81,7 +81,7 @@ Partial Public Class Main
                     End Try
                 Case StringResources.GetString(1040305697)
                     ' This screen holds nested tabs, so the panel comes from ActiveTab rather than
-                    ' PreviousTab. An unmatched name copies nothing but still refreshes the menu.
+                    ' CurrentTabPage. An unmatched name copies nothing but still refreshes the menu.
                     Select Case ActiveTab.Name
                         Case StringResources.GetString(1040309944)
                             Dim tb As TextBox
@@ -182,7 +182,7 @@ Partial Public Class Main
     ''' </summary>
     Private Sub PasteIntoSelection(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteMenuItem.Click
         Try
-            Select Case PreviousTab.Name
+            Select Case CurrentTabPage.Name
                 Case StringResources.GetString(1040305607)
                     Dim tb As TextBox
                     Dim cb As ComboBox

@@ -58,25 +58,25 @@ Partial Public Class Main
     ''' </summary>
     Friend Property CurrentTab As TabPage
         Get
-            Return PreviousTab
+            Return CurrentTabPage
         End Get
         Set(ByVal value As TabPage)
-            PreviousTab = value
+            CurrentTabPage = value
         End Set
     End Property
 
     ''' <summary>
     ''' Cuts the selection from the focused TextBox or ComboBox on the panel that belongs to the
-    ''' page in PreviousTab, then sets PasteMenuItem from the clipboard contents. Any failure is
+    ''' page in CurrentTabPage, then sets PasteMenuItem from the clipboard contents. Any failure is
     ''' swallowed.
     ''' </summary>
     Private Sub CutSelectedText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutMenuItem.Click
-        ' The outer Try also covers a PreviousTab of Nothing, in which case the handler does
+        ' The outer Try also covers a CurrentTabPage of Nothing, in which case the handler does
         ' nothing at all.
         Try
             ' Cases are tried in order. A page name that matches none of them copies nothing but
             ' still reaches the menu update.
-            Select Case PreviousTab.Name
+            Select Case CurrentTabPage.Name
                 Case StringResources.GetString(1040305607)
                     Try
                         ' CType throws when the focused control is not a TextBox, which hands over
@@ -141,7 +141,7 @@ Partial Public Class Main
                     End Try
                 Case StringResources.GetString(1040305697)
                     ' This page holds inner pages, so the panel is chosen by ActiveTab rather than
-                    ' PreviousTab. An inner page matching no case copies nothing.
+                    ' CurrentTabPage. An inner page matching no case copies nothing.
                     Select Case ActiveTab.Name
                         Case StringResources.GetString(1040309944)
                             Try

@@ -275,7 +275,7 @@ Partial Public Class Main
         System.Windows.Forms.Application.DoEvents()
 
 ' A failed login offers a retry that jumps back here. The number of retries has no limit.
-Wakeup:
+AskLogin:
 
         Dim settings As AppSettings = GetSettings()
 
@@ -298,7 +298,7 @@ Wakeup:
 
                     result = LicenseManager.ShowXmlMessage(307, MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
                     If result = DialogResult.Yes Then
-                        GoTo Wakeup
+                        GoTo AskLogin
                     Else
                         Application.Exit()
                         Exit Sub
@@ -310,7 +310,7 @@ Wakeup:
 
                 result = LicenseManager.ShowXmlMessage(307, MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
                 If result = DialogResult.Yes Then
-                    GoTo Wakeup
+                    GoTo AskLogin
                 Else
                     Application.Exit()
                     Exit Sub
@@ -375,11 +375,11 @@ Wakeup:
     ''' any other value only resets the form.
     ''' </summary>
     Friend Function GetMode() As String
-        Return ExportPath
+        Return Mode
     End Function
 
     Friend Sub SetMode(ByVal value As String)
-        ExportPath = value
+        Mode = value
     End Sub
 
 #End Region

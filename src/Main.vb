@@ -199,10 +199,10 @@ Partial Public Class Main
     Private Permissions As LicenseManager.UserPermissions
 
     ''' <summary>
-    ''' PreviousTab and ActiveTab are Nothing until a tab is assigned, so the first tab change has
+    ''' CurrentTabPage and ActiveTab are Nothing until a tab is assigned, so the first tab change has
     ''' no previous tab to fall back on.
     ''' </summary>
-    Private PreviousTab As TabPage
+    Private CurrentTabPage As TabPage
 
     Friend ActiveTab As TabPage
 
@@ -240,7 +240,7 @@ Partial Public Class Main
 
     Private IsExporting As Boolean
 
-    Private ExportPath As String
+    Private Mode As String
     ''' <summary>
     ''' The field has the same name as the type. Inside this class an unqualified DataTable in an
     ''' expression means this field, so the type has to be written as System.Data.DataTable.

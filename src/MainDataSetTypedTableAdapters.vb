@@ -109,7 +109,7 @@ End Class
  Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "2.0.0.0"), _
  Global.System.ComponentModel.DataObjectAttribute(True), _
  Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")> _
-Public NotInheritable Class MainTableAdapter
+Public NotInheritable Class SettingsTableAdapter
     Inherits Global.System.ComponentModel.Component
 
     Private WithEvents _adapter As Global.System.Data.SqlServerCe.SqlCeDataAdapter

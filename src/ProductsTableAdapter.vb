@@ -10,7 +10,7 @@ Option Explicit On
  Global.System.ComponentModel.DesignerAttribute("Microsoft.VSDesigner.DataSource.Design.TableAdapterDesigner, Microsoft.VSDesigner"& _ 
     ", Version=8.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),  _
  Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-Public NotInheritable Class MainTableAdapter3
+Public NotInheritable Class ProductsTableAdapter
     Inherits Global.System.ComponentModel.Component
     
     ''' <summary>

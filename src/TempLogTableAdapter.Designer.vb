@@ -10,7 +10,7 @@ Option Explicit On
  Global.System.ComponentModel.DesignerAttribute("Microsoft.VSDesigner.DataSource.Design.TableAdapterDesigner, Microsoft.VSDesigner"& _ 
     ", Version=8.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),  _
  Global.System.ComponentModel.DataObjectAttribute(true)>  _
-Public NotInheritable Class RecordTableAdapter2
+Public NotInheritable Class TempLogTableAdapter
     Inherits Global.System.ComponentModel.Component
     
     Private WithEvents _adapter As Global.System.Data.SqlServerCe.SqlCeDataAdapter

@@ -9,7 +9,7 @@ Imports System.Data.SqlServerCe
  System.ComponentModel.ToolboxItem(true),  _
  System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "2.0.0.0"),  _
  System.ComponentModel.DataObjectAttribute(true)>  _
-Public NotInheritable Class MainTableAdapter2
+Public NotInheritable Class UsersTableAdapter
 	Inherits System.ComponentModel.Component
 	
 	Private WithEvents _adapter As SqlCeDataAdapter

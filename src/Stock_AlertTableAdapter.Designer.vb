@@ -7,7 +7,7 @@
  Global.System.ComponentModel.ToolboxItem(True), _
  Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"), _
  Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "2.0.0.0")> _
-Public NotInheritable Class PagesTableAdapter
+Public NotInheritable Class Stock_AlertTableAdapter
     Inherits Global.System.ComponentModel.Component
 
     Private WithEvents _adapter As Global.System.Data.SqlServerCe.SqlCeDataAdapter

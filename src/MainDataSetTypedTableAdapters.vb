@@ -125,7 +125,7 @@ Public NotInheritable Class SettingsTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Public Sub New()
         MyBase.New
-        ' Fill2 clears the target table first unless this flag is later turned off.
+        ' Fill clears the target table first unless this flag is later turned off.
         Me.SetClearBeforeFill(True)
     End Sub
 
@@ -163,7 +163,7 @@ Public NotInheritable Class SettingsTableAdapter
         If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
             Me.Adapter.UpdateCommand.Connection = value
         End If
-        ' The select command gets the new connection too, or Fill2 and GetData would keep using
+        ' The select command gets the new connection too, or Fill and GetData would keep using
         ' the old one.
         Dim i As Integer = 0
         Do While (i < Me.GetCommands().Length)
@@ -179,8 +179,8 @@ Public NotInheritable Class SettingsTableAdapter
     End Function
 
     Friend Sub SetTransaction(ByVal value As Global.System.Data.SqlServerCe.SqlCeTransaction)
-        ' Every command, including the select, gets the same transaction, so Fill2, Update and the
-        ' direct Insert, Update3 and Delete calls all run inside it. Passing Nothing detaches them
+        ' Every command, including the select, gets the same transaction, so Fill, Update and the
+        ' direct Insert, UpdateRecord and Delete calls all run inside it. Passing Nothing detaches them
         ' all.
         Me._transaction = value
         Dim i As Integer = 0
@@ -203,7 +203,7 @@ Public NotInheritable Class SettingsTableAdapter
     End Sub
 
     ''' <summary>
-    ''' Index 0 holds the only query, the select used by Fill2 and GetData.
+    ''' Index 0 holds the only query, the select used by Fill and GetData.
     ''' </summary>
     Protected Function GetCommands() As Global.System.Data.SqlServerCe.SqlCeCommand()
         If (Me._commandCollection Is Nothing) Then
@@ -217,7 +217,7 @@ Public NotInheritable Class SettingsTableAdapter
     End Function
 
     ''' <summary>
-    ''' Only Fill2 reads this flag, because GetData always fills a fresh table.
+    ''' Only Fill reads this flag, because GetData always fills a fresh table.
     ''' </summary>
     Public Sub SetClearBeforeFill(ByVal value As Boolean)
         Me._clearBeforeFill = value
@@ -280,7 +280,7 @@ Public NotInheritable Class SettingsTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"), _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, True)> _
-    Public Function Fill2(ByVal dataTable As WELNONOR._0.MainDataSet.SettingsDataTable) As Integer
+    Public Function Fill(ByVal dataTable As WELNONOR._0.MainDataSet.SettingsDataTable) As Integer
         ' The select command is assigned on every call because InitAdapter never sets
         ' SelectCommand.
         Me.Adapter.SelectCommand = Me.GetCommands()(0)
@@ -403,7 +403,7 @@ Public NotInheritable Class SettingsTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"), _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, True)> _
-    Public Function Update3(ByVal Create_table As String, ByVal Column2 As String, ByVal Original_Create_table As String) As Integer
+    Public Function UpdateRecord(ByVal Create_table As String, ByVal Column2 As String, ByVal Original_Create_table As String) As Integer
         If (Create_table Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040292217))
         Else
@@ -441,9 +441,9 @@ Public NotInheritable Class SettingsTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"), _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, True)> _
-    Public Function Update2(ByVal Column2 As String, ByVal Original_Create_table As String) As Integer
+    Public Function UpdateRecordByKey(ByVal Column2 As String, ByVal Original_Create_table As String) As Integer
         ' Passes the old key as the new key too, so only Column2 changes. For example,
-        ' Update2("x", "A") runs Update3("A", "x", "A").
-        Return Me.Update3(Original_Create_table, Column2, Original_Create_table)
+        ' UpdateRecordByKey("x", "A") runs UpdateRecord("A", "x", "A").
+        Return Me.UpdateRecord(Original_Create_table, Column2, Original_Create_table)
     End Function
 End Class

@@ -406,7 +406,7 @@ Public NotInheritable Class ProductsTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
-    Public Function UpdateRecordWithKey(ByVal id As System.Guid, ByVal description As String, ByVal yearId As String, ByVal itemType As Integer, ByVal image() As Byte, ByVal price As Global.System.Nullable(Of Decimal), ByVal originalId As System.Guid, ByVal originalName As String) As Integer
+    Public Function UpdateRecordByKey(ByVal id As System.Guid, ByVal description As String, ByVal yearId As String, ByVal itemType As Integer, ByVal image() As Byte, ByVal price As Global.System.Nullable(Of Decimal), ByVal originalId As System.Guid, ByVal originalName As String) As Integer
         ' The original name is passed as the new name, so this overload never changes the name
         ' column. Only the id, description, year, type, image and price can change through it.
         Return Me.UpdateRecord(id, originalName, description, yearId, itemType, image, price, originalId, originalName)

@@ -155,7 +155,7 @@ Public NotInheritable Class Stock_AlertTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"), _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, True)> _
-    Public Function Fill4(ByVal dataTable As Global.WELNONOR._0.MainDataSet.Stock_AlertDataTable) As Integer
+    Public Function Fill(ByVal dataTable As Global.WELNONOR._0.MainDataSet.Stock_AlertDataTable) As Integer
         Me.EnsureAdapter().SelectCommand = Me.GetCommands()(0)
         If (Me.GetClearBeforeFill() = True) Then
             dataTable.Clear()
@@ -292,7 +292,7 @@ Public NotInheritable Class Stock_AlertTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"), _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, True)> _
-    Public Function UpdateRecordFromParts(ByVal G_Name As String, ByVal G_CategoryID As String, ByVal G_Status As String, ByVal Original_G_ID As System.Guid) As Integer
+    Public Function UpdateRecordByKey(ByVal G_Name As String, ByVal G_CategoryID As String, ByVal G_Status As String, ByVal Original_G_ID As System.Guid) As Integer
         Return Me.UpdateRecord(Original_G_ID, G_Name, G_CategoryID, G_Status, Original_G_ID)
     End Function
 End Class

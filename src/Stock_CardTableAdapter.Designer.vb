@@ -278,7 +278,7 @@ Public NotInheritable Class Stock_CardTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
-    Public Function Update4(ByVal EmployeeID As Global.System.Guid, ByVal EmployeeName As String, ByVal EmployeeAddress As String, ByVal EmployeePosition As String, ByVal EmployeeHeight As Integer, ByVal EmployeeWeight As Global.System.Nullable(Of Integer), ByVal EmployeeRemark As String, ByVal Original_EmployeeID As Global.System.Guid) As Integer
+    Public Function UpdateRecord(ByVal EmployeeID As Global.System.Guid, ByVal EmployeeName As String, ByVal EmployeeAddress As String, ByVal EmployeePosition As String, ByVal EmployeeHeight As Integer, ByVal EmployeeWeight As Global.System.Nullable(Of Integer), ByVal EmployeeRemark As String, ByVal Original_EmployeeID As Global.System.Guid) As Integer
         Me.GetAdapter.UpdateCommand.Parameters(0).Value = CType(EmployeeID,Global.System.Guid)
         If (EmployeeName Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040293138))
@@ -325,7 +325,7 @@ Public NotInheritable Class Stock_CardTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
-    Public Function UpdateFields(ByVal EmployeeName As String, ByVal EmployeeAddress As String, ByVal EmployeePosition As String, ByVal EmployeeHeight As Integer, ByVal EmployeeWeight As Global.System.Nullable(Of Integer), ByVal EmployeeRemark As String, ByVal Original_EmployeeID As Global.System.Guid) As Integer
-        Return Me.Update4(Original_EmployeeID, EmployeeName, EmployeeAddress, EmployeePosition, EmployeeHeight, EmployeeWeight, EmployeeRemark, Original_EmployeeID)
+    Public Function UpdateRecordByKey(ByVal EmployeeName As String, ByVal EmployeeAddress As String, ByVal EmployeePosition As String, ByVal EmployeeHeight As Integer, ByVal EmployeeWeight As Global.System.Nullable(Of Integer), ByVal EmployeeRemark As String, ByVal Original_EmployeeID As Global.System.Guid) As Integer
+        Return Me.UpdateRecord(Original_EmployeeID, EmployeeName, EmployeeAddress, EmployeePosition, EmployeeHeight, EmployeeWeight, EmployeeRemark, Original_EmployeeID)
     End Function
 End Class

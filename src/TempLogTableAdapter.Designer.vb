@@ -165,7 +165,7 @@ Public NotInheritable Class TempLogTableAdapter
     <Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-    Public Function Fill3(ByVal dataTable As Global.WELNONOR._0.MainDataSet.TempLogDataTable) As Integer
+    Public Function Fill(ByVal dataTable As Global.WELNONOR._0.MainDataSet.TempLogDataTable) As Integer
         Me.GetDataAdapter.SelectCommand = Me.GetCommands(0)
         If (Me.GetClearBeforeFill = true) Then
             dataTable.Clear
@@ -324,7 +324,7 @@ Public NotInheritable Class TempLogTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
-    Public Function UpdateRecordAlt(ByVal dateValue As Date, ByVal field1 As String, ByVal field2 As String, ByVal field3 As String, ByVal field4 As String, ByVal relatedId As Global.System.Nullable(Of Global.System.Guid), ByVal originalId As Global.System.Guid) As Integer
+    Public Function UpdateRecordByKey(ByVal dateValue As Date, ByVal field1 As String, ByVal field2 As String, ByVal field3 As String, ByVal field4 As String, ByVal relatedId As Global.System.Nullable(Of Global.System.Guid), ByVal originalId As Global.System.Guid) As Integer
         Return Me.UpdateRecord(originalId, dateValue, field1, field2, field3, field4, relatedId, originalId)
     End Function
 End Class

@@ -338,12 +338,12 @@ Public NotInheritable Class SettingsTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"), _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, True)> _
-    Public Function Delete(ByVal Original_OrderID As String) As Integer
+    Public Function Delete(ByVal Original_Settings As String) As Integer
         ' A null key is refused before the connection is touched.
-        If (Original_OrderID Is Nothing) Then
+        If (Original_Settings Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040292217))
         Else
-            Me.Adapter.DeleteCommand.Parameters(0).Value = CType(Original_OrderID, String)
+            Me.Adapter.DeleteCommand.Parameters(0).Value = CType(Original_Settings, String)
         End If
         ' The state is captured before opening so the Finally block closes only a connection this
         ' call opened. A connection the caller opened, for example for a transaction, stays open.
@@ -370,17 +370,17 @@ Public NotInheritable Class SettingsTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"), _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, True)> _
-    Public Function Insert(ByVal Create_table As String, ByVal Column2 As String) As Integer
-        If (Create_table Is Nothing) Then
+    Public Function Insert(ByVal Settings As String, ByVal Value As String) As Integer
+        If (Settings Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040292217))
         Else
-            Me.Adapter.InsertCommand.Parameters(0).Value = CType(Create_table, String)
+            Me.Adapter.InsertCommand.Parameters(0).Value = CType(Settings, String)
         End If
-        If (Column2 Is Nothing) Then
-            ' A null Column2 is written as DBNull, so that column is stored empty.
+        If (Value Is Nothing) Then
+            ' A null Value is written as DBNull, so that column is stored empty.
             Me.Adapter.InsertCommand.Parameters(1).Value = Global.System.DBNull.Value
         Else
-            Me.Adapter.InsertCommand.Parameters(1).Value = CType(Column2, String)
+            Me.Adapter.InsertCommand.Parameters(1).Value = CType(Value, String)
         End If
         Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.InsertCommand.Connection.State
         If ((Me.Adapter.InsertCommand.Connection.State And Global.System.Data.ConnectionState.Open) _
@@ -403,23 +403,23 @@ Public NotInheritable Class SettingsTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"), _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, True)> _
-    Public Function UpdateRecord(ByVal Create_table As String, ByVal Column2 As String, ByVal Original_Create_table As String) As Integer
-        If (Create_table Is Nothing) Then
+    Public Function UpdateRecord(ByVal Settings As String, ByVal Value As String, ByVal Original_Settings As String) As Integer
+        If (Settings Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040292217))
         Else
-            Me.Adapter.UpdateCommand.Parameters(0).Value = CType(Create_table, String)
+            Me.Adapter.UpdateCommand.Parameters(0).Value = CType(Settings, String)
         End If
-        If (Column2 Is Nothing) Then
+        If (Value Is Nothing) Then
             Me.Adapter.UpdateCommand.Parameters(1).Value = Global.System.DBNull.Value
         Else
-            Me.Adapter.UpdateCommand.Parameters(1).Value = CType(Column2, String)
+            Me.Adapter.UpdateCommand.Parameters(1).Value = CType(Value, String)
         End If
-        ' The old key only selects the row. A different Create_table renames the key while Column2
+        ' The old key only selects the row. A different Settings renames the key while Value
         ' is written.
-        If (Original_Create_table Is Nothing) Then
+        If (Original_Settings Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040293163))
         Else
-            Me.Adapter.UpdateCommand.Parameters(2).Value = CType(Original_Create_table, String)
+            Me.Adapter.UpdateCommand.Parameters(2).Value = CType(Original_Settings, String)
         End If
         ' Same open-if-closed and close-only-if-opened-here rule as Delete.
         Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.UpdateCommand.Connection.State
@@ -441,9 +441,9 @@ Public NotInheritable Class SettingsTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"), _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, True)> _
-    Public Function UpdateRecordByKey(ByVal Column2 As String, ByVal Original_Create_table As String) As Integer
-        ' Passes the old key as the new key too, so only Column2 changes. For example,
+    Public Function UpdateRecordByKey(ByVal Value As String, ByVal Original_Settings As String) As Integer
+        ' Passes the old key as the new key too, so only Value changes. For example,
         ' UpdateRecordByKey("x", "A") runs UpdateRecord("A", "x", "A").
-        Return Me.UpdateRecord(Original_Create_table, Column2, Original_Create_table)
+        Return Me.UpdateRecord(Original_Settings, Value, Original_Settings)
     End Function
 End Class

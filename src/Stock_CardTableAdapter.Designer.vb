@@ -212,8 +212,8 @@ Public NotInheritable Class Stock_CardTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, true)>  _
-    Public Function Delete(ByVal Original_EmployeeID As Global.System.Guid) As Integer
-        Me.GetAdapter.DeleteCommand.Parameters(0).Value = CType(Original_EmployeeID,Global.System.Guid)
+    Public Function Delete(ByVal Original_ID As Global.System.Guid) As Integer
+        Me.GetAdapter.DeleteCommand.Parameters(0).Value = CType(Original_ID,Global.System.Guid)
         Dim previousConnectionState As Global.System.Data.ConnectionState = Me.GetAdapter.DeleteCommand.Connection.State
         If ((Me.GetAdapter.DeleteCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
                     <> Global.System.Data.ConnectionState.Open) Then
@@ -232,33 +232,33 @@ Public NotInheritable Class Stock_CardTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, true)>  _
-    Public Function Insert(ByVal EmployeeID As Global.System.Guid, ByVal EmployeeName As String, ByVal EmployeeAddress As String, ByVal EmployeePosition As String, ByVal EmployeeHeight As Integer, ByVal EmployeeWeight As Global.System.Nullable(Of Integer), ByVal EmployeeRemark As String) As Integer
-        Me.GetAdapter.InsertCommand.Parameters(0).Value = CType(EmployeeID,Global.System.Guid)
-        If (EmployeeName Is Nothing) Then
+    Public Function Insert(ByVal ID As Global.System.Guid, ByVal Product_ID As String, ByVal Product_Name As String, ByVal Branch_ID As String, ByVal Units As Integer, ByVal Re_Order As Global.System.Nullable(Of Integer), ByVal Branch_Name As String) As Integer
+        Me.GetAdapter.InsertCommand.Parameters(0).Value = CType(ID,Global.System.Guid)
+        If (Product_ID Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040293138))
         Else
-            Me.GetAdapter.InsertCommand.Parameters(1).Value = CType(EmployeeName,String)
+            Me.GetAdapter.InsertCommand.Parameters(1).Value = CType(Product_ID,String)
         End If
-        If (EmployeeAddress Is Nothing) Then
+        If (Product_Name Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040293163))
         Else
-            Me.GetAdapter.InsertCommand.Parameters(2).Value = CType(EmployeeAddress,String)
+            Me.GetAdapter.InsertCommand.Parameters(2).Value = CType(Product_Name,String)
         End If
-        If (EmployeePosition Is Nothing) Then
+        If (Branch_ID Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040293152))
         Else
-            Me.GetAdapter.InsertCommand.Parameters(3).Value = CType(EmployeePosition,String)
+            Me.GetAdapter.InsertCommand.Parameters(3).Value = CType(Branch_ID,String)
         End If
-        Me.GetAdapter.InsertCommand.Parameters(4).Value = CType(EmployeeHeight,Integer)
-        If (EmployeeWeight.HasValue = true) Then
-            Me.GetAdapter.InsertCommand.Parameters(5).Value = CType(EmployeeWeight.Value,Integer)
+        Me.GetAdapter.InsertCommand.Parameters(4).Value = CType(Units,Integer)
+        If (Re_Order.HasValue = true) Then
+            Me.GetAdapter.InsertCommand.Parameters(5).Value = CType(Re_Order.Value,Integer)
         Else
             Me.GetAdapter.InsertCommand.Parameters(5).Value = Global.System.DBNull.Value
         End If
-        If (EmployeeRemark Is Nothing) Then
+        If (Branch_Name Is Nothing) Then
             Me.GetAdapter.InsertCommand.Parameters(6).Value = Global.System.DBNull.Value
         Else
-            Me.GetAdapter.InsertCommand.Parameters(6).Value = CType(EmployeeRemark,String)
+            Me.GetAdapter.InsertCommand.Parameters(6).Value = CType(Branch_Name,String)
         End If
         Dim previousConnectionState As Global.System.Data.ConnectionState = Me.GetAdapter.InsertCommand.Connection.State
         If ((Me.GetAdapter.InsertCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
@@ -278,35 +278,35 @@ Public NotInheritable Class Stock_CardTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
-    Public Function UpdateRecord(ByVal EmployeeID As Global.System.Guid, ByVal EmployeeName As String, ByVal EmployeeAddress As String, ByVal EmployeePosition As String, ByVal EmployeeHeight As Integer, ByVal EmployeeWeight As Global.System.Nullable(Of Integer), ByVal EmployeeRemark As String, ByVal Original_EmployeeID As Global.System.Guid) As Integer
-        Me.GetAdapter.UpdateCommand.Parameters(0).Value = CType(EmployeeID,Global.System.Guid)
-        If (EmployeeName Is Nothing) Then
+    Public Function UpdateRecord(ByVal ID As Global.System.Guid, ByVal Product_ID As String, ByVal Product_Name As String, ByVal Branch_ID As String, ByVal Units As Integer, ByVal Re_Order As Global.System.Nullable(Of Integer), ByVal Branch_Name As String, ByVal Original_ID As Global.System.Guid) As Integer
+        Me.GetAdapter.UpdateCommand.Parameters(0).Value = CType(ID,Global.System.Guid)
+        If (Product_ID Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040293138))
         Else
-            Me.GetAdapter.UpdateCommand.Parameters(1).Value = CType(EmployeeName,String)
+            Me.GetAdapter.UpdateCommand.Parameters(1).Value = CType(Product_ID,String)
         End If
-        If (EmployeeAddress Is Nothing) Then
+        If (Product_Name Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040293163))
         Else
-            Me.GetAdapter.UpdateCommand.Parameters(2).Value = CType(EmployeeAddress,String)
+            Me.GetAdapter.UpdateCommand.Parameters(2).Value = CType(Product_Name,String)
         End If
-        If (EmployeePosition Is Nothing) Then
+        If (Branch_ID Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040293152))
         Else
-            Me.GetAdapter.UpdateCommand.Parameters(3).Value = CType(EmployeePosition,String)
+            Me.GetAdapter.UpdateCommand.Parameters(3).Value = CType(Branch_ID,String)
         End If
-        Me.GetAdapter.UpdateCommand.Parameters(4).Value = CType(EmployeeHeight,Integer)
-        If (EmployeeWeight.HasValue = true) Then
-            Me.GetAdapter.UpdateCommand.Parameters(5).Value = CType(EmployeeWeight.Value,Integer)
+        Me.GetAdapter.UpdateCommand.Parameters(4).Value = CType(Units,Integer)
+        If (Re_Order.HasValue = true) Then
+            Me.GetAdapter.UpdateCommand.Parameters(5).Value = CType(Re_Order.Value,Integer)
         Else
             Me.GetAdapter.UpdateCommand.Parameters(5).Value = Global.System.DBNull.Value
         End If
-        If (EmployeeRemark Is Nothing) Then
+        If (Branch_Name Is Nothing) Then
             Me.GetAdapter.UpdateCommand.Parameters(6).Value = Global.System.DBNull.Value
         Else
-            Me.GetAdapter.UpdateCommand.Parameters(6).Value = CType(EmployeeRemark,String)
+            Me.GetAdapter.UpdateCommand.Parameters(6).Value = CType(Branch_Name,String)
         End If
-        Me.GetAdapter.UpdateCommand.Parameters(7).Value = CType(Original_EmployeeID,Global.System.Guid)
+        Me.GetAdapter.UpdateCommand.Parameters(7).Value = CType(Original_ID,Global.System.Guid)
         Dim previousConnectionState As Global.System.Data.ConnectionState = Me.GetAdapter.UpdateCommand.Connection.State
         If ((Me.GetAdapter.UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
                     <> Global.System.Data.ConnectionState.Open) Then
@@ -325,7 +325,7 @@ Public NotInheritable Class Stock_CardTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
-    Public Function UpdateRecordByKey(ByVal EmployeeName As String, ByVal EmployeeAddress As String, ByVal EmployeePosition As String, ByVal EmployeeHeight As Integer, ByVal EmployeeWeight As Global.System.Nullable(Of Integer), ByVal EmployeeRemark As String, ByVal Original_EmployeeID As Global.System.Guid) As Integer
-        Return Me.UpdateRecord(Original_EmployeeID, EmployeeName, EmployeeAddress, EmployeePosition, EmployeeHeight, EmployeeWeight, EmployeeRemark, Original_EmployeeID)
+    Public Function UpdateRecordByKey(ByVal Product_ID As String, ByVal Product_Name As String, ByVal Branch_ID As String, ByVal Units As Integer, ByVal Re_Order As Global.System.Nullable(Of Integer), ByVal Branch_Name As String, ByVal Original_ID As Global.System.Guid) As Integer
+        Return Me.UpdateRecord(Original_ID, Product_ID, Product_Name, Branch_ID, Units, Re_Order, Branch_Name, Original_ID)
     End Function
 End Class

@@ -149,7 +149,7 @@ Public NotInheritable Class ProductsTableAdapter
         Me._adapter.DeleteCommand.Connection = Me.GetConnection
         Me._adapter.DeleteCommand.CommandText = StringResources.GetString(1040286661)
         Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
-        ' Delete binds only the Original id and name, so a row whose id or name was edited in
+        ' Delete binds only the Original id and product id, so a row whose id or product id was edited in
         ' memory is still matched by its loaded values.
         Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(StringResources.GetString(1040293051), Global.System.Data.SqlDbType.UniqueIdentifier, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), StringResources.GetString(1040318219), Global.System.Data.DataRowVersion.Original, Nothing))
         Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(StringResources.GetString(1040293041), Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), StringResources.GetString(1040318208), Global.System.Data.DataRowVersion.Original, Nothing))
@@ -176,7 +176,7 @@ Public NotInheritable Class ProductsTableAdapter
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(StringResources.GetString(1040293313), Global.System.Data.SqlDbType.Image, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), StringResources.GetString(1040318303), Global.System.Data.DataRowVersion.Current, Nothing))
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(StringResources.GetString(1040293456), Global.System.Data.SqlDbType.Money, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), StringResources.GetString(1040318283), Global.System.Data.DataRowVersion.Current, Nothing))
         ' These two parameters read the Original row version while the rest read Current. The
-        ' stored row is therefore located by the id and name as loaded, even if both were edited
+        ' stored row is therefore located by the id and product id as loaded, even if both were edited
         ' in the table since.
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(StringResources.GetString(1040291846), Global.System.Data.SqlDbType.UniqueIdentifier, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), StringResources.GetString(1040318219), Global.System.Data.DataRowVersion.Original, Nothing))
         Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlServerCe.SqlCeParameter(StringResources.GetString(1040287638), Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, true, CType(0,Byte), CType(0,Byte), StringResources.GetString(1040318208), Global.System.Data.DataRowVersion.Original, Nothing))
@@ -265,14 +265,14 @@ Public NotInheritable Class ProductsTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, true)>  _
-    Public Function DeleteRecord(ByVal originalId As System.Guid, ByVal originalName As String) As Integer
-        ' The id parameter is set before the name check. If a Nothing name throws, that id stays
+    Public Function DeleteRecord(ByVal originalId As System.Guid, ByVal originalProductId As String) As Integer
+        ' The id parameter is set before the product id check. If a Nothing product id throws, that id stays
         ' in the parameter, but the command is not run.
         Me.GetAdapter.DeleteCommand.Parameters(0).Value = CType(originalId,System.Guid)
-        If (originalName Is Nothing) Then
+        If (originalProductId Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040293138))
         Else
-            Me.GetAdapter.DeleteCommand.Parameters(1).Value = CType(originalName,String)
+            Me.GetAdapter.DeleteCommand.Parameters(1).Value = CType(originalProductId,String)
         End If
         ' The state is recorded so the Finally block can restore it. Closed on entry means the
         ' connection is opened and closed here. Open on entry means it is left open, which keeps a
@@ -295,28 +295,28 @@ Public NotInheritable Class ProductsTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, true)>  _
-    Public Function InsertRecord(ByVal id As System.Guid, ByVal name As String, ByVal description As String, ByVal yearId As String, ByVal itemType As Integer, ByVal image() As Byte, ByVal price As Global.System.Nullable(Of Decimal)) As Integer
+    Public Function InsertRecord(ByVal id As System.Guid, ByVal productId As String, ByVal name As String, ByVal description As String, ByVal reorderLevel As Integer, ByVal image() As Byte, ByVal price As Global.System.Nullable(Of Decimal)) As Integer
         Me.GetAdapter.InsertCommand.Parameters(0).Value = CType(id,System.Guid)
-        ' Name and description are required and throw ArgumentNullException before any connection
-        ' is opened. Year, image and price may be Nothing and are sent as DBNull.
-        If (name Is Nothing) Then
+        ' Product id and name are required and throw ArgumentNullException before any connection
+        ' is opened. Description, image and price may be Nothing and are sent as DBNull.
+        If (productId Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040293138))
         Else
-            Me.GetAdapter.InsertCommand.Parameters(1).Value = CType(name,String)
+            Me.GetAdapter.InsertCommand.Parameters(1).Value = CType(productId,String)
         End If
-        If (description Is Nothing) Then
+        If (name Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040293163))
         Else
-            Me.GetAdapter.InsertCommand.Parameters(2).Value = CType(description,String)
+            Me.GetAdapter.InsertCommand.Parameters(2).Value = CType(name,String)
         End If
-        If (yearId Is Nothing) Then
+        If (description Is Nothing) Then
             Me.GetAdapter.InsertCommand.Parameters(3).Value = Global.System.DBNull.Value
         Else
-            Me.GetAdapter.InsertCommand.Parameters(3).Value = CType(yearId,String)
+            Me.GetAdapter.InsertCommand.Parameters(3).Value = CType(description,String)
         End If
-        ' The type is a non-nullable Integer, so it is always sent and can never be NULL through
+        ' The reorder level is a non-nullable Integer, so it is always sent and can never be NULL through
         ' this method.
-        Me.GetAdapter.InsertCommand.Parameters(4).Value = CType(itemType,Integer)
+        Me.GetAdapter.InsertCommand.Parameters(4).Value = CType(reorderLevel,Integer)
         If (image Is Nothing) Then
             Me.GetAdapter.InsertCommand.Parameters(5).Value = Global.System.DBNull.Value
         Else
@@ -347,27 +347,28 @@ Public NotInheritable Class ProductsTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
-    Public Function UpdateRecord(ByVal id As System.Guid, ByVal name As String, ByVal description As String, ByVal yearId As String, ByVal itemType As Integer, ByVal image() As Byte, ByVal price As Global.System.Nullable(Of Decimal), ByVal originalId As System.Guid, ByVal originalName As String) As Integer
+    Public Function UpdateRecord(ByVal id As System.Guid, ByVal productId As String, ByVal name As String, ByVal description As String, ByVal reorderLevel As Integer, ByVal image() As Byte, ByVal price As Global.System.Nullable(Of Decimal), ByVal originalId As System.Guid, ByVal originalProductId As String) As Integer
         ' Parameters are set by position, so these indexes must follow the order they are added in
-        ' InitAdapter: 0 id, 1 name, 2 description, 3 year, 4 type, 5 image, 6 price, 7 original
-        ' id, 8 original name. Reordering them there silently mixes up columns here.
+        ' InitAdapter: 0 id, 1 product id, 2 name, 3 description, 4 reorder level, 5 image, 6 price,
+        ' 7 original id, 8 original product id. Reordering them there silently mixes up columns
+        ' here.
         Me.GetAdapter.UpdateCommand.Parameters(0).Value = CType(id,System.Guid)
-        If (name Is Nothing) Then
+        If (productId Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040293138))
         Else
-            Me.GetAdapter.UpdateCommand.Parameters(1).Value = CType(name,String)
+            Me.GetAdapter.UpdateCommand.Parameters(1).Value = CType(productId,String)
         End If
-        If (description Is Nothing) Then
+        If (name Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040293163))
         Else
-            Me.GetAdapter.UpdateCommand.Parameters(2).Value = CType(description,String)
+            Me.GetAdapter.UpdateCommand.Parameters(2).Value = CType(name,String)
         End If
-        If (yearId Is Nothing) Then
+        If (description Is Nothing) Then
             Me.GetAdapter.UpdateCommand.Parameters(3).Value = Global.System.DBNull.Value
         Else
-            Me.GetAdapter.UpdateCommand.Parameters(3).Value = CType(yearId,String)
+            Me.GetAdapter.UpdateCommand.Parameters(3).Value = CType(description,String)
         End If
-        Me.GetAdapter.UpdateCommand.Parameters(4).Value = CType(itemType,Integer)
+        Me.GetAdapter.UpdateCommand.Parameters(4).Value = CType(reorderLevel,Integer)
         If (image Is Nothing) Then
             Me.GetAdapter.UpdateCommand.Parameters(5).Value = Global.System.DBNull.Value
         Else
@@ -379,12 +380,12 @@ Public NotInheritable Class ProductsTableAdapter
             Me.GetAdapter.UpdateCommand.Parameters(6).Value = Global.System.DBNull.Value
         End If
         Me.GetAdapter.UpdateCommand.Parameters(7).Value = CType(originalId,System.Guid)
-        ' The original name is required as well. A Nothing value throws after the earlier
+        ' The original product id is required as well. A Nothing value throws after the earlier
         ' parameters are already set, but before the connection is touched.
-        If (originalName Is Nothing) Then
+        If (originalProductId Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040285982))
         Else
-            Me.GetAdapter.UpdateCommand.Parameters(8).Value = CType(originalName,String)
+            Me.GetAdapter.UpdateCommand.Parameters(8).Value = CType(originalProductId,String)
         End If
         ' As in DeleteRecord, the connection is left in the state it had on entry.
         Dim previousConnectionState As Global.System.Data.ConnectionState = Me.GetAdapter.UpdateCommand.Connection.State
@@ -406,9 +407,10 @@ Public NotInheritable Class ProductsTableAdapter
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
      Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
-    Public Function UpdateRecordByKey(ByVal id As System.Guid, ByVal description As String, ByVal yearId As String, ByVal itemType As Integer, ByVal image() As Byte, ByVal price As Global.System.Nullable(Of Decimal), ByVal originalId As System.Guid, ByVal originalName As String) As Integer
-        ' The original name is passed as the new name, so this overload never changes the name
-        ' column. Only the id, description, year, type, image and price can change through it.
-        Return Me.UpdateRecord(id, originalName, description, yearId, itemType, image, price, originalId, originalName)
+    Public Function UpdateRecordByKey(ByVal id As System.Guid, ByVal name As String, ByVal description As String, ByVal reorderLevel As Integer, ByVal image() As Byte, ByVal price As Global.System.Nullable(Of Decimal), ByVal originalId As System.Guid, ByVal originalProductId As String) As Integer
+        ' The original product id is passed as the new one, so this overload never changes the
+        ' Product_ID column. Only the id, name, description, reorder level, image and price can change
+        ' through it.
+        Return Me.UpdateRecord(id, originalProductId, name, description, reorderLevel, image, price, originalId, originalProductId)
     End Function
 End Class

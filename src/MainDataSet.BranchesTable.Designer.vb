@@ -95,7 +95,7 @@ Partial Public NotInheritable Class MainDataSet
             Return Me._row
         End Function
         
-        Public Function Action2() As Global.System.Data.DataRowAction
+        Public Function Action() As Global.System.Data.DataRowAction
             Return Me._action
         End Function
     End Class

@@ -107,7 +107,7 @@ Partial Public NotInheritable Class MainDataSet
         AddHandler Me.GetRelations().CollectionChanged, schemaChangedHandler
     End Sub
     
-    Public Function GetLogTable() As BranchesDataTable
+    Public Function GetBranchesTable() As BranchesDataTable
         Return Me._logTable
     End Function
     
@@ -115,7 +115,7 @@ Partial Public NotInheritable Class MainDataSet
         Return Me._infoTable
     End Function
     
-    Public Function GetTempLogTable() As LogDataTable
+    Public Function GetLogTable() As LogDataTable
         Return Me._tempLogTable
     End Function
     
@@ -123,27 +123,27 @@ Partial Public NotInheritable Class MainDataSet
         Return Me._settingsTable
     End Function
     
-    Public Function GetEntryTable() As Stock_CardDataTable
+    Public Function GetStock_CardTable() As Stock_CardDataTable
         Return Me._entryTable
     End Function
     
-    Public Function GetUserTable() As TempLogDataTable
+    Public Function GetTempLogTable() As TempLogDataTable
         Return Me._userTable
     End Function
     
-    Public Function GetItemTable() As UsersDataTable
+    Public Function GetUsersTable() As UsersDataTable
         Return Me._itemTable
     End Function
     
-    Public Function GetCategoryTable() As Stock_AlertDataTable
+    Public Function GetStock_AlertTable() As Stock_AlertDataTable
         Return Me._categoryTable
     End Function
     
-    Public Function GetErrorTable() As ProductsDataTable
+    Public Function GetProductsTable() As ProductsDataTable
         Return Me._errorTable
     End Function
     
-    Public Function GetStateTable() As TransactionsDataTable
+    Public Function GetTransactionsTable() As TransactionsDataTable
         Return Me._stateTable
     End Function
     
@@ -349,7 +349,7 @@ Partial Public NotInheritable Class MainDataSet
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Private Function ShouldSerializeLogTable() As Boolean
+    Private Function ShouldSerializeBranchesTable() As Boolean
         Return false
     End Function
     
@@ -359,7 +359,7 @@ Partial Public NotInheritable Class MainDataSet
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Private Function ShouldSerializeTempLogTable() As Boolean
+    Private Function ShouldSerializeLogTable() As Boolean
         Return false
     End Function
     
@@ -369,32 +369,32 @@ Partial Public NotInheritable Class MainDataSet
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Private Function ShouldSerializeEntryTable() As Boolean
+    Private Function ShouldSerializeStock_CardTable() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Private Function ShouldSerializeUserTable() As Boolean
+    Private Function ShouldSerializeTempLogTable() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Private Function ShouldSerializeItemTable() As Boolean
+    Private Function ShouldSerializeUsersTable() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Private Function ShouldSerializeCategoryTable() As Boolean
+    Private Function ShouldSerializeStock_AlertTable() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Private Function ShouldSerializeErrorTable() As Boolean
+    Private Function ShouldSerializeProductsTable() As Boolean
         Return false
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Private Function ShouldSerializeStateTable() As Boolean
+    Private Function ShouldSerializeTransactionsTable() As Boolean
         Return false
     End Function
     

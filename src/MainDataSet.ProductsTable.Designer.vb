@@ -256,15 +256,15 @@ Partial Public NotInheritable Class MainDataSet
             Me.InitVars
         End Sub
         
-        Public Function ProductIdColumn() As Global.System.Data.DataColumn
+        Public Function IdColumn() As Global.System.Data.DataColumn
             Return Me._productIdColumn
         End Function
         
-        Public Function ProductNameColumn() As Global.System.Data.DataColumn
+        Public Function ProductIdColumn() As Global.System.Data.DataColumn
             Return Me._productNameColumn
         End Function
         
-        Public Function CategoryColumn() As Global.System.Data.DataColumn
+        Public Function NameColumn() As Global.System.Data.DataColumn
             Return Me._categoryColumn
         End Function
         
@@ -272,11 +272,11 @@ Partial Public NotInheritable Class MainDataSet
             Return Me._descriptionColumn
         End Function
         
-        Public Function QuantityColumn() As Global.System.Data.DataColumn
+        Public Function ReorderLevelColumn() As Global.System.Data.DataColumn
             Return Me._quantityColumn
         End Function
         
-        Public Function ImageColumn() As Global.System.Data.DataColumn
+        Public Function PictureColumn() As Global.System.Data.DataColumn
             Return Me._imageColumn
         End Function
         
@@ -592,19 +592,19 @@ Partial Public NotInheritable Class MainDataSet
             Me.InitVars
         End Sub
         
-        Public Function StockAlertIdColumn() As Global.System.Data.DataColumn
+        Public Function IdColumn() As Global.System.Data.DataColumn
             Return Me._idColumn
         End Function
         
-        Public Function StockAlertNameColumn() As Global.System.Data.DataColumn
+        Public Function ProductIdColumn() As Global.System.Data.DataColumn
             Return Me._nameColumn
         End Function
         
-        Public Function StatusColumn() As Global.System.Data.DataColumn
+        Public Function BranchIdColumn() As Global.System.Data.DataColumn
             Return Me._codeColumn
         End Function
         
-        Public Function MessageColumn() As Global.System.Data.DataColumn
+        Public Function BranchNameColumn() As Global.System.Data.DataColumn
             Return Me._descriptionColumn
         End Function
         

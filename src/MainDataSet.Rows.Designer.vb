@@ -155,7 +155,7 @@ Partial Public Class MainDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property ID() As Global.System.Guid
             Get
-                Dim value As Object = Me(Me._productsTable.ProductIdColumn())
+                Dim value As Object = Me(Me._productsTable.IdColumn())
                 If (value Is Nothing) Then
                     Return CType(Nothing,Global.System.Guid)
                 Else
@@ -163,27 +163,27 @@ Partial Public Class MainDataSet
                 End If
             End Get
             Set
-                Me(Me._productsTable.ProductIdColumn()) = value
+                Me(Me._productsTable.IdColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Product_ID() As String
             Get
-                Return CType(Me(Me._productsTable.ProductNameColumn()),String)
+                Return CType(Me(Me._productsTable.ProductIdColumn()),String)
             End Get
             Set
-                Me(Me._productsTable.ProductNameColumn()) = value
+                Me(Me._productsTable.ProductIdColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Name() As String
             Get
-                Return CType(Me(Me._productsTable.CategoryColumn()),String)
+                Return CType(Me(Me._productsTable.NameColumn()),String)
             End Get
             Set
-                Me(Me._productsTable.CategoryColumn()) = value
+                Me(Me._productsTable.NameColumn()) = value
             End Set
         End Property
         
@@ -204,10 +204,10 @@ Partial Public Class MainDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Reorder_Level() As Integer
             Get
-                Return CType(Me(Me._productsTable.QuantityColumn()),Integer)
+                Return CType(Me(Me._productsTable.ReorderLevelColumn()),Integer)
             End Get
             Set
-                Me(Me._productsTable.QuantityColumn()) = value
+                Me(Me._productsTable.ReorderLevelColumn()) = value
             End Set
         End Property
         
@@ -215,13 +215,13 @@ Partial Public Class MainDataSet
         Public Property Picture() As Byte()
             Get
                 Try 
-                    Return CType(Me(Me._productsTable.ImageColumn()),Byte())
+                    Return CType(Me(Me._productsTable.PictureColumn()),Byte())
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("The value for column 'Picture' in table 'Products' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._productsTable.ImageColumn()) = value
+                Me(Me._productsTable.PictureColumn()) = value
             End Set
         End Property
         
@@ -251,12 +251,12 @@ Partial Public Class MainDataSet
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Function IsPictureNull() As Boolean
-            Return Me.IsNull(Me._productsTable.ImageColumn())
+            Return Me.IsNull(Me._productsTable.PictureColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub SetPictureNull()
-            Me(Me._productsTable.ImageColumn()) = Global.System.Convert.DBNull
+            Me(Me._productsTable.PictureColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -338,7 +338,7 @@ Partial Public Class MainDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property ID() As Global.System.Guid
             Get
-                Dim value As Object = Me(Me._stockAlertTable.StockAlertIdColumn())
+                Dim value As Object = Me(Me._stockAlertTable.IdColumn())
                 If (value Is Nothing) Then
                     Return CType(Nothing,Global.System.Guid)
                 Else
@@ -346,37 +346,37 @@ Partial Public Class MainDataSet
                 End If
             End Get
             Set
-                Me(Me._stockAlertTable.StockAlertIdColumn()) = value
+                Me(Me._stockAlertTable.IdColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Product_ID() As String
             Get
-                Return CType(Me(Me._stockAlertTable.StockAlertNameColumn()),String)
+                Return CType(Me(Me._stockAlertTable.ProductIdColumn()),String)
             End Get
             Set
-                Me(Me._stockAlertTable.StockAlertNameColumn()) = value
+                Me(Me._stockAlertTable.ProductIdColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Branch_ID() As String
             Get
-                Return CType(Me(Me._stockAlertTable.StatusColumn()),String)
+                Return CType(Me(Me._stockAlertTable.BranchIdColumn()),String)
             End Get
             Set
-                Me(Me._stockAlertTable.StatusColumn()) = value
+                Me(Me._stockAlertTable.BranchIdColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Branch_Name() As String
             Get
-                Return CType(Me(Me._stockAlertTable.MessageColumn()),String)
+                Return CType(Me(Me._stockAlertTable.BranchNameColumn()),String)
             End Get
             Set
-                Me(Me._stockAlertTable.MessageColumn()) = value
+                Me(Me._stockAlertTable.BranchNameColumn()) = value
             End Set
         End Property
     End Class
@@ -414,40 +414,40 @@ Partial Public Class MainDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Product_ID() As String
             Get
-                Return CType(Me(Me._stockCardTable.FirstLabelColumn()),String)
+                Return CType(Me(Me._stockCardTable.ProductIdColumn()),String)
             End Get
             Set
-                Me(Me._stockCardTable.FirstLabelColumn()) = value
+                Me(Me._stockCardTable.ProductIdColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Product_Name() As String
             Get
-                Return CType(Me(Me._stockCardTable.SecondLabelColumn()),String)
+                Return CType(Me(Me._stockCardTable.ProductNameColumn()),String)
             End Get
             Set
-                Me(Me._stockCardTable.SecondLabelColumn()) = value
+                Me(Me._stockCardTable.ProductNameColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Branch_ID() As String
             Get
-                Return CType(Me(Me._stockCardTable.ThirdLabelColumn()),String)
+                Return CType(Me(Me._stockCardTable.BranchIdColumn()),String)
             End Get
             Set
-                Me(Me._stockCardTable.ThirdLabelColumn()) = value
+                Me(Me._stockCardTable.BranchIdColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Units() As Integer
             Get
-                Return CType(Me(Me._stockCardTable.FirstCountColumn()),Integer)
+                Return CType(Me(Me._stockCardTable.UnitsColumn()),Integer)
             End Get
             Set
-                Me(Me._stockCardTable.FirstCountColumn()) = value
+                Me(Me._stockCardTable.UnitsColumn()) = value
             End Set
         End Property
         
@@ -455,13 +455,13 @@ Partial Public Class MainDataSet
         Public Property Re_Order() As Integer
             Get
                 Try 
-                    Return CType(Me(Me._stockCardTable.SecondCountColumn()),Integer)
+                    Return CType(Me(Me._stockCardTable.ReOrderColumn()),Integer)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("The value for column 'Re_Order' in table 'Stock_Card' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._stockCardTable.SecondCountColumn()) = value
+                Me(Me._stockCardTable.ReOrderColumn()) = value
             End Set
         End Property
         
@@ -469,34 +469,34 @@ Partial Public Class MainDataSet
         Public Property Branch_Name() As String
             Get
                 Try 
-                    Return CType(Me(Me._stockCardTable.NoteColumn()),String)
+                    Return CType(Me(Me._stockCardTable.BranchNameColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("The value for column 'Branch_Name' in table 'Stock_Card' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._stockCardTable.NoteColumn()) = value
+                Me(Me._stockCardTable.BranchNameColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Function IsRe_OrderNull() As Boolean
-            Return Me.IsNull(Me._stockCardTable.SecondCountColumn())
+            Return Me.IsNull(Me._stockCardTable.ReOrderColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub SetRe_OrderNull()
-            Me(Me._stockCardTable.SecondCountColumn()) = Global.System.Convert.DBNull
+            Me(Me._stockCardTable.ReOrderColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Function IsBranch_NameNull() As Boolean
-            Return Me.IsNull(Me._stockCardTable.NoteColumn())
+            Return Me.IsNull(Me._stockCardTable.BranchNameColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub SetBranch_NameNull()
-            Me(Me._stockCardTable.NoteColumn()) = Global.System.Convert.DBNull
+            Me(Me._stockCardTable.BranchNameColumn()) = Global.System.Convert.DBNull
         End Sub
     End Class
     

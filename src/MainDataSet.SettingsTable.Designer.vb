@@ -625,27 +625,27 @@ Partial Public NotInheritable Class MainDataSet
             Return Me._identifierColumn
         End Function
         
-        Public Function FirstLabelColumn() As Global.System.Data.DataColumn
+        Public Function ProductIdColumn() As Global.System.Data.DataColumn
             Return Me._firstLabelColumn
         End Function
         
-        Public Function SecondLabelColumn() As Global.System.Data.DataColumn
+        Public Function ProductNameColumn() As Global.System.Data.DataColumn
             Return Me._secondLabelColumn
         End Function
         
-        Public Function ThirdLabelColumn() As Global.System.Data.DataColumn
+        Public Function BranchIdColumn() As Global.System.Data.DataColumn
             Return Me._thirdLabelColumn
         End Function
         
-        Public Function FirstCountColumn() As Global.System.Data.DataColumn
+        Public Function UnitsColumn() As Global.System.Data.DataColumn
             Return Me._firstCountColumn
         End Function
         
-        Public Function SecondCountColumn() As Global.System.Data.DataColumn
+        Public Function ReOrderColumn() As Global.System.Data.DataColumn
             Return Me._secondCountColumn
         End Function
         
-        Public Function NoteColumn() As Global.System.Data.DataColumn
+        Public Function BranchNameColumn() As Global.System.Data.DataColumn
             Return Me._noteColumn
         End Function
         

@@ -414,7 +414,7 @@ Public NotInheritable Class SettingsTableAdapter
         Else
             Me.Adapter.UpdateCommand.Parameters(1).Value = CType(Value, String)
         End If
-        ' The old key only selects the row. A different Settings renames the key while Value
+        ' The old key only selects the row. A different Settings argument renames the key while Value
         ' is written.
         If (Original_Settings Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040293163))

@@ -350,8 +350,7 @@ Public NotInheritable Class ProductsTableAdapter
     Public Function UpdateRecord(ByVal id As System.Guid, ByVal productId As String, ByVal name As String, ByVal description As String, ByVal reorderLevel As Integer, ByVal image() As Byte, ByVal price As Global.System.Nullable(Of Decimal), ByVal originalId As System.Guid, ByVal originalProductId As String) As Integer
         ' Parameters are set by position, so these indexes must follow the order they are added in
         ' InitAdapter: 0 id, 1 product id, 2 name, 3 description, 4 reorder level, 5 image, 6 price,
-        ' 7 original id, 8 original product id. Reordering them there silently mixes up columns
-        ' here.
+        ' 7 original id, 8 original product id. Reordering them there silently mixes up columns here.
         Me.GetAdapter.UpdateCommand.Parameters(0).Value = CType(id,System.Guid)
         If (productId Is Nothing) Then
             Throw New Global.System.ArgumentNullException(StringResources.GetString(1040293138))

@@ -11,7 +11,7 @@ INSERT INTO Settings VALUES ('EndColor', '');
 INSERT INTO Settings VALUES ('Security', 'Disabled');
 INSERT INTO Settings VALUES ('SQLCleanup', 'Every Exit');
 
--- The company's name, read by the reports (View_Stock_List, ReportQueries.GetBranch) and through Company.
+-- The company's name, read by the reports (View_Stock_List, SQLSelects.GetBranch) and through Company.
 CREATE TABLE Company_Details (Company_Name TEXT);
 INSERT INTO Company_Details VALUES ('My Company');
 

@@ -13,25 +13,25 @@ Option Explicit On
 Partial Public NotInheritable Class MainDataSet
     Inherits Global.System.Data.DataSet
     
-    Private _logTable As BranchesDataTable
+    Private _branchesTable As BranchesDataTable
     
     Private _infoTable As InfoDataTable
     
-    Private _tempLogTable As LogDataTable
+    Private _logTable As LogDataTable
     
     Private _settingsTable As SettingsDataTable
     
-    Private _entryTable As Stock_CardDataTable
+    Private _stock_CardTable As Stock_CardDataTable
     
-    Private _userTable As TempLogDataTable
+    Private _tempLogTable As TempLogDataTable
     
-    Private _itemTable As UsersDataTable
+    Private _usersTable As UsersDataTable
     
-    Private _categoryTable As Stock_AlertDataTable
+    Private _stock_AlertTable As Stock_AlertDataTable
     
-    Private _errorTable As ProductsDataTable
+    Private _productsTable As ProductsDataTable
     
-    Private _stateTable As TransactionsDataTable
+    Private _transactionsTable As TransactionsDataTable
     
     Private _schemaSerializationMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
     
@@ -108,7 +108,7 @@ Partial Public NotInheritable Class MainDataSet
     End Sub
     
     Public Function GetBranchesTable() As BranchesDataTable
-        Return Me._logTable
+        Return Me._branchesTable
     End Function
     
     Public Function GetInfoTable() As InfoDataTable
@@ -116,7 +116,7 @@ Partial Public NotInheritable Class MainDataSet
     End Function
     
     Public Function GetLogTable() As LogDataTable
-        Return Me._tempLogTable
+        Return Me._logTable
     End Function
     
     Public Function GetSettingsTable() As SettingsDataTable
@@ -124,27 +124,27 @@ Partial Public NotInheritable Class MainDataSet
     End Function
     
     Public Function GetStock_CardTable() As Stock_CardDataTable
-        Return Me._entryTable
+        Return Me._stock_CardTable
     End Function
     
     Public Function GetTempLogTable() As TempLogDataTable
-        Return Me._userTable
+        Return Me._tempLogTable
     End Function
     
     Public Function GetUsersTable() As UsersDataTable
-        Return Me._itemTable
+        Return Me._usersTable
     End Function
     
     Public Function GetStock_AlertTable() As Stock_AlertDataTable
-        Return Me._categoryTable
+        Return Me._stock_AlertTable
     End Function
     
     Public Function GetProductsTable() As ProductsDataTable
-        Return Me._errorTable
+        Return Me._productsTable
     End Function
     
     Public Function GetTransactionsTable() As TransactionsDataTable
-        Return Me._stateTable
+        Return Me._transactionsTable
     End Function
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -257,10 +257,10 @@ Partial Public NotInheritable Class MainDataSet
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Friend Sub BindTables(ByVal initTable As Boolean)
-        Me._logTable = CType(Me.Tables(ResourceStrings.GetString(1040305855)),BranchesDataTable)
+        Me._branchesTable = CType(Me.Tables(ResourceStrings.GetString(1040305855)),BranchesDataTable)
         If (initTable = true) Then
-            If (Not (Me._logTable) Is Nothing) Then
-                Me._logTable.InitVars
+            If (Not (Me._branchesTable) Is Nothing) Then
+                Me._branchesTable.InitVars
             End If
         End If
         Me._infoTable = CType(Me.Tables(ResourceStrings.GetString(1040311997)),InfoDataTable)
@@ -269,10 +269,10 @@ Partial Public NotInheritable Class MainDataSet
                 Me._infoTable.InitVars
             End If
         End If
-        Me._tempLogTable = CType(Me.Tables(ResourceStrings.GetString(1040316457)),LogDataTable)
+        Me._logTable = CType(Me.Tables(ResourceStrings.GetString(1040316457)),LogDataTable)
         If (initTable = true) Then
-            If (Not (Me._tempLogTable) Is Nothing) Then
-                Me._tempLogTable.InitVars
+            If (Not (Me._logTable) Is Nothing) Then
+                Me._logTable.InitVars
             End If
         End If
         Me._settingsTable = CType(Me.Tables(ResourceStrings.GetString(1040307964)),SettingsDataTable)
@@ -281,40 +281,40 @@ Partial Public NotInheritable Class MainDataSet
                 Me._settingsTable.InitVars
             End If
         End If
-        Me._entryTable = CType(Me.Tables(ResourceStrings.GetString(1040312030)),Stock_CardDataTable)
+        Me._stock_CardTable = CType(Me.Tables(ResourceStrings.GetString(1040312030)),Stock_CardDataTable)
         If (initTable = true) Then
-            If (Not (Me._entryTable) Is Nothing) Then
-                Me._entryTable.InitVars
+            If (Not (Me._stock_CardTable) Is Nothing) Then
+                Me._stock_CardTable.InitVars
             End If
         End If
-        Me._userTable = CType(Me.Tables(ResourceStrings.GetString(1040312047)),TempLogDataTable)
+        Me._tempLogTable = CType(Me.Tables(ResourceStrings.GetString(1040312047)),TempLogDataTable)
         If (initTable = true) Then
-            If (Not (Me._userTable) Is Nothing) Then
-                Me._userTable.InitVars
+            If (Not (Me._tempLogTable) Is Nothing) Then
+                Me._tempLogTable.InitVars
             End If
         End If
-        Me._itemTable = CType(Me.Tables(ResourceStrings.GetString(1040317164)),UsersDataTable)
+        Me._usersTable = CType(Me.Tables(ResourceStrings.GetString(1040317164)),UsersDataTable)
         If (initTable = true) Then
-            If (Not (Me._itemTable) Is Nothing) Then
-                Me._itemTable.InitVars
+            If (Not (Me._usersTable) Is Nothing) Then
+                Me._usersTable.InitVars
             End If
         End If
-        Me._categoryTable = CType(Me.Tables(ResourceStrings.GetString(1040311984)),Stock_AlertDataTable)
+        Me._stock_AlertTable = CType(Me.Tables(ResourceStrings.GetString(1040311984)),Stock_AlertDataTable)
         If (initTable = true) Then
-            If (Not (Me._categoryTable) Is Nothing) Then
-                Me._categoryTable.InitVars
+            If (Not (Me._stock_AlertTable) Is Nothing) Then
+                Me._stock_AlertTable.InitVars
             End If
         End If
-        Me._errorTable = CType(Me.Tables(ResourceStrings.GetString(1040305621)),ProductsDataTable)
+        Me._productsTable = CType(Me.Tables(ResourceStrings.GetString(1040305621)),ProductsDataTable)
         If (initTable = true) Then
-            If (Not (Me._errorTable) Is Nothing) Then
-                Me._errorTable.InitVars
+            If (Not (Me._productsTable) Is Nothing) Then
+                Me._productsTable.InitVars
             End If
         End If
-        Me._stateTable = CType(Me.Tables(ResourceStrings.GetString(1040316553)),TransactionsDataTable)
+        Me._transactionsTable = CType(Me.Tables(ResourceStrings.GetString(1040316553)),TransactionsDataTable)
         If (initTable = true) Then
-            If (Not (Me._stateTable) Is Nothing) Then
-                Me._stateTable.InitializeVars
+            If (Not (Me._transactionsTable) Is Nothing) Then
+                Me._transactionsTable.InitializeVars
             End If
         End If
     End Sub
@@ -326,26 +326,26 @@ Partial Public NotInheritable Class MainDataSet
         Me.Namespace = ResourceStrings.GetString(1040290616)
         Me.EnforceConstraints = true
         Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
-        Me._logTable = New BranchesDataTable()
-        Me.Tables.Add(Me._logTable)
+        Me._branchesTable = New BranchesDataTable()
+        Me.Tables.Add(Me._branchesTable)
         Me._infoTable = New InfoDataTable()
         Me.Tables.Add(Me._infoTable)
-        Me._tempLogTable = New LogDataTable()
-        Me.Tables.Add(Me._tempLogTable)
+        Me._logTable = New LogDataTable()
+        Me.Tables.Add(Me._logTable)
         Me._settingsTable = New SettingsDataTable()
         Me.Tables.Add(Me._settingsTable)
-        Me._entryTable = New Stock_CardDataTable()
-        Me.Tables.Add(Me._entryTable)
-        Me._userTable = New TempLogDataTable()
-        Me.Tables.Add(Me._userTable)
-        Me._itemTable = New UsersDataTable()
-        Me.Tables.Add(Me._itemTable)
-        Me._categoryTable = New Stock_AlertDataTable()
-        Me.Tables.Add(Me._categoryTable)
-        Me._errorTable = New ProductsDataTable()
-        Me.Tables.Add(Me._errorTable)
-        Me._stateTable = New TransactionsDataTable()
-        Me.Tables.Add(Me._stateTable)
+        Me._stock_CardTable = New Stock_CardDataTable()
+        Me.Tables.Add(Me._stock_CardTable)
+        Me._tempLogTable = New TempLogDataTable()
+        Me.Tables.Add(Me._tempLogTable)
+        Me._usersTable = New UsersDataTable()
+        Me.Tables.Add(Me._usersTable)
+        Me._stock_AlertTable = New Stock_AlertDataTable()
+        Me.Tables.Add(Me._stock_AlertTable)
+        Me._productsTable = New ProductsDataTable()
+        Me.Tables.Add(Me._productsTable)
+        Me._transactionsTable = New TransactionsDataTable()
+        Me.Tables.Add(Me._transactionsTable)
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _

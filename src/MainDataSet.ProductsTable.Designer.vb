@@ -216,13 +216,13 @@ Partial Public NotInheritable Class MainDataSet
         
         Private _priceColumn As Global.System.Data.DataColumn
         
-        Private _productsRowChanging As LogRowDeletedHandler
+        Private _productsRowChanging As ProductsRowChangeEventHandler
         
-        Private _productsRowChanged As LogRowDeletedHandler
+        Private _productsRowChanged As ProductsRowChangeEventHandler
         
-        Private _productsRowDeleting As LogRowDeletedHandler
+        Private _productsRowDeleting As ProductsRowChangeEventHandler
         
-        Private _productsRowDeleted As LogRowDeletedHandler
+        Private _productsRowDeleted As ProductsRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub New()
@@ -294,50 +294,50 @@ Partial Public NotInheritable Class MainDataSet
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddProductsRowChanging(ByVal e As LogRowDeletedHandler)
-            Me._productsRowChanging = CType(Global.System.Delegate.Combine(Me._productsRowChanging, e),LogRowDeletedHandler)
+        Public Sub AddProductsRowChanging(ByVal e As ProductsRowChangeEventHandler)
+            Me._productsRowChanging = CType(Global.System.Delegate.Combine(Me._productsRowChanging, e),ProductsRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveProductsRowChanging(ByVal e As LogRowDeletedHandler)
-            Me._productsRowChanging = CType(Global.System.Delegate.Remove(Me._productsRowChanging, e),LogRowDeletedHandler)
+        Public Sub RemoveProductsRowChanging(ByVal e As ProductsRowChangeEventHandler)
+            Me._productsRowChanging = CType(Global.System.Delegate.Remove(Me._productsRowChanging, e),ProductsRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddProductsRowChanged(ByVal e As LogRowDeletedHandler)
-            Me._productsRowChanged = CType(Global.System.Delegate.Combine(Me._productsRowChanged, e),LogRowDeletedHandler)
+        Public Sub AddProductsRowChanged(ByVal e As ProductsRowChangeEventHandler)
+            Me._productsRowChanged = CType(Global.System.Delegate.Combine(Me._productsRowChanged, e),ProductsRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveProductsRowChanged(ByVal e As LogRowDeletedHandler)
-            Me._productsRowChanged = CType(Global.System.Delegate.Remove(Me._productsRowChanged, e),LogRowDeletedHandler)
+        Public Sub RemoveProductsRowChanged(ByVal e As ProductsRowChangeEventHandler)
+            Me._productsRowChanged = CType(Global.System.Delegate.Remove(Me._productsRowChanged, e),ProductsRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddProductsRowDeleting(ByVal e As LogRowDeletedHandler)
-            Me._productsRowDeleting = CType(Global.System.Delegate.Combine(Me._productsRowDeleting, e),LogRowDeletedHandler)
+        Public Sub AddProductsRowDeleting(ByVal e As ProductsRowChangeEventHandler)
+            Me._productsRowDeleting = CType(Global.System.Delegate.Combine(Me._productsRowDeleting, e),ProductsRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveProductsRowDeleting(ByVal e As LogRowDeletedHandler)
-            Me._productsRowDeleting = CType(Global.System.Delegate.Remove(Me._productsRowDeleting, e),LogRowDeletedHandler)
+        Public Sub RemoveProductsRowDeleting(ByVal e As ProductsRowChangeEventHandler)
+            Me._productsRowDeleting = CType(Global.System.Delegate.Remove(Me._productsRowDeleting, e),ProductsRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddProductsRowDeleted(ByVal e As LogRowDeletedHandler)
-            Me._productsRowDeleted = CType(Global.System.Delegate.Combine(Me._productsRowDeleted, e),LogRowDeletedHandler)
+        Public Sub AddProductsRowDeleted(ByVal e As ProductsRowChangeEventHandler)
+            Me._productsRowDeleted = CType(Global.System.Delegate.Combine(Me._productsRowDeleted, e),ProductsRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveProductsRowDeleted(ByVal e As LogRowDeletedHandler)
-            Me._productsRowDeleted = CType(Global.System.Delegate.Remove(Me._productsRowDeleted, e),LogRowDeletedHandler)
+        Public Sub RemoveProductsRowDeleted(ByVal e As ProductsRowChangeEventHandler)
+            Me._productsRowDeleted = CType(Global.System.Delegate.Remove(Me._productsRowDeleted, e),ProductsRowChangeEventHandler)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _

@@ -13,13 +13,13 @@ Partial Public Class MainDataSet
     
     Public Delegate Sub TempLogRowChangeHandler(ByVal sender As Object, ByVal e As TempLogRowChangeEvent)
     
-    Public Delegate Sub TransactionsRowChangeHandler(ByVal sender As Object, ByVal e As UsersRowChangeEvent)
+    Public Delegate Sub UsersRowChangeEventHandler(ByVal sender As Object, ByVal e As UsersRowChangeEvent)
     
     Public Delegate Sub StockAlertRowChangeEventHandler(ByVal sender As Object, ByVal e As StockAlertRowChangeEvent)
     
-    Public Delegate Sub LogRowDeletedHandler(ByVal sender As Object, ByVal e As ProductsRowChangeEvent)
+    Public Delegate Sub ProductsRowChangeEventHandler(ByVal sender As Object, ByVal e As ProductsRowChangeEvent)
     
-    Public Delegate Sub ProductsRowDeletedHandler(ByVal sender As Object, ByVal e As TransactionsRowChangeEvent)
+    Public Delegate Sub TransactionsRowChangeEventHandler(ByVal sender As Object, ByVal e As TransactionsRowChangeEvent)
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "2.0.0.0")>  _
     Public Class LogRow

@@ -512,13 +512,13 @@ Partial Public NotInheritable Class MainDataSet
         
         Private _code10Column As Global.System.Data.DataColumn
         
-        Private _userRowChangingHandler As TransactionsRowChangeHandler
+        Private _userRowChangingHandler As UsersRowChangeEventHandler
         
-        Private _userRowChangedHandler As TransactionsRowChangeHandler
+        Private _userRowChangedHandler As UsersRowChangeEventHandler
         
-        Private _userRowDeletingHandler As TransactionsRowChangeHandler
+        Private _userRowDeletingHandler As UsersRowChangeEventHandler
         
-        Private _userRowDeletedHandler As TransactionsRowChangeHandler
+        Private _userRowDeletedHandler As UsersRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub New()
@@ -622,50 +622,50 @@ Partial Public NotInheritable Class MainDataSet
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddRowChangingHandler(ByVal handler As TransactionsRowChangeHandler)
-            Me._userRowChangingHandler = CType(Global.System.Delegate.Combine(Me._userRowChangingHandler, handler),TransactionsRowChangeHandler)
+        Public Sub AddRowChangingHandler(ByVal handler As UsersRowChangeEventHandler)
+            Me._userRowChangingHandler = CType(Global.System.Delegate.Combine(Me._userRowChangingHandler, handler),UsersRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveRowChangingHandler(ByVal handler As TransactionsRowChangeHandler)
-            Me._userRowChangingHandler = CType(Global.System.Delegate.Remove(Me._userRowChangingHandler, handler),TransactionsRowChangeHandler)
+        Public Sub RemoveRowChangingHandler(ByVal handler As UsersRowChangeEventHandler)
+            Me._userRowChangingHandler = CType(Global.System.Delegate.Remove(Me._userRowChangingHandler, handler),UsersRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddRowChangedHandler(ByVal handler As TransactionsRowChangeHandler)
-            Me._userRowChangedHandler = CType(Global.System.Delegate.Combine(Me._userRowChangedHandler, handler),TransactionsRowChangeHandler)
+        Public Sub AddRowChangedHandler(ByVal handler As UsersRowChangeEventHandler)
+            Me._userRowChangedHandler = CType(Global.System.Delegate.Combine(Me._userRowChangedHandler, handler),UsersRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveRowChangedHandler(ByVal handler As TransactionsRowChangeHandler)
-            Me._userRowChangedHandler = CType(Global.System.Delegate.Remove(Me._userRowChangedHandler, handler),TransactionsRowChangeHandler)
+        Public Sub RemoveRowChangedHandler(ByVal handler As UsersRowChangeEventHandler)
+            Me._userRowChangedHandler = CType(Global.System.Delegate.Remove(Me._userRowChangedHandler, handler),UsersRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddRowDeletingHandler(ByVal handler As TransactionsRowChangeHandler)
-            Me._userRowDeletingHandler = CType(Global.System.Delegate.Combine(Me._userRowDeletingHandler, handler),TransactionsRowChangeHandler)
+        Public Sub AddRowDeletingHandler(ByVal handler As UsersRowChangeEventHandler)
+            Me._userRowDeletingHandler = CType(Global.System.Delegate.Combine(Me._userRowDeletingHandler, handler),UsersRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveRowDeletingHandler(ByVal handler As TransactionsRowChangeHandler)
-            Me._userRowDeletingHandler = CType(Global.System.Delegate.Remove(Me._userRowDeletingHandler, handler),TransactionsRowChangeHandler)
+        Public Sub RemoveRowDeletingHandler(ByVal handler As UsersRowChangeEventHandler)
+            Me._userRowDeletingHandler = CType(Global.System.Delegate.Remove(Me._userRowDeletingHandler, handler),UsersRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddRowDeletedHandler(ByVal handler As TransactionsRowChangeHandler)
-            Me._userRowDeletedHandler = CType(Global.System.Delegate.Combine(Me._userRowDeletedHandler, handler),TransactionsRowChangeHandler)
+        Public Sub AddRowDeletedHandler(ByVal handler As UsersRowChangeEventHandler)
+            Me._userRowDeletedHandler = CType(Global.System.Delegate.Combine(Me._userRowDeletedHandler, handler),UsersRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveRowDeletedHandler(ByVal handler As TransactionsRowChangeHandler)
-            Me._userRowDeletedHandler = CType(Global.System.Delegate.Remove(Me._userRowDeletedHandler, handler),TransactionsRowChangeHandler)
+        Public Sub RemoveRowDeletedHandler(ByVal handler As UsersRowChangeEventHandler)
+            Me._userRowDeletedHandler = CType(Global.System.Delegate.Remove(Me._userRowDeletedHandler, handler),UsersRowChangeEventHandler)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _

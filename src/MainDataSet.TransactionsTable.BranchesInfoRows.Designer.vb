@@ -190,13 +190,13 @@ Partial Public NotInheritable Class MainDataSet
         
         Private _totalColumn As Global.System.Data.DataColumn
         
-        Private _rowChangingHandler As ProductsRowDeletedHandler
+        Private _rowChangingHandler As TransactionsRowChangeEventHandler
         
-        Private _rowChangedHandler As ProductsRowDeletedHandler
+        Private _rowChangedHandler As TransactionsRowChangeEventHandler
         
-        Private _rowDeletingHandler As ProductsRowDeletedHandler
+        Private _rowDeletingHandler As TransactionsRowChangeEventHandler
         
-        Private _rowDeletedHandler As ProductsRowDeletedHandler
+        Private _rowDeletedHandler As TransactionsRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub New()
@@ -284,50 +284,50 @@ Partial Public NotInheritable Class MainDataSet
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddRowChangingHandler(ByVal handler As ProductsRowDeletedHandler)
-            Me._rowChangingHandler = CType(Global.System.Delegate.Combine(Me._rowChangingHandler, handler),ProductsRowDeletedHandler)
+        Public Sub AddRowChangingHandler(ByVal handler As TransactionsRowChangeEventHandler)
+            Me._rowChangingHandler = CType(Global.System.Delegate.Combine(Me._rowChangingHandler, handler),TransactionsRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveRowChangingHandler(ByVal handler As ProductsRowDeletedHandler)
-            Me._rowChangingHandler = CType(Global.System.Delegate.Remove(Me._rowChangingHandler, handler),ProductsRowDeletedHandler)
+        Public Sub RemoveRowChangingHandler(ByVal handler As TransactionsRowChangeEventHandler)
+            Me._rowChangingHandler = CType(Global.System.Delegate.Remove(Me._rowChangingHandler, handler),TransactionsRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddRowChangedHandler(ByVal handler As ProductsRowDeletedHandler)
-            Me._rowChangedHandler = CType(Global.System.Delegate.Combine(Me._rowChangedHandler, handler),ProductsRowDeletedHandler)
+        Public Sub AddRowChangedHandler(ByVal handler As TransactionsRowChangeEventHandler)
+            Me._rowChangedHandler = CType(Global.System.Delegate.Combine(Me._rowChangedHandler, handler),TransactionsRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveRowChangedHandler(ByVal handler As ProductsRowDeletedHandler)
-            Me._rowChangedHandler = CType(Global.System.Delegate.Remove(Me._rowChangedHandler, handler),ProductsRowDeletedHandler)
+        Public Sub RemoveRowChangedHandler(ByVal handler As TransactionsRowChangeEventHandler)
+            Me._rowChangedHandler = CType(Global.System.Delegate.Remove(Me._rowChangedHandler, handler),TransactionsRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddRowDeletingHandler(ByVal handler As ProductsRowDeletedHandler)
-            Me._rowDeletingHandler = CType(Global.System.Delegate.Combine(Me._rowDeletingHandler, handler),ProductsRowDeletedHandler)
+        Public Sub AddRowDeletingHandler(ByVal handler As TransactionsRowChangeEventHandler)
+            Me._rowDeletingHandler = CType(Global.System.Delegate.Combine(Me._rowDeletingHandler, handler),TransactionsRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveRowDeletingHandler(ByVal handler As ProductsRowDeletedHandler)
-            Me._rowDeletingHandler = CType(Global.System.Delegate.Remove(Me._rowDeletingHandler, handler),ProductsRowDeletedHandler)
+        Public Sub RemoveRowDeletingHandler(ByVal handler As TransactionsRowChangeEventHandler)
+            Me._rowDeletingHandler = CType(Global.System.Delegate.Remove(Me._rowDeletingHandler, handler),TransactionsRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddRowDeletedHandler(ByVal handler As ProductsRowDeletedHandler)
-            Me._rowDeletedHandler = CType(Global.System.Delegate.Combine(Me._rowDeletedHandler, handler),ProductsRowDeletedHandler)
+        Public Sub AddRowDeletedHandler(ByVal handler As TransactionsRowChangeEventHandler)
+            Me._rowDeletedHandler = CType(Global.System.Delegate.Combine(Me._rowDeletedHandler, handler),TransactionsRowChangeEventHandler)
         End Sub
         
         <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.Synchronized),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveRowDeletedHandler(ByVal handler As ProductsRowDeletedHandler)
-            Me._rowDeletedHandler = CType(Global.System.Delegate.Remove(Me._rowDeletedHandler, handler),ProductsRowDeletedHandler)
+        Public Sub RemoveRowDeletedHandler(ByVal handler As TransactionsRowChangeEventHandler)
+            Me._rowDeletedHandler = CType(Global.System.Delegate.Remove(Me._rowDeletedHandler, handler),TransactionsRowChangeEventHandler)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -445,7 +445,7 @@ Partial Public NotInheritable Class MainDataSet
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
             If (Not (Me._rowChangedHandler) Is Nothing) Then
-                Dim handler As ProductsRowDeletedHandler = Me._rowChangedHandler
+                Dim handler As TransactionsRowChangeEventHandler = Me._rowChangedHandler
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New TransactionsRowChangeEvent(CType(e.Row,TransactionsRow), e.Action))
                 End If
@@ -456,7 +456,7 @@ Partial Public NotInheritable Class MainDataSet
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
             If (Not (Me._rowChangingHandler) Is Nothing) Then
-                Dim handler As ProductsRowDeletedHandler = Me._rowChangingHandler
+                Dim handler As TransactionsRowChangeEventHandler = Me._rowChangingHandler
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New TransactionsRowChangeEvent(CType(e.Row,TransactionsRow), e.Action))
                 End If
@@ -467,7 +467,7 @@ Partial Public NotInheritable Class MainDataSet
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
             If (Not (Me._rowDeletedHandler) Is Nothing) Then
-                Dim handler As ProductsRowDeletedHandler = Me._rowDeletedHandler
+                Dim handler As TransactionsRowChangeEventHandler = Me._rowDeletedHandler
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New TransactionsRowChangeEvent(CType(e.Row,TransactionsRow), e.Action))
                 End If
@@ -478,7 +478,7 @@ Partial Public NotInheritable Class MainDataSet
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
             If (Not (Me._rowDeletingHandler) Is Nothing) Then
-                Dim handler As ProductsRowDeletedHandler = Me._rowDeletingHandler
+                Dim handler As TransactionsRowChangeEventHandler = Me._rowDeletingHandler
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New TransactionsRowChangeEvent(CType(e.Row,TransactionsRow), e.Action))
                 End If

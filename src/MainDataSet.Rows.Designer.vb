@@ -825,10 +825,10 @@ Partial Public Class MainDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property UserName() As String
             Get
-                Return CType(Me(Me._usersTable.GetLoginColumn()),String)
+                Return CType(Me(Me._usersTable.GetUserNameColumn()),String)
             End Get
             Set
-                Me(Me._usersTable.GetLoginColumn()) = value
+                Me(Me._usersTable.GetUserNameColumn()) = value
             End Set
         End Property
         
@@ -845,120 +845,120 @@ Partial Public Class MainDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Admin() As String
             Get
-                Return CType(Me(Me._usersTable.GetEmailColumn()),String)
+                Return CType(Me(Me._usersTable.GetAdminColumn()),String)
             End Get
             Set
-                Me(Me._usersTable.GetEmailColumn()) = value
+                Me(Me._usersTable.GetAdminColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Full_Name() As String
             Get
-                Return CType(Me(Me._usersTable.GetPhoneColumn()),String)
+                Return CType(Me(Me._usersTable.GetFull_NameColumn()),String)
             End Get
             Set
-                Me(Me._usersTable.GetPhoneColumn()) = value
+                Me(Me._usersTable.GetFull_NameColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Purchases() As String
             Get
-                Return CType(Me(Me._usersTable.GetAddressColumn()),String)
+                Return CType(Me(Me._usersTable.GetPurchasesColumn()),String)
             End Get
             Set
-                Me(Me._usersTable.GetAddressColumn()) = value
+                Me(Me._usersTable.GetPurchasesColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Sales() As String
             Get
-                Return CType(Me(Me._usersTable.GetCityColumn()),String)
+                Return CType(Me(Me._usersTable.GetSalesColumn()),String)
             End Get
             Set
-                Me(Me._usersTable.GetCityColumn()) = value
+                Me(Me._usersTable.GetSalesColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Transfers() As String
             Get
-                Return CType(Me(Me._usersTable.GetRegionColumn()),String)
+                Return CType(Me(Me._usersTable.GetTransfersColumn()),String)
             End Get
             Set
-                Me(Me._usersTable.GetRegionColumn()) = value
+                Me(Me._usersTable.GetTransfersColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Export() As String
             Get
-                Return CType(Me(Me._usersTable.GetPostalCodeColumn()),String)
+                Return CType(Me(Me._usersTable.GetExportColumn()),String)
             End Get
             Set
-                Me(Me._usersTable.GetPostalCodeColumn()) = value
+                Me(Me._usersTable.GetExportColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Import() As String
             Get
-                Return CType(Me(Me._usersTable.GetCountryColumn()),String)
+                Return CType(Me(Me._usersTable.GetImportColumn()),String)
             End Get
             Set
-                Me(Me._usersTable.GetCountryColumn()) = value
+                Me(Me._usersTable.GetImportColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Backups() As String
             Get
-                Return CType(Me(Me._usersTable.GetFullNameColumn()),String)
+                Return CType(Me(Me._usersTable.GetBackupsColumn()),String)
             End Get
             Set
-                Me(Me._usersTable.GetFullNameColumn()) = value
+                Me(Me._usersTable.GetBackupsColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Restores() As String
             Get
-                Return CType(Me(Me._usersTable.GetRoleColumn()),String)
+                Return CType(Me(Me._usersTable.GetRestoresColumn()),String)
             End Get
             Set
-                Me(Me._usersTable.GetRoleColumn()) = value
+                Me(Me._usersTable.GetRestoresColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Deletes() As String
             Get
-                Return CType(Me(Me._usersTable.GetStatusColumn()),String)
+                Return CType(Me(Me._usersTable.GetDeletesColumn()),String)
             End Get
             Set
-                Me(Me._usersTable.GetStatusColumn()) = value
+                Me(Me._usersTable.GetDeletesColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Adds() As String
             Get
-                Return CType(Me(Me._usersTable.GetCreatedColumn()),String)
+                Return CType(Me(Me._usersTable.GetAddsColumn()),String)
             End Get
             Set
-                Me(Me._usersTable.GetCreatedColumn()) = value
+                Me(Me._usersTable.GetAddsColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Edits() As String
             Get
-                Return CType(Me(Me._usersTable.GetNotesColumn()),String)
+                Return CType(Me(Me._usersTable.GetEditsColumn()),String)
             End Get
             Set
-                Me(Me._usersTable.GetNotesColumn()) = value
+                Me(Me._usersTable.GetEditsColumn()) = value
             End Set
         End Property
     End Class

@@ -556,7 +556,7 @@ Partial Public NotInheritable Class MainDataSet
             Return Me._idColumn
         End Function
         
-        Public Function GetLoginColumn() As Global.System.Data.DataColumn
+        Public Function GetUserNameColumn() As Global.System.Data.DataColumn
             Return Me._loginColumn
         End Function
         
@@ -564,51 +564,51 @@ Partial Public NotInheritable Class MainDataSet
             Return Me._passwordColumn
         End Function
         
-        Public Function GetEmailColumn() As Global.System.Data.DataColumn
+        Public Function GetAdminColumn() As Global.System.Data.DataColumn
             Return Me._emailColumn
         End Function
         
-        Public Function GetPhoneColumn() As Global.System.Data.DataColumn
+        Public Function GetFull_NameColumn() As Global.System.Data.DataColumn
             Return Me._fullNameColumn
         End Function
         
-        Public Function GetAddressColumn() As Global.System.Data.DataColumn
+        Public Function GetPurchasesColumn() As Global.System.Data.DataColumn
             Return Me._addressColumn
         End Function
         
-        Public Function GetCityColumn() As Global.System.Data.DataColumn
+        Public Function GetSalesColumn() As Global.System.Data.DataColumn
             Return Me._cityColumn
         End Function
         
-        Public Function GetRegionColumn() As Global.System.Data.DataColumn
+        Public Function GetTransfersColumn() As Global.System.Data.DataColumn
             Return Me._code3Column
         End Function
         
-        Public Function GetPostalCodeColumn() As Global.System.Data.DataColumn
+        Public Function GetExportColumn() As Global.System.Data.DataColumn
             Return Me._code4Column
         End Function
         
-        Public Function GetCountryColumn() As Global.System.Data.DataColumn
+        Public Function GetImportColumn() As Global.System.Data.DataColumn
             Return Me._code5Column
         End Function
         
-        Public Function GetFullNameColumn() As Global.System.Data.DataColumn
+        Public Function GetBackupsColumn() As Global.System.Data.DataColumn
             Return Me._code6Column
         End Function
         
-        Public Function GetRoleColumn() As Global.System.Data.DataColumn
+        Public Function GetRestoresColumn() As Global.System.Data.DataColumn
             Return Me._code7Column
         End Function
         
-        Public Function GetStatusColumn() As Global.System.Data.DataColumn
+        Public Function GetDeletesColumn() As Global.System.Data.DataColumn
             Return Me._code8Column
         End Function
         
-        Public Function GetCreatedColumn() As Global.System.Data.DataColumn
+        Public Function GetAddsColumn() As Global.System.Data.DataColumn
             Return Me._code9Column
         End Function
         
-        Public Function GetNotesColumn() As Global.System.Data.DataColumn
+        Public Function GetEditsColumn() As Global.System.Data.DataColumn
             Return Me._code10Column
         End Function
         

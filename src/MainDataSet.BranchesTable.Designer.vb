@@ -158,19 +158,19 @@ Partial Public NotInheritable Class MainDataSet
             Me.InitVars
         End Sub
         
-        Public Function GetFirstColumn() As Global.System.Data.DataColumn
+        Public Function GetIDColumn() As Global.System.Data.DataColumn
             Return Me._firstColumn
         End Function
         
-        Public Function GetSecondColumn() As Global.System.Data.DataColumn
+        Public Function GetBranch_IDColumn() As Global.System.Data.DataColumn
             Return Me._secondColumn
         End Function
         
-        Public Function GetThirdColumn() As Global.System.Data.DataColumn
+        Public Function GetNameColumn() As Global.System.Data.DataColumn
             Return Me._thirdColumn
         End Function
         
-        Public Function GetFourthColumn() As Global.System.Data.DataColumn
+        Public Function GetLocationColumn() As Global.System.Data.DataColumn
             Return Me._fourthColumn
         End Function
         
@@ -491,31 +491,31 @@ Partial Public NotInheritable Class MainDataSet
             Me.InitVars
         End Sub
         
-        Public Function GetFirstColumn() As Global.System.Data.DataColumn
+        Public Function GetIDColumn() As Global.System.Data.DataColumn
             Return Me._firstColumn
         End Function
         
-        Public Function GetSecondColumn() As Global.System.Data.DataColumn
+        Public Function GetDateColumn() As Global.System.Data.DataColumn
             Return Me._secondColumn
         End Function
         
-        Public Function GetThirdColumn() As Global.System.Data.DataColumn
+        Public Function GetTable_NameColumn() As Global.System.Data.DataColumn
             Return Me._thirdColumn
         End Function
         
-        Public Function GetFourthColumn() As Global.System.Data.DataColumn
+        Public Function GetActionColumn() As Global.System.Data.DataColumn
             Return Me._fourthColumn
         End Function
         
-        Public Function GetFifthColumn() As Global.System.Data.DataColumn
+        Public Function GetDetailsColumn() As Global.System.Data.DataColumn
             Return Me._fifthColumn
         End Function
         
-        Public Function GetSixthColumn() As Global.System.Data.DataColumn
+        Public Function GetUsernameColumn() As Global.System.Data.DataColumn
             Return Me._sixthColumn
         End Function
         
-        Public Function GetSeventhColumn() As Global.System.Data.DataColumn
+        Public Function GetUniqueIDColumn() As Global.System.Data.DataColumn
             Return Me._seventhColumn
         End Function
         

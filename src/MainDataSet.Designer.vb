@@ -637,19 +637,19 @@ Partial Public NotInheritable Class MainDataSet
             Return Me._nameColumn
         End Function
         
-        Public Function GetDescriptionColumn() As Global.System.Data.DataColumn
+        Public Function GetAddressColumn() As Global.System.Data.DataColumn
             Return Me._descriptionColumn
         End Function
         
-        Public Function GetCodeColumn() As Global.System.Data.DataColumn
+        Public Function GetTelColumn() As Global.System.Data.DataColumn
             Return Me._codeColumn
         End Function
         
-        Public Function GetTypeColumn() As Global.System.Data.DataColumn
+        Public Function GetFaxColumn() As Global.System.Data.DataColumn
             Return Me._typeColumn
         End Function
         
-        Public Function GetStatusColumn() As Global.System.Data.DataColumn
+        Public Function GetEmailColumn() As Global.System.Data.DataColumn
             Return Me._statusColumn
         End Function
         

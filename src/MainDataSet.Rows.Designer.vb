@@ -36,7 +36,7 @@ Partial Public Class MainDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property ID() As Global.System.Guid
             Get
-                Dim value As Object = Me(Me._logTable.GetFirstColumn())
+                Dim value As Object = Me(Me._logTable.GetIDColumn())
                 If (value Is Nothing) Then
                     Return CType(Nothing,Global.System.Guid)
                 Else
@@ -44,37 +44,37 @@ Partial Public Class MainDataSet
                 End If
             End Get
             Set
-                Me(Me._logTable.GetFirstColumn()) = value
+                Me(Me._logTable.GetIDColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property _Date() As Date
             Get
-                Return CType(Me(Me._logTable.GetSecondColumn()),Date)
+                Return CType(Me(Me._logTable.GetDateColumn()),Date)
             End Get
             Set
-                Me(Me._logTable.GetSecondColumn()) = value
+                Me(Me._logTable.GetDateColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Table_Name() As String
             Get
-                Return CType(Me(Me._logTable.GetThirdColumn()),String)
+                Return CType(Me(Me._logTable.GetTable_NameColumn()),String)
             End Get
             Set
-                Me(Me._logTable.GetThirdColumn()) = value
+                Me(Me._logTable.GetTable_NameColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Action() As String
             Get
-                Return CType(Me(Me._logTable.GetFourthColumn()),String)
+                Return CType(Me(Me._logTable.GetActionColumn()),String)
             End Get
             Set
-                Me(Me._logTable.GetFourthColumn()) = value
+                Me(Me._logTable.GetActionColumn()) = value
             End Set
         End Property
         
@@ -82,23 +82,23 @@ Partial Public Class MainDataSet
         Public Property Details() As String
             Get
                 Try 
-                    Return CType(Me(Me._logTable.GetFifthColumn()),String)
+                    Return CType(Me(Me._logTable.GetDetailsColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("The value for column 'Details' in table 'Log' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._logTable.GetFifthColumn()) = value
+                Me(Me._logTable.GetDetailsColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Username() As String
             Get
-                Return CType(Me(Me._logTable.GetSixthColumn()),String)
+                Return CType(Me(Me._logTable.GetUsernameColumn()),String)
             End Get
             Set
-                Me(Me._logTable.GetSixthColumn()) = value
+                Me(Me._logTable.GetUsernameColumn()) = value
             End Set
         End Property
         
@@ -106,34 +106,34 @@ Partial Public Class MainDataSet
         Public Property UniqueID() As Global.System.Guid
             Get
                 Try 
-                    Return CType(Me(Me._logTable.GetSeventhColumn()),Global.System.Guid)
+                    Return CType(Me(Me._logTable.GetUniqueIDColumn()),Global.System.Guid)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("The value for column 'UniqueID' in table 'Log' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._logTable.GetSeventhColumn()) = value
+                Me(Me._logTable.GetUniqueIDColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Function IsDetailsNull() As Boolean
-            Return Me.IsNull(Me._logTable.GetFifthColumn())
+            Return Me.IsNull(Me._logTable.GetDetailsColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub SetDetailsNull()
-            Me(Me._logTable.GetFifthColumn()) = Global.System.Convert.DBNull
+            Me(Me._logTable.GetDetailsColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Function IsUniqueIDNull() As Boolean
-            Return Me.IsNull(Me._logTable.GetSeventhColumn())
+            Return Me.IsNull(Me._logTable.GetUniqueIDColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub SetUniqueIDNull()
-            Me(Me._logTable.GetSeventhColumn()) = Global.System.Convert.DBNull
+            Me(Me._logTable.GetUniqueIDColumn()) = Global.System.Convert.DBNull
         End Sub
     End Class
     
@@ -662,50 +662,50 @@ Partial Public Class MainDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Product_ID() As String
             Get
-                Return CType(Me(Me._transactionsTable.GetFirstTextColumn()),String)
+                Return CType(Me(Me._transactionsTable.GetProduct_IDColumn()),String)
             End Get
             Set
-                Me(Me._transactionsTable.GetFirstTextColumn()) = value
+                Me(Me._transactionsTable.GetProduct_IDColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Product_Name() As String
             Get
-                Return CType(Me(Me._transactionsTable.GetSecondTextColumn()),String)
+                Return CType(Me(Me._transactionsTable.GetProduct_NameColumn()),String)
             End Get
             Set
-                Me(Me._transactionsTable.GetSecondTextColumn()) = value
+                Me(Me._transactionsTable.GetProduct_NameColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Product_Description() As String
             Get
-                Return CType(Me(Me._transactionsTable.GetThirdTextColumn()),String)
+                Return CType(Me(Me._transactionsTable.GetProduct_DescriptionColumn()),String)
             End Get
             Set
-                Me(Me._transactionsTable.GetThirdTextColumn()) = value
+                Me(Me._transactionsTable.GetProduct_DescriptionColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Transaction_Type() As String
             Get
-                Return CType(Me(Me._transactionsTable.GetFourthTextColumn()),String)
+                Return CType(Me(Me._transactionsTable.GetTransaction_TypeColumn()),String)
             End Get
             Set
-                Me(Me._transactionsTable.GetFourthTextColumn()) = value
+                Me(Me._transactionsTable.GetTransaction_TypeColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Units() As Integer
             Get
-                Return CType(Me(Me._transactionsTable.GetCountColumn()),Integer)
+                Return CType(Me(Me._transactionsTable.GetUnitsColumn()),Integer)
             End Get
             Set
-                Me(Me._transactionsTable.GetCountColumn()) = value
+                Me(Me._transactionsTable.GetUnitsColumn()) = value
             End Set
         End Property
         
@@ -713,23 +713,23 @@ Partial Public Class MainDataSet
         Public Property Origin_ID() As String
             Get
                 Try 
-                    Return CType(Me(Me._transactionsTable.GetFifthTextColumn()),String)
+                    Return CType(Me(Me._transactionsTable.GetOrigin_IDColumn()),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("The value for column 'Origin_ID' in table 'Transactions' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._transactionsTable.GetFifthTextColumn()) = value
+                Me(Me._transactionsTable.GetOrigin_IDColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Destination_ID() As String
             Get
-                Return CType(Me(Me._transactionsTable.GetSixthTextColumn()),String)
+                Return CType(Me(Me._transactionsTable.GetDestination_IDColumn()),String)
             End Get
             Set
-                Me(Me._transactionsTable.GetSixthTextColumn()) = value
+                Me(Me._transactionsTable.GetDestination_IDColumn()) = value
             End Set
         End Property
         
@@ -737,13 +737,13 @@ Partial Public Class MainDataSet
         Public Property Price() As Decimal
             Get
                 Try 
-                    Return CType(Me(Me._transactionsTable.GetAmountColumn()),Decimal)
+                    Return CType(Me(Me._transactionsTable.GetPriceColumn()),Decimal)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("The value for column 'Price' in table 'Transactions' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._transactionsTable.GetAmountColumn()) = value
+                Me(Me._transactionsTable.GetPriceColumn()) = value
             End Set
         End Property
         
@@ -751,44 +751,44 @@ Partial Public Class MainDataSet
         Public Property Sale_Value() As Decimal
             Get
                 Try 
-                    Return CType(Me(Me._transactionsTable.GetTotalColumn()),Decimal)
+                    Return CType(Me(Me._transactionsTable.GetSale_ValueColumn()),Decimal)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("The value for column 'Sale_Value' in table 'Transactions' is DBNull.", e)
                 End Try
             End Get
             Set
-                Me(Me._transactionsTable.GetTotalColumn()) = value
+                Me(Me._transactionsTable.GetSale_ValueColumn()) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Function IsOrigin_IDNull() As Boolean
-            Return Me.IsNull(Me._transactionsTable.GetFifthTextColumn())
+            Return Me.IsNull(Me._transactionsTable.GetOrigin_IDColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub SetOrigin_IDNull()
-            Me(Me._transactionsTable.GetFifthTextColumn()) = Global.System.Convert.DBNull
+            Me(Me._transactionsTable.GetOrigin_IDColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Function IsPriceNull() As Boolean
-            Return Me.IsNull(Me._transactionsTable.GetAmountColumn())
+            Return Me.IsNull(Me._transactionsTable.GetPriceColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub SetPriceNull()
-            Me(Me._transactionsTable.GetAmountColumn()) = Global.System.Convert.DBNull
+            Me(Me._transactionsTable.GetPriceColumn()) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Function IsSale_ValueNull() As Boolean
-            Return Me.IsNull(Me._transactionsTable.GetTotalColumn())
+            Return Me.IsNull(Me._transactionsTable.GetSale_ValueColumn())
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub SetSale_ValueNull()
-            Me(Me._transactionsTable.GetTotalColumn()) = Global.System.Convert.DBNull
+            Me(Me._transactionsTable.GetSale_ValueColumn()) = Global.System.Convert.DBNull
         End Sub
     End Class
     

@@ -238,39 +238,39 @@ Partial Public NotInheritable Class MainDataSet
             Return Me._dateColumn
         End Function
         
-        Public Function GetFirstTextColumn() As Global.System.Data.DataColumn
+        Public Function GetProduct_IDColumn() As Global.System.Data.DataColumn
             Return Me._firstTextColumn
         End Function
         
-        Public Function GetSecondTextColumn() As Global.System.Data.DataColumn
+        Public Function GetProduct_NameColumn() As Global.System.Data.DataColumn
             Return Me._secondTextColumn
         End Function
         
-        Public Function GetThirdTextColumn() As Global.System.Data.DataColumn
+        Public Function GetProduct_DescriptionColumn() As Global.System.Data.DataColumn
             Return Me._thirdTextColumn
         End Function
         
-        Public Function GetFourthTextColumn() As Global.System.Data.DataColumn
+        Public Function GetTransaction_TypeColumn() As Global.System.Data.DataColumn
             Return Me._fourthTextColumn
         End Function
         
-        Public Function GetCountColumn() As Global.System.Data.DataColumn
+        Public Function GetUnitsColumn() As Global.System.Data.DataColumn
             Return Me._countColumn
         End Function
         
-        Public Function GetFifthTextColumn() As Global.System.Data.DataColumn
+        Public Function GetOrigin_IDColumn() As Global.System.Data.DataColumn
             Return Me._fifthTextColumn
         End Function
         
-        Public Function GetSixthTextColumn() As Global.System.Data.DataColumn
+        Public Function GetDestination_IDColumn() As Global.System.Data.DataColumn
             Return Me._sixthTextColumn
         End Function
         
-        Public Function GetAmountColumn() As Global.System.Data.DataColumn
+        Public Function GetPriceColumn() As Global.System.Data.DataColumn
             Return Me._amountColumn
         End Function
         
-        Public Function GetTotalColumn() As Global.System.Data.DataColumn
+        Public Function GetSale_ValueColumn() As Global.System.Data.DataColumn
             Return Me._totalColumn
         End Function
         
@@ -601,40 +601,40 @@ Partial Public NotInheritable Class MainDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property ID() As Global.System.Guid
             Get
-                Return CType(Me(Me._branchesTable.GetFirstColumn),Global.System.Guid)
+                Return CType(Me(Me._branchesTable.GetIDColumn),Global.System.Guid)
             End Get
             Set
-                Me(Me._branchesTable.GetFirstColumn) = value
+                Me(Me._branchesTable.GetIDColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Branch_ID() As String
             Get
-                Return CType(Me(Me._branchesTable.GetSecondColumn),String)
+                Return CType(Me(Me._branchesTable.GetBranch_IDColumn),String)
             End Get
             Set
-                Me(Me._branchesTable.GetSecondColumn) = value
+                Me(Me._branchesTable.GetBranch_IDColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Name() As String
             Get
-                Return CType(Me(Me._branchesTable.GetThirdColumn),String)
+                Return CType(Me(Me._branchesTable.GetNameColumn),String)
             End Get
             Set
-                Me(Me._branchesTable.GetThirdColumn) = value
+                Me(Me._branchesTable.GetNameColumn) = value
             End Set
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property Location() As String
             Get
-                Return CType(Me(Me._branchesTable.GetFourthColumn),String)
+                Return CType(Me(Me._branchesTable.GetLocationColumn),String)
             End Get
             Set
-                Me(Me._branchesTable.GetFourthColumn) = value
+                Me(Me._branchesTable.GetLocationColumn) = value
             End Set
         End Property
     End Class
@@ -682,13 +682,13 @@ Partial Public NotInheritable Class MainDataSet
         Public Property Address() As String
             Get
                 Try 
-                    Return CType(Me(Me._infoTable.GetDescriptionColumn),String)
+                    Return CType(Me(Me._infoTable.GetAddressColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.GetString(1040291730), e)
                 End Try
             End Get
             Set
-                Me(Me._infoTable.GetDescriptionColumn) = value
+                Me(Me._infoTable.GetAddressColumn) = value
             End Set
         End Property
         
@@ -696,13 +696,13 @@ Partial Public NotInheritable Class MainDataSet
         Public Property Tel() As String
             Get
                 Try 
-                    Return CType(Me(Me._infoTable.GetCodeColumn),String)
+                    Return CType(Me(Me._infoTable.GetTelColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.GetString(1040291794), e)
                 End Try
             End Get
             Set
-                Me(Me._infoTable.GetCodeColumn) = value
+                Me(Me._infoTable.GetTelColumn) = value
             End Set
         End Property
         
@@ -710,13 +710,13 @@ Partial Public NotInheritable Class MainDataSet
         Public Property Fax() As String
             Get
                 Try 
-                    Return CType(Me(Me._infoTable.GetTypeColumn),String)
+                    Return CType(Me(Me._infoTable.GetFaxColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.GetString(1040291606), e)
                 End Try
             End Get
             Set
-                Me(Me._infoTable.GetTypeColumn) = value
+                Me(Me._infoTable.GetFaxColumn) = value
             End Set
         End Property
         
@@ -724,13 +724,13 @@ Partial Public NotInheritable Class MainDataSet
         Public Property email() As String
             Get
                 Try 
-                    Return CType(Me(Me._infoTable.GetStatusColumn),String)
+                    Return CType(Me(Me._infoTable.GetEmailColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException(StringResources.GetString(1040291674), e)
                 End Try
             End Get
             Set
-                Me(Me._infoTable.GetStatusColumn) = value
+                Me(Me._infoTable.GetEmailColumn) = value
             End Set
         End Property
         
@@ -746,42 +746,42 @@ Partial Public NotInheritable Class MainDataSet
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Function IsAddressNull() As Boolean
-            Return Me.IsNull(Me._infoTable.GetDescriptionColumn)
+            Return Me.IsNull(Me._infoTable.GetAddressColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub SetAddressNull()
-            Me(Me._infoTable.GetDescriptionColumn) = Global.System.Convert.DBNull
+            Me(Me._infoTable.GetAddressColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Function IsTelNull() As Boolean
-            Return Me.IsNull(Me._infoTable.GetCodeColumn)
+            Return Me.IsNull(Me._infoTable.GetTelColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub SetTelNull()
-            Me(Me._infoTable.GetCodeColumn) = Global.System.Convert.DBNull
+            Me(Me._infoTable.GetTelColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Function IsFaxNull() As Boolean
-            Return Me.IsNull(Me._infoTable.GetTypeColumn)
+            Return Me.IsNull(Me._infoTable.GetFaxColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub SetFaxNull()
-            Me(Me._infoTable.GetTypeColumn) = Global.System.Convert.DBNull
+            Me(Me._infoTable.GetFaxColumn) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Function IsemailNull() As Boolean
-            Return Me.IsNull(Me._infoTable.GetStatusColumn)
+            Return Me.IsNull(Me._infoTable.GetEmailColumn)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub SetemailNull()
-            Me(Me._infoTable.GetStatusColumn) = Global.System.Convert.DBNull
+            Me(Me._infoTable.GetEmailColumn) = Global.System.Convert.DBNull
         End Sub
     End Class
     

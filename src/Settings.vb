@@ -209,37 +209,37 @@ Public Class Settings
     Private Sub Btn_Save_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Save.Click
         'Save to database -> reload the colour settings for the application
         '=====================================================================
-        Dim Selection As Main.AppSettings
-        Selection = My.Forms.Main.GetSettings()
+        Dim CurrentSettings As Main.AppSettings
+        CurrentSettings = My.Forms.Main.GetSettings()
         Try
-            Selection.SourcePath = DT.Rows.Item(3).Item("Value")
+            CurrentSettings.SourcePath = DT.Rows.Item(3).Item("Value")
         Catch
         End Try
         Try
-            Selection.TargetPath = DT.Rows.Item(4).Item("Value")
+            CurrentSettings.TargetPath = DT.Rows.Item(4).Item("Value")
         Catch
         End Try
         Try
-            Selection.Owner = DT.Rows.Item(0).Item("Value")
+            CurrentSettings.Owner = DT.Rows.Item(0).Item("Value")
         Catch
         End Try
         Try
-            Selection.Author = DT.Rows.Item(1).Item("Value")
+            CurrentSettings.Author = DT.Rows.Item(1).Item("Value")
         Catch
         End Try
         Try
-            Selection.Notes = DT.Rows.Item(6).Item("Value")
+            CurrentSettings.Notes = DT.Rows.Item(6).Item("Value")
         Catch
         End Try
         Try
             ' Only a supervisor may change this value. For anyone else the row is put back to the
             ' current value, so the refused change is not saved by Update.
-            If Selection.Title <> DT.Rows.Item(2).Item("Value") Then
+            If CurrentSettings.Title <> DT.Rows.Item(2).Item("Value") Then
                 If UCase(My.Forms.Main.GetPermissions().UserLevel) <> "SUPERVISOR" Then
                     LicenseManager.ShowXmlMessage(311, MsgBoxStyle.Exclamation)
-                    DT.Rows.Item(2).Item("Value") = Selection.Title
+                    DT.Rows.Item(2).Item("Value") = CurrentSettings.Title
                 Else
-                    Selection.Title = DT.Rows.Item(2).Item("Value")
+                    CurrentSettings.Title = DT.Rows.Item(2).Item("Value")
                 End If
             End If
         Catch
@@ -261,31 +261,31 @@ Public Class Settings
                     LicenseManager.ShowXmlMessage(310, MsgBoxStyle.Exclamation)
                     'Preferences
                     DT.Rows.Item(5).Item("Value") = "Disabled"
-                    Selection.Filter = "Disabled"
+                    CurrentSettings.Filter = "Disabled"
                     ' An Enabled choice skips the supervisor check below, so only turning the
                     ' option off is restricted.
                     Exit Try
                 Else
                     'Preferences
-                    Selection.Filter = DT.Rows.Item(5).Item("Value")
+                    CurrentSettings.Filter = DT.Rows.Item(5).Item("Value")
                     Exit Try
                 End If
             End If
             'Preferences
-            If UCase(My.Forms.Main.GetPermissions().UserLevel) <> "SUPERVISOR" And My.Forms.Main.GetPermissions().UserLevel <> String.Empty And Selection.Filter <> DT.Rows.Item(5).Item("Value") Then
+            If UCase(My.Forms.Main.GetPermissions().UserLevel) <> "SUPERVISOR" And My.Forms.Main.GetPermissions().UserLevel <> String.Empty And CurrentSettings.Filter <> DT.Rows.Item(5).Item("Value") Then
                 LicenseManager.ShowXmlMessage(311, MsgBoxStyle.Exclamation)
                 'Preferences
                 DT.Rows.Item(5).Item("Value") = "Enabled"
-                Selection.Filter = "Enabled"
+                CurrentSettings.Filter = "Enabled"
             Else
                 'Preferences
-                Selection.Filter = DT.Rows.Item(5).Item("Value")
+                CurrentSettings.Filter = DT.Rows.Item(5).Item("Value")
             End If
         Catch
         End Try
         ' The selection is stored before the colours are read back through GetSettings(), so
         ' the main panels pick up the new values.
-        My.Forms.Main.SetSettings(Selection)
+        My.Forms.Main.SetSettings(CurrentSettings)
         Try
             If My.Forms.Main.GetSettings().SourcePath <> String.Empty Then
                 My.Forms.Main.TaskPanel.StartColor = Color.FromArgb(CType(My.Forms.Main.GetSettings().SourcePath, Integer))
